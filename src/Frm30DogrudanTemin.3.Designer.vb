@@ -1,0 +1,67 @@
+Partial Class Frm30DogrudanTemin
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents LBLteklifTutar1 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnYazMalzemeTalep As System.Windows.Forms.Button
+    Friend WithEvents DTmalzemeTalep As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents DTFaturaTarihi As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents BtnYazİhaleOnay As System.Windows.Forms.Button
+    Friend WithEvents DTihaleOnay As System.Windows.Forms.DateTimePicker
+    Friend WithEvents BtnYazPiyasaArastirma As System.Windows.Forms.Button
+    Friend WithEvents DTpiyasaAraştırma As System.Windows.Forms.DateTimePicker
+    Friend WithEvents BtnYazYanTekilf2 As System.Windows.Forms.Button
+    Friend WithEvents DTyanTeklif2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents BtnYazYanTekilf1 As System.Windows.Forms.Button
+    Friend WithEvents DTYanTeklif1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents BtnYazAsilTeklif As System.Windows.Forms.Button
+    Friend WithEvents DTAsılTeklif As System.Windows.Forms.DateTimePicker
+    Friend WithEvents BtnYazYaklaşıkMaliyet As System.Windows.Forms.Button
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents DTyaklaşıkMaliyet As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents BtnYazMuayeneKabulKom As System.Windows.Forms.Button
+    Friend WithEvents DTmuayeneKabul As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
+    Friend WithEvents GBoxOnaylayanlar As System.Windows.Forms.GroupBox
+    Friend WithEvents txtOnayMüdürAdSoyad As System.Windows.Forms.TextBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents BtnOnayKaydet As System.Windows.Forms.Button
+    Friend WithEvents txtOnayMüdYrdGörev As System.Windows.Forms.TextBox
+    Friend WithEvents txtOnayMüdürGörev As System.Windows.Forms.TextBox
+    Friend WithEvents txtOnayMüdYrdAdSoyad As System.Windows.Forms.TextBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents txtOnayMalzemeTalepGörev As System.Windows.Forms.TextBox
+    Friend WithEvents txtOnayMalzemeTalepAdSoyad As System.Windows.Forms.TextBox
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents txtOnayTeknikMüdYrdGörev As System.Windows.Forms.TextBox
+    Friend WithEvents txtOnayTeknikMüdYrdAdSoyad As System.Windows.Forms.TextBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents txtOnayTeknikMüdYrdBirim As System.Windows.Forms.TextBox
+    Friend WithEvents txtOnayMalzemeTalepBirim As System.Windows.Forms.TextBox
+    Friend WithEvents txtOnayMüdYrdBirim As System.Windows.Forms.TextBox
+    Friend WithEvents txtOnayMüdürBirim As System.Windows.Forms.TextBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+
+    Friend WithEvents CBoxİmzaYaklaşıkMaliyet As System.Windows.Forms.ComboBox
+    Friend WithEvents CBoxİmzaMuayeneKabul As System.Windows.Forms.ComboBox
+    Friend WithEvents CBoxİmzaPiyasaAraştırma As System.Windows.Forms.ComboBox
+    Friend WithEvents TabPage9 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtAciklama As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+End Class
