@@ -308,7 +308,7 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
 
         Dim rotation As Integer = 0
 
-        Dim font8Kalin As Font = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.BOLD, BaseColor.BLUE)
+        Dim font8Kalin As Font = FontFactory.GetFont(FontFactory.HELVETICA, 12, iTextSharp.text.Font.BOLD, BaseColor.BLUE)
 
         Dim dongu As Integer = 0
 
@@ -343,11 +343,11 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
         pdfDoc = New Document(PageSize.A4.Rotate(), 20, 20, 20, 20)
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(DosyaAdi, FileMode.OpenOrCreate))
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        font0 = New Font(arial, 18, Font.BOLD)
-        font1 = New Font(arial, 8, Font.BOLD)
-        font2 = New Font(arial, 7, Font.BOLD)
-        font3 = New Font(arial, 7, Font.NORMAL)
-        font4 = New Font(arial, 6, Font.NORMAL)
+        font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
+        font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        font2 = New Font(arial, 7, iTextSharp.text.Font.BOLD)
+        font3 = New Font(arial, 7, iTextSharp.text.Font.NORMAL)
+        font4 = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
         With pdfDoc
             Call .AddCreationDate()
             Call .AddProducer()

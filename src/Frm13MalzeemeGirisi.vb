@@ -531,7 +531,7 @@ Public Class Frm13MalzeemeGirisi
         Dim rotation As Integer = 0
         Dim sayfasayısı As Integer = 0
 
-        Dim KullanılacakFont As Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
+        Dim KullanılacakFont As Font = FontFactory.GetFont("Helvetica", 12, iTextSharp.text.Font.BOLD, BaseColor.BLUE)
         Dim sayac As Integer = 0
         Dim dosyaAdı As String = "malzeme_listesi"
 
@@ -564,11 +564,11 @@ Public Class Frm13MalzeemeGirisi
         ' The font file is embedded with Identity-H so that Turkish characters come through in the
         ' PDF.
         arial = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\arial.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, True) ' Font ayarları yapılıyor..
-        font0 = New Font(arial, 18, Font.BOLD) 'Font büyüklüğü ve Arial font stili belirleniyor.
-        font1 = New Font(arial, 8, Font.BOLD) 'Font büyüklüğü ve Arial font stili belirleniyor.
-        font2 = New Font(arial, 7, Font.BOLD) 'Font büyüklüğü ve Arial font stili belirleniyor.
-        font3 = New Font(arial, 7, Font.NORMAL) 'Font büyüklüğü ve Arial font stili belirleniyor.
-        font4 = New Font(arial, 6, Font.NORMAL) 'Font büyüklüğü ve Arial font stili belirleniyor.
+        font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD) 'Font büyüklüğü ve Arial font stili belirleniyor.
+        font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD) 'Font büyüklüğü ve Arial font stili belirleniyor.
+        font2 = New Font(arial, 7, iTextSharp.text.Font.BOLD) 'Font büyüklüğü ve Arial font stili belirleniyor.
+        font3 = New Font(arial, 7, iTextSharp.text.Font.NORMAL) 'Font büyüklüğü ve Arial font stili belirleniyor.
+        font4 = New Font(arial, 6, iTextSharp.text.Font.NORMAL) 'Font büyüklüğü ve Arial font stili belirleniyor.
 
         With pdfDoc
             .AddCreationDate() 'Doküman oluşturma tarihini ekler..
@@ -671,9 +671,9 @@ Public Class Frm13MalzeemeGirisi
         Dim arial As BaseFont
         Dim fontd As Font
         arial = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, True) ' Font ayarları yapılıyor..
-        fontd = New Font(arial, 14, Font.BOLD)
-        Dim font1 As Font = New Font(arial, 9, Font.BOLD)
-        Dim font2 As Font = New Font(arial, 7, Font.BOLD)
+        fontd = New Font(arial, 14, iTextSharp.text.Font.BOLD)
+        Dim font1 As Font = New Font(arial, 9, iTextSharp.text.Font.BOLD)
+        Dim font2 As Font = New Font(arial, 7, iTextSharp.text.Font.BOLD)
         Dim bg_rengi As BaseColor = New BaseColor(Color.LightBlue)   'Hex kod kullanılsa olur...
         Dim cellHeight As Integer = 25
 
@@ -782,14 +782,14 @@ Public Class Frm13MalzeemeGirisi
         Dim pdfDoc As Document = New Document(iTextSharp.text.PageSize.A4, 20, 20, 92, 20)
         Dim pdfwrite As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(dosya_adı.ToString, FileMode.Create))
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", "Identity-H", True)
-        Dim fontd As Font = New Font(arial, 12, Font.BOLD)
-        Dim font1 As Font = New Font(arial, 9, Font.BOLD)
-        Dim font2 As Font = New Font(arial, 8, Font.BOLD)
-        Dim font3 As Font = New Font(arial, 7, Font.BOLD)
-        Dim font4 As Font = New Font(arial, 8, Font.NORMAL)
-        Dim font5 As Font = New Font(arial, 7, Font.NORMAL)
+        Dim fontd As Font = New Font(arial, 12, iTextSharp.text.Font.BOLD)
+        Dim font1 As Font = New Font(arial, 9, iTextSharp.text.Font.BOLD)
+        Dim font2 As Font = New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        Dim font3 As Font = New Font(arial, 7, iTextSharp.text.Font.BOLD)
+        Dim font4 As Font = New Font(arial, 8, iTextSharp.text.Font.NORMAL)
+        Dim font5 As Font = New Font(arial, 7, iTextSharp.text.Font.NORMAL)
         Dim font6 As Font = New Font(arial, 7, 2)
-        Dim font10 As Font = New Font(arial, 6, Font.NORMAL)
+        Dim font10 As Font = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
 
         If pdfDoc.IsOpen = False Then pdfDoc.Open()             'Doküman dosyasını açtık..
 

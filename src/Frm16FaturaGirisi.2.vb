@@ -1,7 +1,6 @@
 Partial Public Class Frm16FaturaGirisi
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Gridİhaleler As System.Windows.Forms.DataGridView
 
     ''' <summary>
     ''' Sizes and places the window, loads the tender's materials, then lays the filter box over the

@@ -19,7 +19,7 @@ Partial Public Class Frm16FaturaGirisi
         'Parametreler
         '----------------------------------------------------------------------------------
         Dim YaziTipi As iTextSharp.text.pdf.BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
-        ' Style 1 is bold and 0 normal, the same as Font.BOLD and Font.NORMAL.
+        ' Style 1 is bold and 0 normal, the same as iTextSharp.text.Font.BOLD and iTextSharp.text.Font.NORMAL.
         Dim Font14Bold As iTextSharp.text.Font = New iTextSharp.text.Font(YaziTipi, 14, 1)
         Dim Font8Bold As iTextSharp.text.Font = New iTextSharp.text.Font(YaziTipi, 8, 1)
         Dim Font8 As iTextSharp.text.Font = New iTextSharp.text.Font(YaziTipi, 8, 0)

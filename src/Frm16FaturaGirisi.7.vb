@@ -104,7 +104,7 @@ siradaki:
         Dim page As PdfImportedPage = Nothing
         Dim pageRotation As Integer = 0
 
-        Dim MyFont As Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
+        Dim MyFont As Font = FontFactory.GetFont("Helvetica", 12, iTextSharp.text.Font.BOLD, BaseColor.BLUE)
 
         Dim i As Integer = 0
         Dim DosyaAdi As String

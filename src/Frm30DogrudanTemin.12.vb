@@ -43,16 +43,16 @@ Partial Public Class Frm30DogrudanTemin
         ' Identity-H with the font embedded lets Turkish letters such as İ, ş and ğ print. The
         ' font file must exist at this path.
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", "Identity-H", BaseFont.EMBEDDED)
-        Dim font1 = New Font(arial, 14, Font.BOLD)
-        Dim font2 = New Font(arial, 10, Font.BOLD)
-        Dim font23 = New Font(arial, 9, Font.BOLD)
-        Dim font3 = New Font(arial, 8, Font.BOLD)
-        Dim font4 = New Font(arial, 7, Font.BOLD)
-        Dim font45 = New Font(arial, 6, Font.BOLD)
+        Dim font1 = New Font(arial, 14, iTextSharp.text.Font.BOLD)
+        Dim font2 = New Font(arial, 10, iTextSharp.text.Font.BOLD)
+        Dim font23 = New Font(arial, 9, iTextSharp.text.Font.BOLD)
+        Dim font3 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        Dim font4 = New Font(arial, 7, iTextSharp.text.Font.BOLD)
+        Dim font45 = New Font(arial, 6, iTextSharp.text.Font.BOLD)
 
-        Dim font5 = New Font(arial, 8, Font.NORMAL)
-        Dim font6 = New Font(arial, 7, Font.NORMAL)
-        Dim font7 = New Font(arial, 6, Font.NORMAL)
+        Dim font5 = New Font(arial, 8, iTextSharp.text.Font.NORMAL)
+        Dim font6 = New Font(arial, 7, iTextSharp.text.Font.NORMAL)
+        Dim font7 = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
 
         ' Minimum height in points for item, total and text rows.
         Dim SutunyükseklikSabit As Double = 15
@@ -470,7 +470,7 @@ Partial Public Class Frm30DogrudanTemin
         Dim content As PdfContentByte = Nothing
         Dim importedPage As PdfImportedPage = Nothing
         Dim pageRotation As Integer = 0
-        Dim maviFont As Font = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.BOLD, BaseColor.BLUE)
+        Dim maviFont As Font = FontFactory.GetFont(FontFactory.HELVETICA, 12, iTextSharp.text.Font.BOLD, BaseColor.BLUE)
         Dim Sayı As Integer = 0
         Dim DosyaYeri As String = "dogrudan_temin_ihaleler"
 10:
@@ -497,11 +497,11 @@ Partial Public Class Frm30DogrudanTemin
         pdfDoc = New iTextSharp.text.Document(iTextSharp.text.PageSize.A4.Rotate(), 20, 20, 20, 20)
         pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(Dosya, FileMode.OpenOrCreate))  'PDF Belgesinin hangi dosyaya yazdırılacağı bilgisi 
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", "Identity-H", BaseFont.EMBEDDED)
-        font0 = New Font(arial, 18, Font.BOLD)
-        font1 = New Font(arial, 8, Font.BOLD)
-        font2 = New Font(arial, 7, Font.BOLD)
-        font3 = New Font(arial, 7, Font.NORMAL)
-        font4 = New Font(arial, 6, Font.NORMAL)
+        font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
+        font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        font2 = New Font(arial, 7, iTextSharp.text.Font.BOLD)
+        font3 = New Font(arial, 7, iTextSharp.text.Font.NORMAL)
+        font4 = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
 
         With pdfDoc
             ' Metadata is added before Open so it is written into the document information.

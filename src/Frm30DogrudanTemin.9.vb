@@ -47,16 +47,16 @@ Partial Public Class Frm30DogrudanTemin
         ' Identity-H with the font embedded lets Turkish letters such as İ, Ş and ğ print the same
         ' on any machine. Tahoma must exist at this fixed path.
         Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim fontBaslik As New Font(bf, 14, Font.BOLD) ''rapor başlığı için
-        ' Style 1 is Font.BOLD. The sizes from here down are 10, 9, 8, 7 and 6 pt.
+        Dim fontBaslik As New Font(bf, 14, iTextSharp.text.Font.BOLD) ''rapor başlığı için
+        ' Style 1 is iTextSharp.text.Font.BOLD. The sizes from here down are 10, 9, 8, 7 and 6 pt.
         Dim fontkırk As New Font(bf, 10, 1)
         Dim fontyirmi As New Font(bf, 9, 1)
         Dim fontonsekiz As New Font(bf, 8, 1)
         Dim fontonalti As New Font(bf, 7, 1)
         Dim fontbeş As New Font(bf, 6, 1)
-        Dim fontTablo As New Font(bf, 8, Font.NORMAL)
-        Dim fontTabloAlt As New Font(bf, 7, Font.NORMAL)
-        Dim fontTabloAlt2 As New Font(bf, 6, Font.NORMAL)
+        Dim fontTablo As New Font(bf, 8, iTextSharp.text.Font.NORMAL)
+        Dim fontTabloAlt As New Font(bf, 7, iTextSharp.text.Font.NORMAL)
+        Dim fontTabloAlt2 As New Font(bf, 6, iTextSharp.text.Font.NORMAL)
         Dim rowH As Double
         rowH = 15.0
 

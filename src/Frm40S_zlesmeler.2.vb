@@ -1,10 +1,6 @@
 Partial Public Class Frm40Sözlesmeler
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents Gridİhaleler As System.Windows.Forms.DataGridView
-    Friend WithEvents BtnİhaleBilgiGetir As System.Windows.Forms.Button
-    Friend WithEvents txtİdareVergiNo As System.Windows.Forms.TextBox
-    Friend WithEvents txtİdareVergiDairesi As System.Windows.Forms.TextBox
 
     Private Sub Frm40Sözlesmeler_Load(sender As Object, e As System.EventArgs)
 

@@ -44,9 +44,9 @@ AdimTekrar:
         ' IDENTITY_H with embedding lets Turkish letters print whatever the code page.
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
-        Dim font0 As New Font(arial, 16, Font.BOLD)
-        Dim font1 As New Font(arial, 8, Font.BOLD)
-        Dim font2 As New Font(arial, 8, Font.NORMAL)
+        Dim font0 As New Font(arial, 16, iTextSharp.text.Font.BOLD)
+        Dim font1 As New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        Dim font2 As New Font(arial, 8, iTextSharp.text.Font.NORMAL)
 
         'TABLO TASARIMI ***************************************************
         'BAŞLIK BİLGİLERİ TABLOSU *********************************
@@ -294,7 +294,7 @@ Devam1:
         Dim contentB As PdfContentByte = Nothing
         Dim pageImport As PdfImportedPage = Nothing
         Dim rotation As Integer = 0
-        Dim baslikFont = FontFactory.GetFont(FontFactory.HELVETICA, 12, Font.BOLD, BaseColor.BLUE)
+        Dim baslikFont = FontFactory.GetFont(FontFactory.HELVETICA, 12, iTextSharp.text.Font.BOLD, BaseColor.BLUE)
 
         Dim dosyavar As Boolean
         Dim Dosyasayaci As Integer = 0
@@ -327,11 +327,11 @@ AdimTekrar:
 
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
-        font0 = New Font(arial, 18, Font.BOLD)
-        font1 = New Font(arial, 8, Font.BOLD)
-        font2 = New Font(arial, 7, Font.BOLD)
-        font3 = New Font(arial, 7, Font.NORMAL)
-        font4 = New Font(arial, 6, Font.NORMAL)
+        font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
+        font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        font2 = New Font(arial, 7, iTextSharp.text.Font.BOLD)
+        font3 = New Font(arial, 7, iTextSharp.text.Font.NORMAL)
+        font4 = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
         With pdfDoc
             .AddCreationDate()
             .AddProducer()
@@ -437,10 +437,10 @@ Devam:
         'TABLO TASARIMI ***************************************************
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
-        Dim font0 As New Font(arial, 16, Font.BOLD)
-        Dim font1 As New Font(arial, 12, Font.BOLD)
-        Dim font2 As New Font(arial, 8, Font.BOLD)
-        Dim font3 As New Font(arial, 8, Font.NORMAL)
+        Dim font0 As New Font(arial, 16, iTextSharp.text.Font.BOLD)
+        Dim font1 As New Font(arial, 12, iTextSharp.text.Font.BOLD)
+        Dim font2 As New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        Dim font3 As New Font(arial, 8, iTextSharp.text.Font.NORMAL)
         Dim HncDatagridBasliklari As BaseColor = New BaseColor(Color.LightBlue)
 
         'BAŞLIK BİLGİLERİ TABLOSU *********************************
@@ -588,10 +588,10 @@ AdimTekrar:
 
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
-        Dim font0 As New Font(arial, 16, Font.BOLD)
-        Dim font1 As New Font(arial, 12, Font.BOLD)
-        Dim font2 As New Font(arial, 8, Font.BOLD)
-        Dim font3 As New Font(arial, 8, Font.NORMAL)
+        Dim font0 As New Font(arial, 16, iTextSharp.text.Font.BOLD)
+        Dim font1 As New Font(arial, 12, iTextSharp.text.Font.BOLD)
+        Dim font2 As New Font(arial, 8, iTextSharp.text.Font.BOLD)
+        Dim font3 As New Font(arial, 8, iTextSharp.text.Font.NORMAL)
 
         If Not pdfDoc.IsOpen Then pdfDoc.Open()
 

@@ -3,9 +3,6 @@ Imports Microsoft.Office.Interop
 Partial Public Class Frm40Sözlesmeler
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents txtİsadi As System.Windows.Forms.TextBox
-    Friend WithEvents txtİhlKayıtNo As System.Windows.Forms.TextBox
-    Friend WithEvents Gridİhaleler As System.Windows.Forms.DataGridView
 
     Private Sub BtnExcel_Click(sender As Object, e As EventArgs) Handles BtnExcel.Click
         ' Any error after this point is reported through RealHata, and the wait cursor is reset on

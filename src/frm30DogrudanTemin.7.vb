@@ -52,15 +52,15 @@ Partial Public Class Frm30DogrudanTemin
         ' Tahoma is embedded with IDENTITY_H encoding so that Turkish letters such as ş, ı and İ
         ' render. The font is read from a fixed Windows path.
         Dim Arialbf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
-        Dim NormalbaslikFont As Font = New Font(Arialbf, 16, Font.BOLD)
-        Dim InceBaslikFont As Font = New Font(Arialbf, 12, Font.BOLD)
-        Dim TabloAvenirNextForMedium As Font = New Font(Arialbf, 9, Font.BOLD)
-        Dim YaziFont As Font = New Font(Arialbf, 8, Font.BOLD)
-        Dim YaziBoldFont As Font = New Font(Arialbf, 7, Font.BOLD)
-        Dim YaziFontKucuk As Font = New Font(Arialbf, 6, Font.BOLD)
-        Dim TabloAvenirNextForRegular As Font = New Font(Arialbf, 8, Font.NORMAL)
-        Dim YaziFont6 As Font = New Font(Arialbf, 7, Font.NORMAL)
-        Dim YaziFont6Kucuk As Font = New Font(Arialbf, 6, Font.NORMAL)
+        Dim NormalbaslikFont As Font = New Font(Arialbf, 16, iTextSharp.text.Font.BOLD)
+        Dim InceBaslikFont As Font = New Font(Arialbf, 12, iTextSharp.text.Font.BOLD)
+        Dim TabloAvenirNextForMedium As Font = New Font(Arialbf, 9, iTextSharp.text.Font.BOLD)
+        Dim YaziFont As Font = New Font(Arialbf, 8, iTextSharp.text.Font.BOLD)
+        Dim YaziBoldFont As Font = New Font(Arialbf, 7, iTextSharp.text.Font.BOLD)
+        Dim YaziFontKucuk As Font = New Font(Arialbf, 6, iTextSharp.text.Font.BOLD)
+        Dim TabloAvenirNextForRegular As Font = New Font(Arialbf, 8, iTextSharp.text.Font.NORMAL)
+        Dim YaziFont6 As Font = New Font(Arialbf, 7, iTextSharp.text.Font.NORMAL)
+        Dim YaziFont6Kucuk As Font = New Font(Arialbf, 6, iTextSharp.text.Font.NORMAL)
         Dim cellheightayari As Double = 15
         'dökümanı aç
         If Not document.IsOpen() Then
