@@ -16,9 +16,10 @@ Public Class Recordset
     Public Sub Open(Source As Object, Optional ActiveConnection As Object = Nothing, Optional CursorType As CursorTypeEnum = CursorTypeEnum.adOpenDynamic, Optional LockType As LockTypeEnum = LockTypeEnum.adLockOptimistic)
         Dim metin As String, degerler As IEnumerable(Of Object) = Nothing
         If TypeOf Source Is Command Then
-            baglanti = Source.ActiveConnection
-            metin = Source.CommandText
-            degerler = Source.Parameters.Degerler
+            Dim komut As Command = Source
+            baglanti = komut.ActiveConnection
+            metin = komut.CommandText
+            degerler = komut.Parameters.Degerler
         Else
             baglanti = ActiveConnection
             metin = Source

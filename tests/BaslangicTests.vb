@@ -1,0 +1,67 @@
+Public Class BaslangicTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Kapat()
+    End Sub
+
+    <Fact>
+    Public Sub Baslangic_TablolariYapar_DemoYazar_GirisiKaydeder()
+        Dim ana As AnaFrm = ProgramıBaşlat()
+        Assert.Equal("DEMO", ana.LBLdemo.Text)
+        Assert.True(TabloKontrol(conn, "sözmetni"))
+        Dim kurum As New ADODB.Recordset
+        kurum.Open("select * from kurum", conn)
+        Assert.Equal("sıra kurumadi kurumkodu kurumil kurumilce kurummüdür kurumtelno kurumadres kurumvergidairesi kurumvergino kurummail",
+                     String.Join(" ", Enumerable.Range(0, kurum.Fields.Count).Select(Function(i) kurum.Fields(i).Name)))
+        BaglantıAcKul()
+        Dim kayıtlar = Satırlar("select * from kullanıcılar", connKUL)
+        BaglantıKapatKul()
+        Assert.Equal("Genel|yönetici|Giriş", String.Join(";", kayıtlar.Select(Function(s) s("kultipi") & "|" & s("kuladi") & "|" & s("islem"))))
+        ana.Close()
+        BaglantıAcKul()
+        kayıtlar = Satırlar("select * from kullanıcılar", connKUL)
+        BaglantıKapatKul()
+        Assert.Equal("Çıkış", kayıtlar.Last()("islem"))
+    End Sub
+End Class
+
+Public Class GirisTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Kapat()
+    End Sub
+
+    <Fact>
+    Public Sub AltKullanici_Frm27IleEklenir_YanlisParolaReddedilir_DogrusuGirer()
+        ProgramıBaşlat()
+        Dim frm As New Frm27AltKullanıcılar
+        frm.Show()
+        frm.TxtGenelsifre.Text = "yanlış"
+        Assert.False(frm.Button2.Enabled)
+        frm.TxtGenelsifre.Text = GenelParola
+        frm.TxtAlt.Text = "ali"
+        frm.TxtPRL1.Text = "p1"
+        frm.TxtPRL2.Text = "p1"
+        Assert.Equal({"BİLGİ"}, Cevapla(Sub() frm.Button2.PerformClick()))
+        frm.Close()
+
+        Dim başlıklar As New List(Of String)
+        Dim ana = YenidenBaşlat(Giriş("AltKullanıcı", "ali", "p2"), Tamam, Giriş("AltKullanıcı", "ali", "p1"))
+        Assert.Equal("AltKullanıcı", KullanıcıTipi)
+        Assert.Equal("ali", KulAdı)
+        Assert.True(ana.Visible)
+        BaglantıAcKul()
+        Dim kayıtlar = Satırlar("select * from kullanıcılar", connKUL)
+        BaglantıKapatKul()
+        Assert.Equal("AltKullanıcı|ali|Giriş", kayıtlar.Select(Function(s) s("kultipi") & "|" & s("kuladi") & "|" & s("islem")).Last)
+    End Sub
+
+    <Fact>
+    Public Sub Giris_IptalProgramiKapatir()
+        ProgramıBaşlat()
+        Dim ana = YenidenBaşlat(Sub(f) f.Close())
+        Assert.True(ana.IsDisposed)
+    End Sub
+End Class

@@ -1,0 +1,115 @@
+' Helpers of the tests: the program started as its own start does, and the dialogs it opens answered
+' from a timer (a modal dialog blocks the test otherwise).
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Module Ortam
+    Public Const GenelParola As String = "812338"
+    Private hazır As Boolean
+
+    ''' <summary>The program's folder as its start command lays it: working folder, fonts, a viewer that does nothing.</summary>
+    Sub Hazırla()
+        If hazır Then Exit Sub
+        Environment.CurrentDirectory = Application.StartupPath
+        Environment.SetEnvironmentVariable("BROWSER", "true")
+        Dim kök As String = Application.StartupPath
+        Do Until Directory.Exists(Path.Combine(kök, "stubs"))
+            kök = Path.GetDirectoryName(kök)
+        Loop
+        Process.Start("sh", """" & Path.Combine(kök, "stubs", "windows-fonts.sh") & """ """ & Application.StartupPath & """").WaitForExit()
+        hazır = True
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program on new databases: the main window opens, and its login is answered with
+    ''' the user given. Returns the main window, its default instance.
+    ''' </summary>
+    Function ProgramıBaşlat() As AnaFrm
+        Hazırla()
+        Kapat()
+        File.Delete(Path.Combine(Application.StartupPath, "dataitkp.mdb"))
+        File.Delete(Path.Combine(Application.StartupPath, "ihlkul.mdb"))
+        Return YenidenBaşlat(Giriş("Genel", "yönetici", GenelParola))
+    End Function
+
+    ''' <summary>Starts the program again on the databases as they are, answering its dialogs with the answers given.</summary>
+    Function YenidenBaşlat(ParamArray cevaplar() As Action(Of Form)) As AnaFrm
+        Kapat()
+        Dim ana As AnaFrm = İHALE_TAKİP.My.MyProject.Forms.AnaFrm
+        Cevapla(Sub() ana.Show(), cevaplar)
+        Return ana
+    End Function
+
+    ''' <summary>Closes the main window if it is open, as the user would.</summary>
+    Sub Kapat()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            f.Close()
+        Next
+        İHALE_TAKİP.My.MyProject.Forms.AnaFrm = Nothing
+    End Sub
+
+    ''' <summary>An answer that fills the login and presses GİRİŞ.</summary>
+    Function Giriş(tip As String, ad As String, parola As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim g As FrmGiris = f
+                   g.CBoxKulTipi.Text = tip
+                   g.TxtKulAdı.Text = ad
+                   g.TxtParola.Text = parola
+                   g.BtnGiris.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>An answer that closes a message (OK).</summary>
+    Public ReadOnly Tamam As Action(Of Form) = Sub(f) f.Close()
+    ''' <summary>An answer of Yes to a question.</summary>
+    Public ReadOnly Evet As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
+    ''' <summary>An answer of No to a question.</summary>
+    Public ReadOnly Hayır As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.No
+
+    ''' <summary>
+    ''' Runs iş while a timer answers each dialog that comes on top, in turn, with the answers
+    ''' given; a dialog past the answers is closed. Returns the titles of the dialogs answered.
+    ''' </summary>
+    Function Cevapla(iş As Action, ParamArray cevaplar() As Action(Of Form)) As List(Of String)
+        Dim sıra As New Queue(Of Action(Of Form))(cevaplar)
+        Dim başlıklar As New List(Of String)
+        Dim önceki As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
+        Dim sonCevaplanan As Form = Nothing
+        Dim zamanlayıcı As New Timer With {.Interval = 150}
+        AddHandler zamanlayıcı.Tick,
+            Sub()
+                Dim üstte As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not önceki.Contains(f))
+                If üstte Is Nothing OrElse üstte Is sonCevaplanan Then Exit Sub
+                sonCevaplanan = üstte
+                başlıklar.Add(üstte.Text)
+                ' The answer runs after this tick, so that a dialog it opens is answered in turn.
+                Dim cevap As Action(Of Form) = If(sıra.Count > 0, sıra.Dequeue(), Tamam)
+                üstte.BeginInvoke(Sub() cevap(üstte))
+            End Sub
+        zamanlayıcı.Start()
+        Try
+            iş()
+        Finally
+            zamanlayıcı.Stop()
+            zamanlayıcı.Dispose()
+        End Try
+        Return başlıklar
+    End Function
+
+    ''' <summary>The rows of a query on the program's database, each as its fields' text.</summary>
+    Function Satırlar(sql As String, Optional bağlantı As ADODB.Connection = Nothing) As List(Of Dictionary(Of String, String))
+        Dim sonuç As New List(Of Dictionary(Of String, String))
+        Dim kayıt As New ADODB.Recordset
+        kayıt.Open(sql, If(bağlantı, conn))
+        Do Until kayıt.EOF
+            Dim satır As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            For i As Integer = 0 To kayıt.Fields.Count - 1
+                satır(kayıt.Fields(i).Name) = kayıt.Fields(i).Value & ""
+            Next
+            sonuç.Add(satır)
+            kayıt.MoveNext()
+        Loop
+        kayıt.Close()
+        Return sonuç
+    End Function
+End Module
