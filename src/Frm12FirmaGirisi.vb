@@ -435,10 +435,10 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
                 reader.Close()
                 ImzalıPDF = File.Exists(DosyaAdi)
                 If ImzalıPDF = True Then File.Delete(DosyaAdi)
-                Call Process.Start(pdfeklenmisrapor)
+                Call BelgeAç(pdfeklenmisrapor)
             End If
         Else
-            Call Process.Start(DosyaAdi)
+            Call BelgeAç(DosyaAdi)
         End If
 
 100:

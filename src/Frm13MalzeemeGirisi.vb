@@ -655,10 +655,10 @@ Public Class Frm13MalzeemeGirisi
             stamper.Close()
             readerx.Close()
             If IO.File.Exists(KayıtDosyaAdi1) = True Then IO.File.Delete(KayıtDosyaAdi1)
-            Process.Start(yeni_pdf_dosyaadi)
+            BelgeAç(yeni_pdf_dosyaadi)
         Else
 
-            Process.Start(KayıtDosyaAdi1)
+            BelgeAç(KayıtDosyaAdi1)
         End If
 
 100:    Exit Sub

@@ -691,10 +691,10 @@ step5:
             If File.Exists(pdfBelgeYeri) Then
                 File.Delete(pdfBelgeYeri)
             End If
-            Process.Start(rprOut)
+            BelgeAç(rprOut)
 
         Else
-            Process.Start(pdfBelgeYeri)
+            BelgeAç(pdfBelgeYeri)
 
         End If
 100:

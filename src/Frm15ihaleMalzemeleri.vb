@@ -681,11 +681,11 @@ L0:
                 ' Only the stamped copy is kept; the intermediate report is deleted once the
                 ' stamper is closed.
                 If VarMı = True Then File.Delete(xRapPath)
-                Process.Start(outFile)
+                BelgeAç(outFile)
             End If
         Else
             ' Without stamping, the report itself is opened.
-            Process.Start(xRapPath)
+            BelgeAç(xRapPath)
         End If
 100:
     End Sub

@@ -274,9 +274,9 @@ dosya_kullanimda:
             ' Only itkdemorapor.pdf is left to open; the intermediate file is removed.
             If System.IO.File.Exists(basimDosyasi) Then System.IO.File.Delete(basimDosyasi)
 
-            Process.Start(basimRapor)
+            BelgeAç(basimRapor)
         Else
-            Process.Start(basimDosyasi)
+            BelgeAç(basimDosyasi)
         End If
 
     End Sub

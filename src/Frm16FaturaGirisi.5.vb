@@ -489,11 +489,11 @@ Partial Public Class Frm16FaturaGirisi
                 If System.IO.File.Exists(KayıtDosyaAdi1) Then
                     System.IO.File.Delete(KayıtDosyaAdi1)
                 End If
-                System.Diagnostics.Process.Start(DosyaAdi1)
+                BelgeAç(DosyaAdi1)
             End If
         Else
             ' When DemoBoolean is True, the unstamped file is opened directly and kept on disk.
-            System.Diagnostics.Process.Start(KayıtDosyaAdi1)
+            BelgeAç(KayıtDosyaAdi1)
         End If
     End Sub
 

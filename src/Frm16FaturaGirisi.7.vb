@@ -225,11 +225,11 @@ hata:
             dosyavarmi = File.Exists(DosyaAdi)
             If dosyavarmi = True Then File.Delete(DosyaAdi)
 
-            System.Diagnostics.Process.Start(PdfPath)
+            BelgeAç(PdfPath)
 
         Else
 
-            System.Diagnostics.Process.Start(DosyaAdi)
+            BelgeAç(DosyaAdi)
 
         End If
 

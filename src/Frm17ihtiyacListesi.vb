@@ -652,10 +652,10 @@ Hata1:
                 stamper.Close()
                 PdfReader.Close()
                 If System.IO.File.Exists(path) = True Then System.IO.File.Delete(path)
-                System.Diagnostics.Process.Start(filigranDemoRapor)
+                BelgeAç(filigranDemoRapor)
             End If
         Else
-            System.Diagnostics.Process.Start(path)
+            BelgeAç(path)
         End If
 100:
     End Sub

@@ -221,9 +221,9 @@ TekrarEvrak:
             If mevcutolusturdu = True Then
                 File.Delete(kayıteklsrcyol)
             End If
-            System.Diagnostics.Process.Start(itkdemoraporyolu)
+            BelgeAç(itkdemoraporyolu)
         Else
-            System.Diagnostics.Process.Start(kayıteklsrcyol)
+            BelgeAç(kayıteklsrcyol)
         End If
         uygulamayolu = 100
     End Sub

@@ -588,11 +588,11 @@ Partial Public Class Frm30DogrudanTemin
                 File.Delete(DosyaAdi)
             End If
 
-            System.Diagnostics.Process.Start(yazi)
+            BelgeAç(yazi)
 
         Else
             ' In this branch the report is opened as written, with no image.
-            System.Diagnostics.Process.Start(DosyaAdi)
+            BelgeAç(DosyaAdi)
         End If
     End Sub
 

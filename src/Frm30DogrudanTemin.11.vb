@@ -601,11 +601,11 @@ tekrar:
                 If File.Exists(asil) Then File.Delete(asil)
 
                 ' Opens the stamped copy in the default PDF viewer.
-                System.Diagnostics.Process.Start(ciktiyol)
+                BelgeAç(ciktiyol)
             End If
         Else
             ' When DemoBoolean is True, the unstamped file is opened as generated.
-            System.Diagnostics.Process.Start(asil)
+            BelgeAç(asil)
         End If
 
     End Sub

@@ -443,9 +443,9 @@ Partial Public Class Frm30DogrudanTemin
             If Varmı = True Then
                 IO.File.Delete(dosya)
             End If
-            Process.Start(damgalıPDF)
+            BelgeAç(damgalıPDF)
         Else
-            Process.Start(dosya)
+            BelgeAç(dosya)
         End If
 200:
     End Sub
@@ -581,9 +581,9 @@ Partial Public Class Frm30DogrudanTemin
             If File.Exists(Dosya) = True Then
                 IO.File.Delete(Dosya)
             End If
-            Process.Start(damgalıPDF)
+            BelgeAç(damgalıPDF)
         Else
-            Process.Start(Dosya)
+            BelgeAç(Dosya)
         End If
         '*******************************************************************
 100:

@@ -320,12 +320,12 @@ Partial Public Class Frm30DogrudanTemin
                     File.Delete(dosyaYolu0)
                 End If
 
-                Process.Start(outputpdf)
+                BelgeAç(outputpdf)
             End If
 
         Else
             ' In demo mode the unstamped numbered file is opened directly.
-            Process.Start(dosyaYolu0)
+            BelgeAç(dosyaYolu0)
         End If
 200:
     End Sub

@@ -661,10 +661,10 @@ Partial Public Class Frm30DogrudanTemin
                     System.IO.File.Delete(dosyaAdi) 'şimdi siliyoruz.
                 End If
 
-                Process.Start(fileout)
+                BelgeAç(fileout)
             End If
         Else
-            Process.Start(dosyaAdi)
+            BelgeAç(dosyaAdi)
         End If
 200:
     End Sub

@@ -362,11 +362,11 @@ TekrarDene:
             If fileEx = True Then
                 IO.File.Delete(FileNameNEW)
             End If
-            Dim myprocess1 As System.Diagnostics.Process = System.Diagnostics.Process.Start(signedFile)
+            Dim myprocess1 As System.Diagnostics.Process = BelgeAç(signedFile)
 
         Else
             'SERTİFİKASIZ 
-            Dim myprocess1 As System.Diagnostics.Process = System.Diagnostics.Process.Start(FileNameNEW)
+            Dim myprocess1 As System.Diagnostics.Process = BelgeAç(FileNameNEW)
         End If
 #End Region
 

@@ -415,10 +415,10 @@ AdimTekrar:
                 ' Only the stamped copy is kept.
                 If File.Exists(KayıtDosyaAdisl) Then System.IO.File.Delete(KayıtDosyaAdisl)
 
-                Process.Start(PdfKAdı)
+                BelgeAç(PdfKAdı)
             End If
         Else
-            Process.Start(KayıtDosyaAdisl)
+            BelgeAç(KayıtDosyaAdisl)
         End If
 
 100:

@@ -514,10 +514,10 @@ Partial Public Class Frm30DogrudanTemin
                 stamper.Close()
                 reader.Close()
                 If System.IO.File.Exists(dosyaAdi) Then File.Delete(dosyaAdi)
-                System.Diagnostics.Process.Start(pdfFilePath)
+                BelgeAç(pdfFilePath)
             End If
         Else
-            System.Diagnostics.Process.Start(dosyaAdi)
+            BelgeAç(dosyaAdi)
         End If
 
 200:

@@ -128,6 +128,13 @@ Hata:
         BaglantıKapatKul()
     End Sub
     '======================================================================================================================
+    Public Function BelgeAç(ByVal DosyaYolu As String) As Process
+        ' Process.Start opens a document through the Windows shell; Mono elsewhere starts only
+        ' programs that way, so there the document goes to xdg-open, its path with folder slashes.
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then Return Process.Start(DosyaYolu)
+        Return Process.Start(New ProcessStartInfo("xdg-open", """" & DosyaYolu.Replace("\", "/") & """") With {.UseShellExecute = False})
+    End Function
+    '======================================================================================================================
     Public Function StrPtr(ByVal obj As Object) As Integer
 
 

@@ -113,3 +113,28 @@ Module Ortam
         Return sonuç
     End Function
 End Module
+
+Module Rapor
+    ''' <summary>The demo report the program writes beside itself (every report is stamped into it), removed first.</summary>
+    Public ReadOnly DemoRapor As String = Path.Combine(Application.StartupPath, "itkdemorapor.pdf")
+
+    Sub RaporuSil()
+        File.Delete(DemoRapor)
+    End Sub
+
+    ''' <summary>The pages of the demo report, 0 when there is none.</summary>
+    Function RaporSayfaları() As Integer
+        If Not File.Exists(DemoRapor) Then Return 0
+        Dim okuyucu As New iTextSharp.text.pdf.PdfReader(DemoRapor)
+        RaporSayfaları = okuyucu.NumberOfPages
+        okuyucu.Close()
+    End Function
+
+    ''' <summary>The text of the demo report, read by pdftotext.</summary>
+    Function RaporMetni() As String
+        Dim bilgi As New ProcessStartInfo("pdftotext", """" & DemoRapor & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using süreç As Process = Process.Start(bilgi)
+            Return süreç.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+End Module
