@@ -131,7 +131,6 @@ Partial Class Frm13MalzeemeGirisi
         Me.GridMalzemeler.AllowUserToDeleteRows = False
         Me.GridMalzemeler.AllowUserToResizeColumns = False
         Me.GridMalzemeler.AllowUserToResizeRows = False
-        Me.GridMalzemeler.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.BottomCenter
         DataGridViewCellStyle8.BackColor = System.Drawing.SystemColors.Control
         DataGridViewCellStyle8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
@@ -143,6 +142,7 @@ Partial Class Frm13MalzeemeGirisi
         Me.GridMalzemeler.ColumnHeadersHeight = 55
         Me.GridMalzemeler.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         Me.GridMalzemeler.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Column1, Me.Column2, Me.Column5, Me.Column3, Me.Column4, Me.Column6})
+        Me.GridMalzemeler.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
         Me.GridMalzemeler.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GridMalzemeler.Location = New System.Drawing.Point(3, 69)
         Me.GridMalzemeler.MultiSelect = False

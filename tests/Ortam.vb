@@ -7,11 +7,10 @@ Module Ortam
     Public Const GenelParola As String = "812338"
     Private hazır As Boolean
 
-    ''' <summary>The program's folder as its start command lays it: working folder, fonts, a viewer that does nothing.</summary>
+    ''' <summary>The program's folder as its start command lays it: working folder and fonts.</summary>
     Sub Hazırla()
         If hazır Then Exit Sub
         Environment.CurrentDirectory = Application.StartupPath
-        Environment.SetEnvironmentVariable("BROWSER", "true")
         Dim kök As String = Application.StartupPath
         Do Until Directory.Exists(Path.Combine(kök, "stubs"))
             kök = Path.GetDirectoryName(kök)
@@ -57,6 +56,24 @@ Module Ortam
                    g.TxtParola.Text = parola
                    g.BtnGiris.PerformClick()
                End Sub
+    End Function
+
+    ''' <summary>An answer that types metin into the dialog's text box and presses OK (InputBox).</summary>
+    Function Yaz(metin As String) As Action(Of Form)
+        Return Sub(f)
+                   Kontroller(f).OfType(Of TextBox).First().Text = metin
+                   f.DialogResult = DialogResult.OK
+               End Sub
+    End Function
+
+    ''' <summary>Every control on a form, nested ones too.</summary>
+    Function Kontroller(ana As Control) As List(Of Control)
+        Dim liste As New List(Of Control)
+        For Each k As Control In ana.Controls
+            liste.Add(k)
+            liste.AddRange(Kontroller(k))
+        Next
+        Return liste
     End Function
 
     ''' <summary>An answer that closes a message (OK).</summary>
