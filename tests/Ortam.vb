@@ -6,6 +6,7 @@
 Module Ortam
     Public Const GenelParola As String = "812338"
     Private hazır As Boolean
+    Private cevaplanıyor As Boolean
 
     ''' <summary>The program's folder as its start command lays it: working folder and fonts.</summary>
     Sub Hazırla()
@@ -15,6 +16,16 @@ Module Ortam
         Do Until Directory.Exists(Path.Combine(kök, "stubs"))
             kök = Path.GetDirectoryName(kök)
         Loop
+        ' A dialog that no test answers is reported and closed, so that it cannot block the run.
+        Dim bekçi As New Timer With {.Interval = 3000}
+        AddHandler bekçi.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible AndAlso Not cevaplanıyor).ToList
+                    Console.WriteLine("Beklenmeyen pencere kapatıldı: " & f.Text)
+                    f.Close()
+                Next
+            End Sub
+        bekçi.Start()
         Process.Start("sh", """" & Path.Combine(kök, "stubs", "windows-fonts.sh") & """ """ & Application.StartupPath & """").WaitForExit()
         hazır = True
     End Sub
@@ -92,11 +103,19 @@ Module Ortam
         Dim başlıklar As New List(Of String)
         Dim önceki As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form))
         Dim sonCevaplanan As Form = Nothing
+        Dim bekleme As Integer
         Dim zamanlayıcı As New Timer With {.Interval = 150}
         AddHandler zamanlayıcı.Tick,
             Sub()
                 Dim üstte As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not önceki.Contains(f))
-                If üstte Is Nothing OrElse üstte Is sonCevaplanan Then Exit Sub
+                If üstte Is Nothing Then Exit Sub
+                If üstte Is sonCevaplanan Then
+                    ' A dialog that its answer left open is closed after a while, and said so.
+                    bekleme += 1
+                    If bekleme = 20 Then başlıklar.Add(üstte.Text & " (cevapsız kapatıldı)") : üstte.Close()
+                    Exit Sub
+                End If
+                bekleme = 0
                 sonCevaplanan = üstte
                 başlıklar.Add(üstte.Text)
                 ' The answer runs after this tick, so that a dialog it opens is answered in turn.
@@ -104,9 +123,11 @@ Module Ortam
                 üstte.BeginInvoke(Sub() cevap(üstte))
             End Sub
         zamanlayıcı.Start()
+        cevaplanıyor = True
         Try
             iş()
         Finally
+            cevaplanıyor = False
             zamanlayıcı.Stop()
             zamanlayıcı.Dispose()
         End Try
