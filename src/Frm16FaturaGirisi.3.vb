@@ -350,9 +350,9 @@ atla:
                 rs.Fields("kalanmiktar").Value = .Rows(i).Cells(6).Value
                 rs.Fields("alımmiktarı").Value = .Rows(i).Cells(7).Value
                 rs.Fields("birimfiyatı").Value = .Rows(i).Cells(8).Value
-                rs.Fields("tutar").Value = .Rows(i).Cells(9).Value
-                rs.Fields("kdv").Value = .Rows(i).Cells(10).Value
-                rs.Fields("toplam").Value = .Rows(i).Cells(11).Value
+                rs.Fields("tutar").Value = .Rows(i).Cells(10).Value
+                rs.Fields("kdv").Value = .Rows(i).Cells(11).Value
+                rs.Fields("toplam").Value = .Rows(i).Cells(12).Value
                 rs.Update()
             Next
         End With

@@ -55,13 +55,6 @@ Public Class IhaleTests
         Assert.Equal("2025/9", Satırlar("select * from ihale").Single()("kayitno"))
     End Sub
 
-    Private Sub Gir(grid As DataGridView, satır As Integer, sütun As Integer, değer As String)
-        grid.CurrentCell = grid.Rows(satır).Cells(sütun)
-        grid.BeginEdit(True)
-        grid.EditingControl.Text = değer
-        grid.EndEdit()
-    End Sub
-
     <Fact>
     Public Sub IhaleMalzemeleri_FiyatlanirKaydedilir_SeciliSilinir()
         Aç()

@@ -77,6 +77,14 @@ Module Ortam
                End Sub
     End Function
 
+    ''' <summary>Types değer into a grid cell as the user does, so that the grid's CellEndEdit runs.</summary>
+    Sub Gir(grid As DataGridView, satır As Integer, sütun As Integer, değer As String)
+        grid.CurrentCell = grid.Rows(satır).Cells(sütun)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = değer
+        grid.EndEdit()
+    End Sub
+
     ''' <summary>Every control on a form, nested ones too.</summary>
     Function Kontroller(ana As Control) As List(Of Control)
         Dim liste As New List(Of Control)

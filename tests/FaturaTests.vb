@@ -1,0 +1,77 @@
+Public Class FaturaTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Kapat()
+    End Sub
+
+    Private frm As Frm16FaturaGirisi
+
+    Private Sub Aç()
+        ProgramıBaşlat()
+        conn.Execute("insert into ihale (kayitno, adi, firma, türü, bastarih, bittarih, durum) values ('2026/1', 'Gıda alımı', 'F1-Alfa', 'AÇIK İHALE', '" & Today.ToShortDateString & "', '" & Today.AddDays(30).ToShortDateString & "', 'DEVAM EDİYOR')")
+        conn.Execute("insert into malzeme (kodu, cinsi, adi, birimi, kdv) values ('ML0001', 'GIDA', 'Un', 'KİLOGRAM', '20')")
+        conn.Execute("insert into ihalemalzeme (kayitno, cins, malkodu, maladi, birim, miktar, fiyat, tutar, kdv, toptutar) values ('2026/1', 'GIDA', 'ML0001', 'Un', 'KİLOGRAM', '100', '12.5', '1250', '250', '1500')")
+        frm = New Frm16FaturaGirisi
+        frm.Show()
+    End Sub
+
+    Private Function FaturaKaydet(no As String, alım As String) As List(Of String)
+        frm.BtnYeni.PerformClick()
+        frm.DTFaturaNo.Text = no
+        Gir(frm.GridMalzemeler, 0, 7, alım)
+        Return Cevapla(Sub() frm.BtnKaydet.PerformClick())
+    End Function
+
+    <Fact>
+    Public Sub Fatura_Yeni_Miktarlar_Kaydedilir_Secilir_Silinir()
+        Aç()
+        Assert.Equal("2026/1", frm.Gridİhaleler.Rows(0).Cells(1).Value)
+        Assert.Equal({"BİLGİ"}, FaturaKaydet("FTR10", "50"))
+        ' The amount, its VAT and the total are stored in their own columns.
+        Dim satır = Satırlar("select * from faturalar").Single()
+        Assert.Equal("FTR10|100|50|50|12.5|625|125|750",
+                     String.Join("|", satır("faturano"), satır("ihalemiktarı"), satır("alımmiktarı"), satır("kalanmiktar"), satır("birimfiyatı"), satır("tutar"), satır("kdv"), satır("toplam")))
+
+        FaturaKaydet("FTR11", "30")
+        Assert.Equal(2, frm.GridFaturalar.Rows.Count)
+        ' Selecting the second invoice counts the first one's purchase as earlier (the code compares
+        ' the numbers after a three-letter prefix, and only from two digits on).
+        frm.GridFaturalar.CurrentCell = frm.GridFaturalar.Rows(1).Cells(1)
+        frm.FaturaSeç()
+        Assert.Equal("FTR11", frm.DTFaturaNo.Text)
+        Assert.Equal({50.0, 20.0, 30.0}, {frm.GridMalzemeler.Rows(0).Cells(5).Value, frm.GridMalzemeler.Rows(0).Cells(6).Value, frm.GridMalzemeler.Rows(0).Cells(7).Value})
+        Assert.Equal(Format(450.0, "N"), frm.LBLgenToplam.Text)
+
+        Cevapla(Sub() frm.BtnSil.PerformClick(), Evet)
+        Assert.Equal("FTR10", Satırlar("select * from faturalar").Single()("faturano"))
+        Assert.Equal(1, frm.GridFaturalar.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Fatura_NumarasizKaydedilmez()
+        Aç()
+        Assert.Equal({"UYARI"}, FaturaKaydet("", "5"))
+        Assert.Empty(Satırlar("select * from faturalar"))
+    End Sub
+
+    <Fact>
+    Public Sub FaturaRaporlari_Detay_Tutarlar_Stok()
+        Aç()
+        FaturaKaydet("FTR10", "50")
+        RaporuSil()
+        Cevapla(Sub() frm.BtnYazdir.PerformClick())
+        Assert.Equal(1, RaporSayfaları())
+        Assert.Contains("FTR10", RaporMetni())
+
+        RaporuSil()
+        Cevapla(Sub() frm.BtnYazdirGenel.PerformClick())
+        Assert.Equal(1, RaporSayfaları())
+        Assert.Contains(Format(750.0, "N"), RaporMetni())
+
+        RaporuSil()
+        Cevapla(Sub() frm.BtnStokYazdir.PerformClick())
+        Assert.Equal(1, RaporSayfaları())
+        Assert.Contains("Un", RaporMetni())
+    End Sub
+End Class
