@@ -85,6 +85,11 @@ Module Ortam
         grid.EndEdit()
     End Sub
 
+    ''' <summary>Raises a control's event as Windows Forms does, through its protected On… method.</summary>
+    Sub Olay(kontrol As Control, yöntem As String, bilgi As EventArgs)
+        kontrol.GetType().GetMethod(yöntem, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(kontrol, {bilgi})
+    End Sub
+
     ''' <summary>Every control on a form, nested ones too.</summary>
     Function Kontroller(ana As Control) As List(Of Control)
         Dim liste As New List(Of Control)
