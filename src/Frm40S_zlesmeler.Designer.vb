@@ -1227,7 +1227,6 @@ Partial Class Frm40Sözlesmeler
         GridMalzemeler.AllowUserToDeleteRows = False
         GridMalzemeler.AllowUserToResizeColumns = False
         GridMalzemeler.AllowUserToResizeRows = False
-        GridMalzemeler.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         DataGridViewCellStyle62.Alignment = DataGridViewContentAlignment.BottomCenter
         DataGridViewCellStyle62.BackColor = SystemColors.Control
         DataGridViewCellStyle62.Font = New Font("Microsoft Sans Serif", 8.25F, FontStyle.Bold, GraphicsUnit.Point, CByte(162))
@@ -1239,6 +1238,7 @@ Partial Class Frm40Sözlesmeler
         GridMalzemeler.ColumnHeadersHeight = 50
         GridMalzemeler.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
         GridMalzemeler.Columns.AddRange(New DataGridViewColumn() {DataGridViewTextBoxColumn4, DataGridViewCheckBoxColumn1, DataGridViewTextBoxColumn6, DataGridViewTextBoxColumn7, DataGridViewTextBoxColumn8, DataGridViewTextBoxColumn9, Column1})
+        GridMalzemeler.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         DataGridViewCellStyle63.Alignment = DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle63.BackColor = SystemColors.Window
         DataGridViewCellStyle63.Font = New Font("Microsoft Sans Serif", 8.25F, FontStyle.Regular, GraphicsUnit.Point, CByte(162))

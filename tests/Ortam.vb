@@ -77,6 +77,14 @@ Module Ortam
                End Sub
     End Function
 
+    ''' <summary>An answer to a Save/Open file dialog: the file name typed, then Save/Open pressed.</summary>
+    Function DosyaSeç(yol As String) As Action(Of Form)
+        Return Sub(f)
+                   Kontroller(f).OfType(Of ComboBox).First(Function(k) k.GetType() Is GetType(ComboBox) AndAlso k.DropDownStyle = ComboBoxStyle.DropDown).Text = yol
+                   CType(f.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
     ''' <summary>Types değer into a grid cell as the user does, so that the grid's CellEndEdit runs.</summary>
     Sub Gir(grid As DataGridView, satır As Integer, sütun As Integer, değer As String)
         grid.CurrentCell = grid.Rows(satır).Cells(sütun)
