@@ -2,7 +2,7 @@ Partial Public Class Frm40Sözlesmeler
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Frm40Sözlesmeler_Load(sender As Object, e As System.EventArgs)
+    Private Sub Frm40Sözlesmeler_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
         Me.Icon = AnaFrm.Icon
 

@@ -265,7 +265,7 @@ Tekrar:
         'Sözleşme kontrolü ()
         Dim GridFirma As DataGridView = GridSözlesmeler
         Dim index As Integer
-        For index = 1 To GridFirma.Rows.Count - 1
+        For index = 0 To GridFirma.Rows.Count - 1
             ' The number is compared in its full "SÖZ" form, e.g. "SÖZ007".
             If GridFirma.Rows(index).Cells(2).Value = "SÖZ" & SözNo Then
                 ' Adding 1 to "007" gives the number 8, stored as "8"; the jump back pads it to
@@ -277,6 +277,7 @@ Tekrar:
         GridFirma = Nothing
         TxtTemizle()
         txtSözNo.Text = "SÖZ" & SözNo
+        Me.SözNo = txtSözNo.Text
         TabControl1.SelectedIndex = 1
     End Sub
     Private Sub BtnKaydet_Click(sender As Object, e As EventArgs) Handles BtnKaydet.Click

@@ -93,6 +93,16 @@ Module Ortam
         grid.EndEdit()
     End Sub
 
+    ''' <summary>Clicks a button as the user does: first its tab page is brought to the front.</summary>
+    Sub Tıkla(düğme As Button)
+        Dim üst As Control = düğme.Parent
+        Do Until üst Is Nothing
+            If TypeOf üst Is TabPage Then CType(üst.Parent, TabControl).SelectedTab = üst
+            üst = üst.Parent
+        Loop
+        düğme.PerformClick()
+    End Sub
+
     ''' <summary>Raises a control's event as Windows Forms does, through its protected On… method.</summary>
     Sub Olay(kontrol As Control, yöntem As String, bilgi As EventArgs)
         kontrol.GetType().GetMethod(yöntem, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(kontrol, {bilgi})
