@@ -27,6 +27,7 @@ Partial Class AnaFrm
         Me.MenuFatura = New System.Windows.Forms.ToolStripMenuItem()
         Me.Menuİhtiyac = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuSözlesme = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuDogrudanTemin = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuAraclar = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuTemizleme = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuYedekleme = New System.Windows.Forms.ToolStripMenuItem()
@@ -38,7 +39,7 @@ Partial Class AnaFrm
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuKurum, Me.MenuFirma, Me.MenuMalzeme, Me.Menuİhale, Me.MenuFatura, Me.Menuİhtiyac, Me.MenuSözlesme, Me.MenuAraclar})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuKurum, Me.MenuFirma, Me.MenuMalzeme, Me.Menuİhale, Me.MenuFatura, Me.Menuİhtiyac, Me.MenuDogrudanTemin, Me.MenuSözlesme, Me.MenuAraclar})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(900, 24)
@@ -51,6 +52,7 @@ Partial Class AnaFrm
         Me.Menuİhale.Text = "İHALELER"
         Me.MenuFatura.Text = "FATURALAR"
         Me.Menuİhtiyac.Text = "İHTİYAÇ LİSTESİ"
+        Me.MenuDogrudanTemin.Text = "DOĞRUDAN TEMİN"
         Me.MenuSözlesme.Text = "SÖZLEŞMELER"
         Me.MenuAraclar.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuTemizleme, Me.MenuYedekleme, Me.MenuGeriYükleme, Me.MenuKullanıcılar})
         Me.MenuAraclar.Text = "ARAÇLAR"
@@ -92,6 +94,7 @@ Partial Class AnaFrm
     Friend WithEvents Menuİhale As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuFatura As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Menuİhtiyac As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuDogrudanTemin As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuSözlesme As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuAraclar As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuTemizleme As System.Windows.Forms.ToolStripMenuItem

@@ -39,6 +39,10 @@ Public Class AnaFrm
         Call New Frm17ihtiyacListesi().ShowDialog()
     End Sub
 
+    Private Sub MenuDogrudanTemin_Click(sender As Object, e As EventArgs) Handles MenuDogrudanTemin.Click
+        Call New Frm30DogrudanTemin().ShowDialog()
+    End Sub
+
     Private Sub MenuSözlesme_Click(sender As Object, e As EventArgs) Handles MenuSözlesme.Click
         Call New Frm40Sözlesmeler().ShowDialog()
     End Sub

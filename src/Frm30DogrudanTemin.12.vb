@@ -8,7 +8,6 @@ Imports System.Data.OleDb
 Partial Public Class Frm30DogrudanTemin
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents CBoxİmzaMuayeneKabul As ComboBox
 
     Private Sub BtnYazMuayeneKabulKom_Click(sender As Object, e As EventArgs) Handles BtnYazMuayeneKabulKom.Click
         Dim Varmı As Boolean

@@ -264,7 +264,7 @@ repeat:
                 ' IndexOf = 0 is a prefix match ignoring case, so "vi" shows "Vida". An empty
                 ' filter matches every row; an empty cell becomes "" and is hidden once any text
                 ' is typed.
-                If CStr(InvRow.Cells(3).Value).IndexOf(TxtMalzemeAdi.Text, StringComparison.InvariantCultureIgnoreCase) = 0 Then
+                If CStr(InvRow.Cells(4).Value).IndexOf(TxtMalzemeAdi.Text, StringComparison.InvariantCultureIgnoreCase) = 0 Then
                     InvRow.Visible = True
                 Else
                     InvRow.Visible = False
@@ -337,7 +337,7 @@ repeat:
     Private Sub CBoxMaliyet2Fazla_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBoxMaliyet2Fazla.SelectedIndexChanged
         With CBoxMaliyet2Fazla
             If .Text <> "" Then
-                If CBoxMaliyet2Fazla.Text <> "" Then BtnMaliyet2.Enabled = True
+                If CBoxMaliyet2.Text <> "" Then BtnMaliyet2.Enabled = True
             Else
                 BtnMaliyet2.Enabled = False
             End If
@@ -347,7 +347,7 @@ repeat:
     Private Sub CBoxMaliyet3Fazla_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBoxMaliyet3Fazla.SelectedIndexChanged
         With CBoxMaliyet3Fazla
             If .Text <> "" Then
-                If CBoxMaliyet3Fazla.Text <> "" Then BtnMaliyet3.Enabled = True
+                If CBoxMaliyet3.Text <> "" Then BtnMaliyet3.Enabled = True
             Else
                 BtnMaliyet3.Enabled = False
             End If
@@ -371,8 +371,8 @@ repeat:
     End Sub
 
     Private Sub CBoxMaliyet1Fazla_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CBoxMaliyet1Fazla.SelectedIndexChanged
-        With CBoxMaliyet1
-            If .Text <> "" Then
+        With CBoxMaliyet1Fazla
+            If .Text <> "" And CBoxMaliyet1.Text <> "" Then
                 BtnMaliyet1.Enabled = True
             Else
                 BtnMaliyet1.Enabled = False

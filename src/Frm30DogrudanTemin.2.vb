@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Partial Public Class Frm30DogrudanTemin
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm30DogrudanTemin_Load(sender As Object, e As EventArgs)
+    Private Sub Frm30DogrudanTemin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = AnaFrm.Icon
         CBoxMalzemeSeçTümü.Visible = False
         TxtMalzemeAdi.Visible = False

@@ -421,6 +421,7 @@ Partial Public Class Frm30DogrudanTemin
             ' TxtTemizle runs first because it blanks txtSeriNo. The new serial depends on the
             ' contract type chosen in the dialog.
             txtSeriNo.Text = SözlesmeNoAl(xYenidt.SözlesmeTürü)
+            DTserino = txtSeriNo.Text
 
 
             LBLsözTürü.Text = xYenidt.SözlesmeTürü

@@ -291,10 +291,10 @@ Partial Public Class Frm30DogrudanTemin
     Private Sub DTmalzemeTalep_ValueChanged(sender As Object, e As EventArgs) Handles DTmalzemeTalep.ValueChanged
         DTyaklaşıkMaliyet.Value = DateAdd("d", 1, DTmalzemeTalep.Value)
         If Weekday(DTyaklaşıkMaliyet.Value, vbMonday) = 7 Then        'Pazar
-            DTyaklaşıkMaliyet.Value = DateAdd("d", -1, DTmalzemeTalep.Value)
+            DTyaklaşıkMaliyet.Value = DateAdd("d", -1, DTyaklaşıkMaliyet.Value)
         End If
         If Weekday(DTyaklaşıkMaliyet.Value, vbMonday) = 6 Then        'Cumartesi
-            DTyaklaşıkMaliyet.Value = DateAdd("d", -1, DTmalzemeTalep.Value)
+            DTyaklaşıkMaliyet.Value = DateAdd("d", -1, DTyaklaşıkMaliyet.Value)
         End If
     End Sub
 
@@ -303,10 +303,10 @@ Partial Public Class Frm30DogrudanTemin
         ' them as well.
         DTAsılTeklif.Value = DateAdd("d", 1, DTyaklaşıkMaliyet.Value)
         If Weekday(DTAsılTeklif.Value, vbMonday) = 7 Then        'Pazar
-            DTAsılTeklif.Value = DateAdd("d", -1, DTyaklaşıkMaliyet.Value)
+            DTAsılTeklif.Value = DateAdd("d", -1, DTAsılTeklif.Value)
         End If
         If Weekday(DTAsılTeklif.Value, vbMonday) = 6 Then        'Cumartesi
-            DTAsılTeklif.Value = DateAdd("d", -1, DTyaklaşıkMaliyet.Value)
+            DTAsılTeklif.Value = DateAdd("d", -1, DTAsılTeklif.Value)
         End If
         DTYanTeklif1.Value = DTAsılTeklif.Value
         DTyanTeklif2.Value = DTAsılTeklif.Value
@@ -325,10 +325,10 @@ Partial Public Class Frm30DogrudanTemin
     Private Sub DTpiyasaAraştırma_ValueChanged(sender As Object, e As EventArgs) Handles DTpiyasaAraştırma.ValueChanged
         DTihaleOnay.Value = DateAdd("d", 1, DTpiyasaAraştırma.Value)
         If Weekday(DTihaleOnay.Value, vbMonday) = 7 Then        'Pazar
-            DTihaleOnay.Value = DateAdd("d", -1, DTpiyasaAraştırma.Value)
+            DTihaleOnay.Value = DateAdd("d", -1, DTihaleOnay.Value)
         End If
         If Weekday(DTihaleOnay.Value, vbMonday) = 6 Then        'Cumartesi
-            DTihaleOnay.Value = DateAdd("d", -1, DTpiyasaAraştırma.Value)
+            DTihaleOnay.Value = DateAdd("d", -1, DTihaleOnay.Value)
         End If
     End Sub
 

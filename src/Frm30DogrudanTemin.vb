@@ -9,10 +9,6 @@ Partial Public Class Frm30DogrudanTemin
     'Windows Form Tasarımcısı için gereklidir.
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents BtnYazİhaleOnay As Button
-    Friend WithEvents CBoxİmzaYaklaşıkMaliyet As ComboBox
-    Friend WithEvents CBoxİmzaMuayeneKabul As ComboBox
-    Friend WithEvents CBoxİmzaPiyasaAraştırma As ComboBox
     Friend WithEvents TabPage10 As TabPage
     Friend WithEvents Label54 As Label
     Friend WithEvents Label53 As Label

@@ -6,7 +6,6 @@ Imports iTextSharp.text.pdf
 Partial Public Class Frm30DogrudanTemin
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents CBoxİmzaYaklaşıkMaliyet As ComboBox
 
 
     Private Sub BtnYazYaklaşıkMaliyet_Click(sender As Object, e As EventArgs) Handles BtnYazYaklaşıkMaliyet.Click

@@ -13,7 +13,7 @@ Public Class Recordset
     Private konum As Integer
     Public ReadOnly Property Fields As New Fields(Me)
 
-    Public Sub Open(Source As Object, Optional ActiveConnection As Object = Nothing, Optional CursorType As CursorTypeEnum = CursorTypeEnum.adOpenDynamic, Optional LockType As LockTypeEnum = LockTypeEnum.adLockOptimistic)
+    Public Sub Open(Source As Object, Optional ActiveConnection As Object = Nothing, Optional CursorType As CursorTypeEnum = CursorTypeEnum.adOpenDynamic, Optional LockType As LockTypeEnum = LockTypeEnum.adLockOptimistic, Optional Options As Integer = -1)
         Dim metin As String, degerler As IEnumerable(Of Object) = Nothing
         If TypeOf Source Is Command Then
             Dim komut As Command = Source
