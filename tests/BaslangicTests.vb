@@ -33,11 +33,11 @@ Public Class BaslangicTests
                                            açılan.Add(f.GetType().Name)
                                            f.Close()
                                        End Sub
-        For Each menü In {ana.MenuKurum, ana.MenuFirma, ana.MenuMalzeme, ana.Menuİhale, ana.MenuFatura, ana.Menuİhtiyac, ana.MenuSözlesme, ana.MenuTemizleme, ana.MenuYedekleme, ana.MenuGeriYükleme, ana.MenuKullanıcılar}
+        For Each menü In {ana.MenuKurum, ana.MenuFirma, ana.MenuMalzeme, ana.Menuİhale, ana.MenuFatura, ana.Menuİhtiyac, ana.MenuDogrudanTemin, ana.MenuSözlesme, ana.MenuTemizleme, ana.MenuYedekleme, ana.MenuGeriYükleme, ana.MenuKullanıcılar}
             Cevapla(Sub() menü.PerformClick(), kaydet)
         Next
         Assert.Equal({"Frm11KurumGirisi", "Frm12FirmaGirisi", "Frm13MalzeemeGirisi", "Frm14İhaleGiris", "Frm16FaturaGirisi", "Frm17ihtiyacListesi",
-                      "Frm40Sözlesmeler", "Frm21DataTemizleme", "Frm22Yedekleme", "Frm23GeriYükleme", "Frm26Kullanıcılar"}, açılan)
+                      "Frm30DogrudanTemin", "Frm40Sözlesmeler", "Frm21DataTemizleme", "Frm22Yedekleme", "Frm23GeriYükleme", "Frm26Kullanıcılar"}, açılan)
     End Sub
 End Class
 
