@@ -148,8 +148,8 @@ Partial Public Class Frm40Sözlesmeler
 
 
     Private Sub BtnSil_Click(sender As Object, e As EventArgs) Handles BtnSil.Click
-        ' SözNo comes from the list grid, not from txtSözNo, so nothing can be deleted until a
-        ' contract has been picked there.
+        ' SözNo is the contract picked in the list, or the one BtnYeni has just numbered; it is
+        ' empty until one of them has run.
         If SözNo = "" Then Exit Sub
         If MsgBox(SözNo & " nolu sözleşme silinecek. EMİN MİSİNİZ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "UYARI") = vbYes Then
             SözlesmeSil(SözNo)

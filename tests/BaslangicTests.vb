@@ -55,12 +55,8 @@ Public Class GirisTests
         frm.Show()
         frm.TxtGenelsifre.Text = "yanlış"
         Assert.False(frm.Button2.Enabled)
-        frm.TxtGenelsifre.Text = GenelParola
-        frm.TxtAlt.Text = "ali"
-        frm.TxtPRL1.Text = "p1"
-        frm.TxtPRL2.Text = "p1"
-        Assert.Equal({"BİLGİ"}, Cevapla(Sub() frm.Button2.PerformClick()))
         frm.Close()
+        Assert.Equal({"BİLGİ"}, AltKullanıcıEkle("ali", "p1", "p1"))
 
         Dim başlıklar As New List(Of String)
         Dim ana = YenidenBaşlat(Giriş("AltKullanıcı", "ali", "p2"), Tamam, Giriş("AltKullanıcı", "ali", "p1"))

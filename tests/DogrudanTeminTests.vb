@@ -42,6 +42,17 @@ Public Class DogrudanTeminTests
         Cevapla(Sub() Tıkla(frm.BtnKaydet))
     End Sub
 
+    Private Sub KomisyonEkle(adı As String, başkan As String, üye1 As String)
+        Cevapla(Sub() Tıkla(frm.BtnKomisyonEkle),
+                Sub(f)
+                    Dim ekle As Frm30KomisyonEkle = f
+                    ekle.txtKomAdi.Text = adı
+                    ekle.txtBaskan.Text = başkan
+                    ekle.txtÜye1.Text = üye1
+                    ekle.Button1.PerformClick()
+                End Sub)
+    End Sub
+
     Private Function Kalemler(miktarlar() As String, fiyatlar() As String) As Action(Of Form)
         Return Sub(f)
                    Dim teklif As Frm30AsilTeklif = f
@@ -140,14 +151,7 @@ Public Class DogrudanTeminTests
     Public Sub Komisyonlar_Eklenir_Duzenlenir_Atanir_Silinir_Onaylayanlar()
         Aç()
         KayıtHazırla()
-        Cevapla(Sub() Tıkla(frm.BtnKomisyonEkle),
-                Sub(f)
-                    Dim ekle As Frm30KomisyonEkle = f
-                    ekle.txtKomAdi.Text = "Muayene"
-                    ekle.txtBaskan.Text = "Ayşe"
-                    ekle.txtÜye1.Text = "Ali"
-                    ekle.Button1.PerformClick()
-                End Sub)
+        KomisyonEkle("Muayene", "Ayşe", "Ali")
         Assert.Equal("Muayene", frm.LBoxKomisyon.Items(0))
         Assert.Equal("Başkan Ayşe;Üye1 Ali", String.Join(";", frm.GridKomisyonÜyeleri.Rows.Cast(Of DataGridViewRow).Take(2).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value)))
         Cevapla(Sub() Tıkla(frm.BtnKomisyonDüzenle),
@@ -190,13 +194,7 @@ Public Class DogrudanTeminTests
     Public Sub SekizBelge_PDF_DemoDamgasiylaYazilir()
         Aç()
         KayıtHazırla()
-        Cevapla(Sub() Tıkla(frm.BtnKomisyonEkle),
-                Sub(f)
-                    Dim ekle As Frm30KomisyonEkle = f
-                    ekle.txtKomAdi.Text = "Muayene"
-                    ekle.txtBaskan.Text = "Ayşe"
-                    ekle.Button1.PerformClick()
-                End Sub)
+        KomisyonEkle("Muayene", "Ayşe", "")
         Tıkla(frm.BtnKomsiyonSec)
         TeklifleriGir()
         frm.CBoxİmzaYaklaşıkMaliyet.Text = "Muayene"

@@ -15,14 +15,7 @@ Public Class KullaniciTests
     <Fact>
     Public Sub KullaniciKayitlari_GenelHepsini_AltKullaniciKendininkiniGorur_PDF()
         ProgramıBaşlat()
-        Dim frm As New Frm27AltKullanıcılar
-        frm.Show()
-        frm.TxtGenelsifre.Text = GenelParola
-        frm.TxtAlt.Text = "ali"
-        frm.TxtPRL1.Text = "p1"
-        frm.TxtPRL2.Text = "p1"
-        Cevapla(Sub() frm.Button2.PerformClick())
-        frm.Close()
+        AltKullanıcıEkle("ali", "p1", "p1")
 
         Dim genel = KayıtlarıGöster()
         Assert.True(genel.Button1.Enabled)
@@ -43,13 +36,7 @@ Public Class KullaniciTests
     <Fact>
     Public Sub AltKullanici_ParolalarFarkliysaEklenmez()
         ProgramıBaşlat()
-        Dim frm As New Frm27AltKullanıcılar
-        frm.Show()
-        frm.TxtGenelsifre.Text = GenelParola
-        frm.TxtAlt.Text = "ali"
-        frm.TxtPRL1.Text = "p1"
-        frm.TxtPRL2.Text = "p2"
-        Assert.Equal({"UYARI"}, Cevapla(Sub() frm.Button2.PerformClick()))
+        Assert.Equal({"UYARI"}, AltKullanıcıEkle("ali", "p1", "p2"))
         BaglantıAcKul()
         Assert.Empty(Satırlar("select * from altkullanıcılar", connKUL))
         BaglantıKapatKul()

@@ -58,6 +58,18 @@ Module Ortam
         İHALE_TAKİP.My.MyProject.Forms.AnaFrm = Nothing
     End Sub
 
+    ''' <summary>Adds a sub-user through Frm27AltKullanıcılar as the user does; returns the messages it showed.</summary>
+    Function AltKullanıcıEkle(ad As String, parola As String, tekrar As String) As List(Of String)
+        Dim frm As New Frm27AltKullanıcılar
+        frm.Show()
+        frm.TxtGenelsifre.Text = GenelParola
+        frm.TxtAlt.Text = ad
+        frm.TxtPRL1.Text = parola
+        frm.TxtPRL2.Text = tekrar
+        AltKullanıcıEkle = Cevapla(Sub() frm.Button2.PerformClick())
+        frm.Close()
+    End Function
+
     ''' <summary>An answer that fills the login and presses GİRİŞ.</summary>
     Function Giriş(tip As String, ad As String, parola As String) As Action(Of Form)
         Return Sub(f)
