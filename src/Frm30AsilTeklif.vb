@@ -4,13 +4,12 @@
 ''' offer's status (ASIL TEKLİF, YAN TEKLİF 1/2) or, for the approximate costs, in dtmaliyet.
 ''' </summary>
 Public Class Frm30AsilTeklif
-    Protected DTserino, MalCinsi, Firma, TeklifDurumu As String
+    Protected DTserino, Firma, TeklifDurumu As String
     Protected Tablo As String = "dtteklifler"
 
     Public Sub New(xDTserino As String, xMalCinsi As String, xFirma As String, xTeklifDurumu As String)
         InitializeComponent()
         DTserino = xDTserino
-        MalCinsi = xMalCinsi
         Firma = xFirma
         TeklifDurumu = xTeklifDurumu
         Text = xTeklifDurumu & " : " & xFirma

@@ -10,14 +10,11 @@ End Class
 
 Public Class Workbooks
     Private ReadOnly uygulama As Application
-    Private ReadOnly liste As New List(Of Workbook)
     Friend Sub New(xUygulama As Application)
         uygulama = xUygulama
     End Sub
     Public Function Add() As Workbook
-        Dim kitap As New Workbook(uygulama)
-        liste.Add(kitap)
-        Return kitap
+        Return New Workbook(uygulama)
     End Function
 End Class
 
@@ -41,7 +38,7 @@ End Class
 Public Class Worksheet
     Private ReadOnly hücreler As New Dictionary(Of String, Range)
     Public ReadOnly Property PageSetup As New PageSetup
-    Public ReadOnly Property Cells As New Range(Me, 0, 0, 0, 0)
+    Public ReadOnly Property Cells As New Range(Me, 0, 0)
     Public ReadOnly Property Columns As Range
         Get
             Return Cells
@@ -58,7 +55,7 @@ Public Class Worksheet
     End Function
     Private Function Alan(s1 As Integer, c1 As Integer, s2 As Integer, c2 As Integer) As Range
         Dim anahtar As String = s1 & ":" & c1 & ":" & s2 & ":" & c2
-        If Not hücreler.ContainsKey(anahtar) Then hücreler(anahtar) = New Range(Me, s1, c1, s2, c2)
+        If Not hücreler.ContainsKey(anahtar) Then hücreler(anahtar) = New Range(Me, s1, c1)
         Return hücreler(anahtar)
     End Function
 End Class
@@ -67,8 +64,6 @@ Public Class Range
     Private ReadOnly sayfa As Worksheet
     Public ReadOnly Property Satır As Integer
     Public ReadOnly Property Sütun As Integer
-    Public ReadOnly Property SonSatır As Integer
-    Public ReadOnly Property SonSütun As Integer
     Public ReadOnly Property Font As New Font
     Public ReadOnly Property Borders As New Borders
     Public Property Value As Object
@@ -77,8 +72,8 @@ Public Class Range
     Public Property VerticalAlignment As Object
     Public Property RowHeight As Object
     Public Property Merged As Boolean
-    Friend Sub New(xSayfa As Worksheet, s1 As Integer, c1 As Integer, s2 As Integer, c2 As Integer)
-        sayfa = xSayfa : Satır = s1 : Sütun = c1 : SonSatır = s2 : SonSütun = c2
+    Friend Sub New(xSayfa As Worksheet, s1 As Integer, c1 As Integer)
+        sayfa = xSayfa : Satır = s1 : Sütun = c1
     End Sub
     Default Public ReadOnly Property Item(satır As Integer, sütun As Integer) As Range
         Get
