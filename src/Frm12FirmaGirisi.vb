@@ -341,7 +341,8 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
         ' margin the body file left empty. Taller header rows, such as a wrapped KurumAdı, run
         ' into the body table.
         pdfDoc = New Document(PageSize.A4.Rotate(), 20, 20, 20, 20)
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(DosyaAdi, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(DosyaAdi, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
         font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
@@ -376,6 +377,7 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
         Next
         reader.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         ' When DemoBoolean is False, the report is stamped with itk.jpg into itkdemorapor.pdf and
         ' firma_listesiN.pdf is deleted. When it is True, the unstamped file is opened as is.
@@ -398,7 +400,8 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
             ' Image placement is computed from page 1 only, so every page is taken to be that
             ' size.
             sablon = Okuyucu.GetPageSizeWithRotation(1)
-            Doldur = New iTextSharp.text.pdf.PdfStamper(Okuyucu, New FileStream(pdfeklenmisrapor, FileMode.Create))
+            Dim damgaAkışı As New FileStream(pdfeklenmisrapor, FileMode.Create)
+            Doldur = New iTextSharp.text.pdf.PdfStamper(Okuyucu, damgaAkışı)
 
             ImzalıPDF = File.Exists(BilgiEk)
             ' Without itk.jpg the generated file is deleted and nothing is opened.
@@ -432,6 +435,7 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
                     Alt.AddImage(Bilgi)
                 Next
                 Doldur.Close()
+                damgaAkışı.Close()
                 reader.Close()
                 ImzalıPDF = File.Exists(DosyaAdi)
                 If ImzalıPDF = True Then File.Delete(DosyaAdi)
@@ -666,7 +670,8 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
         ' the header that AddHeaderToPDF draws later.
         Dim pdfDoc As Document = New Document(PageSize.A4.Rotate(), 20, 20, 105, 20)
 
-        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(DosyaAdi.ToString, FileMode.Create))
+        Dim belgeAkışı As New FileStream(DosyaAdi.ToString, FileMode.Create)
+        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         Dim arial10 As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font14Kalin As Font = New Font(arial10, 12.0F, iTextSharp.text.Font.BOLD)
@@ -792,6 +797,7 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
         ' repeated here because AddHeaderToPDF draws the column headers on every page.
         pdfDoc.Add(Sonuc)
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         ' AddHeaderToPDF reads this file into a new one; only after that can it be deleted below.
         Call AddHeaderToPDF(DosyaAdi)

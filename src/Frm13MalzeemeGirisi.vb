@@ -560,7 +560,8 @@ Public Class Frm13MalzeemeGirisi
         sayfasayısı = reader.NumberOfPages
 
         pdfDoc = New Document(iTextSharp.text.PageSize.A4, 20, 20, 20, 20)           ' pdf sayfa ayarları yapılıyor..
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtDosyaAdi1, IO.FileMode.OpenOrCreate))  ' pdf oluşturuluyor..
+        Dim belgeAkışı As New FileStream(KayıtDosyaAdi1, IO.FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)  ' pdf oluşturuluyor..
         ' The font file is embedded with Identity-H so that Turkish characters come through in the
         ' PDF.
         arial = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\arial.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, True) ' Font ayarları yapılıyor..
@@ -604,6 +605,7 @@ Public Class Frm13MalzeemeGirisi
         Next i
         reader.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         'DEMO ise resmi damgala
         If DemoBoolean = False Then
@@ -621,7 +623,8 @@ Public Class Frm13MalzeemeGirisi
             readerx = New iTextSharp.text.pdf.PdfReader(KayıtDosyaAdi1)
             rect = readerx.GetPageSizeWithRotation(1)
 
-            stamper = New iTextSharp.text.pdf.PdfStamper(readerx, New FileStream(yeni_pdf_dosyaadi, IO.FileMode.Create))
+            Dim damgaAkışı As New FileStream(yeni_pdf_dosyaadi, IO.FileMode.Create)
+            stamper = New iTextSharp.text.pdf.PdfStamper(readerx, damgaAkışı)
             kontrol = IO.File.Exists(resimadı)
             ' Without the watermark image no report is shown and the intermediate file is removed.
             If kontrol = False Then
@@ -653,6 +656,7 @@ Public Class Frm13MalzeemeGirisi
             Next
 
             stamper.Close()
+            damgaAkışı.Close()
             readerx.Close()
             If IO.File.Exists(KayıtDosyaAdi1) = True Then IO.File.Delete(KayıtDosyaAdi1)
             BelgeAç(yeni_pdf_dosyaadi)
@@ -780,7 +784,8 @@ Public Class Frm13MalzeemeGirisi
         ' The 92pt top margin leaves room for the header that AddHeaderToPDF draws later. This
         ' local pdfDoc hides the form-level field.
         Dim pdfDoc As Document = New Document(iTextSharp.text.PageSize.A4, 20, 20, 92, 20)
-        Dim pdfwrite As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(dosya_adı.ToString, FileMode.Create))
+        Dim belgeAkışı As New FileStream(dosya_adı.ToString, FileMode.Create)
+        Dim pdfwrite As PdfWriter = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", "Identity-H", True)
         Dim fontd As Font = New Font(arial, 12, iTextSharp.text.Font.BOLD)
         Dim font1 As Font = New Font(arial, 9, iTextSharp.text.Font.BOLD)
@@ -854,6 +859,7 @@ Public Class Frm13MalzeemeGirisi
         End With
 
         pdfDoc.Close()
+        belgeAkışı.Close()
         AddHeaderToPDF(dosya_adı)
 
         kontrol = IO.File.Exists(dosya_adı)

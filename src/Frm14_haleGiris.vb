@@ -590,7 +590,8 @@ step5:
         aralik = PdfReader.NumberOfPages
 
         pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 20, 20)
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(pdfBelgeYeri, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(pdfBelgeYeri, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)
@@ -635,6 +636,7 @@ step5:
         Next
         PdfReader.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         ' When DemoBoolean is False, the image itk.jpg is stamped beneath the content of every
         ' page into itkdemorapor.pdf, and the unstamped file is removed. If the image is missing,
@@ -654,7 +656,8 @@ step5:
 
             pdfReaderDemo = New PdfReader(pdfBelgeYeri)
             rct = pdfReaderDemo.GetPageSizeWithRotation(1)
-            pdfstamperDemo = New PdfStamper(pdfReaderDemo, New FileStream(rprOut, FileMode.Create))
+            Dim damgaAkışı As New FileStream(rprOut, FileMode.Create)
+            pdfstamperDemo = New PdfStamper(pdfReaderDemo, damgaAkışı)
 
             yanitlayici = File.Exists(itkResimYeri)
 
@@ -687,6 +690,7 @@ step5:
             Next
 
             pdfstamperDemo.Close()
+            damgaAkışı.Close()
             PdfReader.Close()
             If File.Exists(pdfBelgeYeri) Then
                 File.Delete(pdfBelgeYeri)
@@ -822,7 +826,8 @@ step5:
         ' fills that space with the header. Changing this margin moves the body under or away from
         ' the header.
         Dim pdfDoc As Document = New Document(PageSize.A4.Rotate, 20, 20, 111, 20)
-        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(pdfdosyayeri.ToString, FileMode.Create))
+        Dim belgeAkışı As New FileStream(pdfdosyayeri.ToString, FileMode.Create)
+        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         Dim temelFont As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim baslikfont1 As iTextSharp.text.Font = New iTextSharp.text.Font(temelFont, 12, iTextSharp.text.Font.BOLD)
@@ -908,6 +913,7 @@ step5:
         End With
 
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         ' Builds the final file from this body file. The body file is deleted once the final file
         ' exists.

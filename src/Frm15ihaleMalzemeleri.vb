@@ -559,7 +559,8 @@ L0:
         pdfDoc = New Document(PageSize.A4, 20, 20, 20, 20)
 
         ' Dosyayı bir akışa yazmak için bir yazar yaratın
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(xRapPath, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(xRapPath, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
 
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
@@ -621,6 +622,7 @@ L0:
         reader.Close()
         ' The report must be closed before it is reopened for stamping below.
         pdfDoc.Close()
+        belgeAkışı.Close()
         ' BelgeEnd PDF Import
 
         If DemoBoolean = False Then
@@ -646,7 +648,8 @@ L0:
             ' The first page's size is used to place the image on every page.
             rect = reader1.GetPageSizeWithRotation(1)
 
-            stamper = New PdfStamper(reader1, New FileStream(outFile, FileMode.Create))
+            Dim damgaAkışı As New FileStream(outFile, FileMode.Create)
+            stamper = New PdfStamper(reader1, damgaAkışı)
             VarMı = File.Exists(unalteredPDF)
 
             ' Without itk.jpg, the report is deleted and nothing is opened.
@@ -675,6 +678,7 @@ L0:
                     foreground.AddImage(image)
                 Next
                 stamper.Close()
+                damgaAkışı.Close()
                 reader.Close()
                 'unalteredPDF dosyasını okunuyorsa, erişim izni reddedildi nedeniyle silinemez
                 VarMı = File.Exists(xRapPath)
@@ -926,7 +930,8 @@ L0:
         ' margin makes the header overlap the rows.
         Dim document As Document = New Document(PageSize.A4, 20, 20, 155, 20)
         Dim pdfwriter As PdfWriter
-        pdfwriter = PdfWriter.GetInstance(document, New FileStream(pdfDosyaYolu.ToString(), FileMode.Create))
+        Dim belgeAkışı As New FileStream(pdfDosyaYolu.ToString(), FileMode.Create)
+        pdfwriter = PdfWriter.GetInstance(document, belgeAkışı)
 
         Dim arial As BaseFont = BaseFont.CreateFont(fontpath, BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         Dim font As Font = New Font(arial, 12, iTextSharp.text.Font.BOLD)
@@ -1126,6 +1131,7 @@ L0:
 
         ' The body file must be closed before AddHeaderToPDF opens it with PdfReader.
         document.Close()
+        belgeAkışı.Close()
         AddHeaderToPDF(pdfDosyaYolu)
 
         VarMı = File.Exists(pdfDosyaYolu)

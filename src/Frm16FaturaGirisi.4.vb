@@ -181,7 +181,8 @@ dosya_kullanimda:
         sayfasayisi = Reader.NumberOfPages
 
         pdfDoc = New iTextSharp.text.Document(PageSize.A4, 20, 20, 20, 20)
-        pdfyazar = iTextSharp.text.pdf.PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(basimDosyasi, System.IO.FileMode.OpenOrCreate))
+        Dim belgeAkışı As New System.IO.FileStream(basimDosyasi, System.IO.FileMode.OpenOrCreate)
+        pdfyazar = iTextSharp.text.pdf.PdfWriter.GetInstance(pdfDoc, belgeAkışı)
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)
         font1 = New iTextSharp.text.Font(arial, 8, iTextSharp.text.Font.BOLD)
@@ -218,6 +219,7 @@ dosya_kullanimda:
         Reader.Close()
         ' The document must be closed before basimDosyasi is read back for the watermark.
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         If DemoBoolean = False Then
             Dim okuyucu As iTextSharp.text.pdf.PdfReader = Nothing
@@ -238,7 +240,8 @@ dosya_kullanimda:
             ' The watermark size and position come from the first page only and are reused on all
             ' pages.
             rect = okuyucu.GetPageSizeWithRotation(1)
-            bastirici = New iTextSharp.text.pdf.PdfStamper(okuyucu, New FileStream(basimRapor, FileMode.Create))
+            Dim damgaAkışı As New FileStream(basimRapor, FileMode.Create)
+            bastirici = New iTextSharp.text.pdf.PdfStamper(okuyucu, damgaAkışı)
             DosyaBasarisi = File.Exists(filigranDosyasi)
             ' If the watermark image is missing, no report is opened and the intermediate file is
             ' removed.
@@ -270,6 +273,7 @@ dosya_kullanimda:
                 icerik.AddImage(filigran_img)
             Next
             bastirici.Close()
+            damgaAkışı.Close()
             okuyucu.Close()
             ' Only itkdemorapor.pdf is left to open; the intermediate file is removed.
             If System.IO.File.Exists(basimDosyasi) Then System.IO.File.Delete(basimDosyasi)

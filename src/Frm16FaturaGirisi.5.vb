@@ -33,7 +33,8 @@ Partial Public Class Frm16FaturaGirisi
         Dim ustbslkfontboyutu As Integer = 6
 
         Dim document As New Document(PageSize.A4, 20, 20, 104, 20)
-        Dim kayıt As PdfWriter = PdfWriter.GetInstance(document, New FileStream(KayıtDosyaAdi.ToString, FileMode.Create))
+        Dim belgeAkışı As New FileStream(KayıtDosyaAdi.ToString, FileMode.Create)
+        Dim kayıt As PdfWriter = PdfWriter.GetInstance(document, belgeAkışı)
         ' Identity-H encoding with the font embedded lets any character Tahoma holds, Turkish
         ' letters included, appear in the PDF.
         Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
@@ -308,6 +309,7 @@ Partial Public Class Frm16FaturaGirisi
         ' The document must be closed so the PDF is complete before the header step reads it from
         ' disk.
         document.Close()
+        belgeAkışı.Close()
 
         AddHeaderToPDFFaturaDetay(KayıtDosyaAdi)
 
@@ -389,7 +391,8 @@ Partial Public Class Frm16FaturaGirisi
 
         pdfDoc = New Document(PageSize.A4, 20, 20, 20, 20)
         ' The loop above leaves this path free, so OpenOrCreate always starts a new file here.
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(KayıtDosyaAdi1, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(KayıtDosyaAdi1, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         arial = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\arial.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
         font0 = New iTextSharp.text.Font(arial, 18, iTextSharp.text.Font.BOLD)
@@ -430,6 +433,7 @@ Partial Public Class Frm16FaturaGirisi
         ' Both reader and document are closed before the output is reopened below, so the stamper
         ' reads a finished file.
         pdfDoc.Close()
+        belgeAkışı.Close()
 
 
         ' When DemoBoolean is False, itk.jpg must exist in the startup folder. Without it a
@@ -450,7 +454,8 @@ Partial Public Class Frm16FaturaGirisi
 
             pdfReader = New PdfReader(KayıtDosyaAdi1)
             RectangleBoyuts = pdfReader.GetPageSizeWithRotation(1)
-            pdfStamper = New PdfStamper(pdfReader, New FileStream(DosyaAdi1, FileMode.Create))
+            Dim damgaAkışı As New FileStream(DosyaAdi1, FileMode.Create)
+            pdfStamper = New PdfStamper(pdfReader, damgaAkışı)
 
             Dosyavarmı = System.IO.File.Exists(yeniDosyaYolu)
             If Dosyavarmı = False Then
@@ -483,6 +488,7 @@ Partial Public Class Frm16FaturaGirisi
                     pdfContentNesnesi.AddImage(imageNesnesi)
                 Next
                 pdfStamper.Close()
+                damgaAkışı.Close()
                 Reader.Close()
                 ' Only the stamped copy itkdemorapor.pdf is kept and opened; the unstamped file is
                 ' removed.

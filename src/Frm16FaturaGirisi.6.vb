@@ -318,7 +318,8 @@ Hatatekrar:
         ' PDF belgesi nesnesi oluştur belge boyutu ve kenar boşlukları
         Dim pdfDoc As Document = New Document(PageSize.A4, 20, 20, 102, 20)
         ' Belge için PDFWriter’ı başlat
-        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, New FileStream(PDFTarihDosyaAdi.ToString, FileMode.Create))
+        Dim belgeAkışı As New FileStream(PDFTarihDosyaAdi.ToString, FileMode.Create)
+        Dim pdfyazar As PdfWriter = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
         '------------------------------------------------------------------------------
         ' Yazı Karekterleri
         '------------------------------------------------------------------------------
@@ -563,10 +564,11 @@ Hatatekrar:
         '-----------------------------BURADA BELGEYİ KAPATMAMIZ LAZIMMIŞ ----------------
         'AKSİ HALDE DOSYA KILITLI VE SİLME, TARIH BASMA YAPILAMIYOR.......
         pdfDoc.Close()
+        belgeAkışı.Close()
 
 
-        ' Called only after Close, which finishes the file and releases the stream the writer
-        ' opened, so the file can be read from its path.
+        ' Called only after the document and its stream are closed, so the file can be read from
+        ' its path.
         AddHeaderToPDFGenelFatura(PDFTarihDosyaAdi)
 
 

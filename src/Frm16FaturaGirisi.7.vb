@@ -133,7 +133,8 @@ hata:
 
         pdfDoc = New Document(PageSize.A4, 20, 20, 20, 20)
 
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(DosyaAdi, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(DosyaAdi, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
@@ -171,6 +172,7 @@ hata:
 
         reader.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         ' When DemoBoolean is False, the merged file is stamped with itk.jpg into itkdemorapor.pdf
         ' and then deleted. Otherwise the merged file is opened as it is.
@@ -189,7 +191,8 @@ hata:
             Dim PdfPath As String = Application.StartupPath & "\itkdemorapor.pdf"
             stampReader = New PdfReader(DosyaAdi)
             pageRect = stampReader.GetPageSizeWithRotation(1)
-            stamper = New PdfStamper(stampReader, New FileStream(PdfPath, FileMode.Create))
+            Dim damgaAkışı As New FileStream(PdfPath, FileMode.Create)
+            stamper = New PdfStamper(stampReader, damgaAkışı)
             dosyavarmi = File.Exists(ImagePath)
             ' Without the image file no report is shown and the merged file is removed.
             If dosyavarmi = False Then
@@ -219,6 +222,7 @@ hata:
                 waterContent.AddImage(watermarkImage)
             Next
             stamper.Close()
+            damgaAkışı.Close()
 
             reader.Close()
 
@@ -464,7 +468,8 @@ hata:
         ' The 105-point top margin leaves the top of each page empty, and AddHeaderToPDFStok later
         ' draws the title, tender details and column headers into that space.
         Dim doc As New Document(PageSize.A4, 20.0F, 20.0F, 105.0F, 20.0F)
-        Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(DosyaAdi.ToString(), FileMode.Create))
+        Dim belgeAkışı As New FileStream(DosyaAdi.ToString(), FileMode.Create)
+        Dim writer As PdfWriter = PdfWriter.GetInstance(doc, belgeAkışı)
         Dim arial As BaseFont = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
         Dim font0 As Font = New Font(arial, 14, 1)   'ana başlık font
@@ -543,6 +548,7 @@ hata:
         doc.Add(MyTable3)
 
         doc.Close()
+        belgeAkışı.Close()
 
         AddHeaderToPDFStok(DosyaAdi)
 

@@ -564,7 +564,8 @@ Hata1:
         xSayfaSayısı = PdfReader.NumberOfPages ' sınırlama yapmıyor
         'Rapor yaz
         pdfDoc = New Document(PageSize.A4, 20, 20, 20, 20)
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(path, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(path, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
         ' IDENTITY_H with embedding is needed for Turkish letters such as İ, Ş and Ğ.
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, True)
         font0 = New Font(arial, 18, 1)
@@ -605,6 +606,7 @@ Hata1:
         'Genel Kayıt deposunu kapat
         PdfReader.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         'Filigran Yaz:
         ''FİLİGRAN YAPIYORUZ ---------------------------------------------------------------------
@@ -622,7 +624,8 @@ Hata1:
             Dim filigranDemoRapor As String = Application.StartupPath + "\itkdemorapor.pdf"
             mainPdfReader = New iTextSharp.text.pdf.PdfReader(path)
             pageRect = mainPdfReader.GetPageSizeWithRotation(1)
-            stamper = New iTextSharp.text.pdf.PdfStamper(mainPdfReader, New System.IO.FileStream(filigranDemoRapor, FileMode.Create))
+            Dim damgaAkışı As New System.IO.FileStream(filigranDemoRapor, FileMode.Create)
+            stamper = New iTextSharp.text.pdf.PdfStamper(mainPdfReader, damgaAkışı)
             dosyavarmi = File.Exists(imgPath)
             If dosyavarmi = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
@@ -650,6 +653,7 @@ Hata1:
                     waterMarkV.AddImage(img)
                 Next
                 stamper.Close()
+                damgaAkışı.Close()
                 PdfReader.Close()
                 If System.IO.File.Exists(path) = True Then System.IO.File.Delete(path)
                 BelgeAç(filigranDemoRapor)
@@ -806,7 +810,8 @@ Hata1:
         ' each page under a new header, so a smaller margin would let the header cover the first
         ' rows.
         pdfDoc = New Document(PageSize.A4, 20, 20, 127, 20)
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(RaporadiPDF.ToString, FileMode.Create))
+        Dim belgeAkışı As New FileStream(RaporadiPDF.ToString, FileMode.Create)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
         arial = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
         'Tahoma 12 b siyah
         font0 = New Font(arial, 12, 1)
@@ -995,6 +1000,7 @@ Hata1:
         '--------- Hesap Cetveli SAyfasına imzaları ekle
         pdfDoc.Add(IMZATablo)
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         ' This is the second pass. The file written above holds only the body. The header tables
         ' and page numbers are drawn per page into a new file, and the body file is deleted

@@ -131,7 +131,8 @@ TekrarEvrak:
         originalPages = New PdfReader(KayıtDosyaAdi)
         originalPageCount = originalPages.NumberOfPages
         pdfDoc = New Document(PageSize.A4, 20, 20, 20, 20)
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New FileStream(kayıteklsrcyol, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(kayıteklsrcyol, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
         font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
         font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
@@ -172,6 +173,7 @@ TekrarEvrak:
         Next
         originalPages.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
         ' When DemoBoolean is False, itk.jpg is stamped under every page into itkdemorapor.pdf and
         ' the intermediate file is deleted. If the image is missing, a message is shown, the
         ' intermediate file is deleted, and nothing is opened.
@@ -188,7 +190,8 @@ TekrarEvrak:
             Dim itkdemoraporyolu As String = Application.StartupPath & "\itkdemorapor.pdf"
             okuyucu = New PdfReader(kayıteklsrcyol)
             önbakış = okuyucu.GetPageSizeWithRotation(1)
-            mühürleyici = New PdfStamper(okuyucu, New FileStream(itkdemoraporyolu, FileMode.Create))
+            Dim damgaAkışı As New FileStream(itkdemoraporyolu, FileMode.Create)
+            mühürleyici = New PdfStamper(okuyucu, damgaAkışı)
             mevcutolusturdu = File.Exists(itkaltdemoresmi)
             If mevcutolusturdu = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
@@ -216,6 +219,7 @@ TekrarEvrak:
                 icerik.AddImage(mühür)
             Next
             mühürleyici.Close()
+            damgaAkışı.Close()
             originalPages.Close()
             mevcutolusturdu = System.IO.File.Exists(kayıteklsrcyol)
             If mevcutolusturdu = True Then
@@ -342,7 +346,8 @@ TekrarFolder:
         ' The 80pt top margin leaves a band at the top of each body page. The title and column
         ' headers added later by AddHeaderToPDF sit in that band.
         Dim doc As Document = New Document(PageSize.A4, 20, 20, 80, 20)
-        PdfWriter.GetInstance(doc, New FileStream(fna.ToString(), FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(fna.ToString(), FileMode.OpenOrCreate)
+        PdfWriter.GetInstance(doc, belgeAkışı)
         If doc.IsOpen = False Then doc.Open()
         ' These widths must stay equal to the ones in PDF_üst_baslik, or the header columns will
         ' not line up with the body columns.
@@ -381,6 +386,7 @@ TekrarFolder:
             doc.Add(pdfTable)
         End With
         doc.Close()
+        belgeAkışı.Close()
         AddHeaderToPDF(fna)
         mevcutkontrol = File.Exists(fna)
         If mevcutkontrol = True Then

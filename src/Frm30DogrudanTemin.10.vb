@@ -42,7 +42,8 @@ Partial Public Class Frm30DogrudanTemin
         KurumBilgileriYükleme()
         Dim UyeSayisi As Integer = 6
         Dim belge As New Document(PageSize.A4.Rotate, 20, 20, 20, 20)
-        Dim writer As PdfWriter = PdfWriter.GetInstance(belge, New FileStream(DosyaAdi.ToString, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(DosyaAdi.ToString, FileMode.OpenOrCreate)
+        Dim writer As PdfWriter = PdfWriter.GetInstance(belge, belgeAkışı)
         ' Identity-H encoding with embedding lets Turkish characters such as İ, Ş and ğ print with
         ' Tahoma's glyphs. The report therefore depends on tahoma.ttf existing at this path.
         Dim BaseFont As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, True)
@@ -508,6 +509,7 @@ Partial Public Class Frm30DogrudanTemin
         ' The document must be closed before PdfReader opens the same file. Closing flushes and
         ' ends the PDF, and the reader needs the finished file.
         belge.Close()
+        belgeAkışı.Close()
 
         Dim pdfokuyucu As PdfReader
         Dim pdfdamgala As PdfStamper
@@ -544,7 +546,8 @@ Partial Public Class Frm30DogrudanTemin
             ' Page 1's size, with rotation applied, is used to centre the image on every page. All
             ' pages come from the same rotated A4 document.
             arkapage = pdfokuyucu.GetPageSizeWithRotation(1)
-            pdfdamgala = New PdfStamper(pdfokuyucu, New FileStream(yazi, FileMode.Create))
+            Dim damgaAkışı As New FileStream(yazi, FileMode.Create)
+            pdfdamgala = New PdfStamper(pdfokuyucu, damgaAkışı)
 
             ' Without the image file, the message is shown, the generated report is deleted and
             ' nothing is opened.
@@ -580,6 +583,7 @@ Partial Public Class Frm30DogrudanTemin
             Next
 
             pdfdamgala.Close()
+            damgaAkışı.Close()
             pdfokuyucu.Close()
 
             ' Only the stamped copy is kept and opened. The unstamped file is removed once

@@ -45,9 +45,10 @@ tekrar:
         Dim evrakno = 6
 
         Dim pdfDoc As New Document(PageSize.A4, 20.0F, 20.0F, 20.0F, 20.0F)
-        ' The stream has no explicit Close. pdfDoc.Close later closes it through the writer, and
-        ' that must happen before PdfReader reopens the same path.
-        PdfWriter.GetInstance(pdfDoc, New FileStream(asil.ToString, FileMode.OpenOrCreate))
+        ' pdfDoc.Close only flushes the stream; it is closed after it, before PdfReader reopens the
+        ' same path.
+        Dim belgeAkışı As New FileStream(asil.ToString, FileMode.OpenOrCreate)
+        PdfWriter.GetInstance(pdfDoc, belgeAkışı)
         ' Tahoma is embedded with IDENTITY_H so that Turkish letters such as ğ, ş and İ render. If
         ' the font is missing at this fixed path, CreateFont throws and no PDF is written.
         Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
@@ -536,6 +537,7 @@ tekrar:
         ' Close finishes the PDF and closes its file. Both branches below reopen or start that
         ' file, so this must come first.
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         ' When DemoBoolean is False, the finished PDF is copied with the itk.jpg image under each
         ' page into itkdemorapor.pdf.
@@ -559,7 +561,8 @@ tekrar:
             pagesize = pdfReader.GetPageSizeWithRotation(1)
             ' The output file is created here, before the image check, so it exists even when the
             ' image is missing.
-            pdfStamper = New PdfStamper(pdfReader, New FileStream(ciktiyol, FileMode.Create))
+            Dim damgaAkışı As New FileStream(ciktiyol, FileMode.Create)
+            pdfStamper = New PdfStamper(pdfReader, damgaAkışı)
 
             ' Without the image, a message is shown and the generated PDF is deleted, so nothing
             ' is opened.
@@ -597,6 +600,7 @@ tekrar:
                 ' Closing the stamper writes itkdemorapor.pdf. The reader is closed next, and only
                 ' then is the source deleted, so that its file is no longer held open.
                 pdfStamper.Close()
+                damgaAkışı.Close()
                 pdfReader.Close()
                 If File.Exists(asil) Then File.Delete(asil)
 

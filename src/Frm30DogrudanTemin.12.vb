@@ -38,7 +38,8 @@ Partial Public Class Frm30DogrudanTemin
         Dim pdfDoc As iTextSharp.text.Document
         Dim pdfyazar As iTextSharp.text.pdf.PdfWriter
         pdfDoc = New iTextSharp.text.Document(iTextSharp.text.PageSize.A4, 20, 20, 20, 20)
-        pdfyazar = iTextSharp.text.pdf.PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(dosya.ToString, IO.FileMode.OpenOrCreate))  'PDF dosyasının oluşturulacağı yer
+        Dim belgeAkışı As New System.IO.FileStream(dosya.ToString, IO.FileMode.OpenOrCreate)
+        pdfyazar = iTextSharp.text.pdf.PdfWriter.GetInstance(pdfDoc, belgeAkışı)  'PDF dosyasının oluşturulacağı yer
         ' Identity-H with the font embedded lets Turkish letters such as İ, ş and ğ print. The
         ' font file must exist at this path.
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", "Identity-H", BaseFont.EMBEDDED)
@@ -391,6 +392,7 @@ Partial Public Class Frm30DogrudanTemin
 
         pdfDoc.Add(Tablo4)
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         ' In this mode itk.jpg is stamped onto every page into itkdemorapor.pdf, the unstamped
         ' file is deleted and the stamped one is opened. If the image is missing, a message is
@@ -409,7 +411,8 @@ Partial Public Class Frm30DogrudanTemin
             ılkpdf = New PdfReader(dosya)
             ' Page 1's size positions the image on every page.
             rectangle = ılkpdf.GetPageSizeWithRotation(1)
-            temppdf = New PdfStamper(ılkpdf, New FileStream(damgalıPDF, FileMode.Create))
+            Dim damgaAkışı As New FileStream(damgalıPDF, FileMode.Create)
+            temppdf = New PdfStamper(ılkpdf, damgaAkışı)
             Varmı = File.Exists(ResimDosyası)
             If Varmı = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
@@ -437,6 +440,7 @@ Partial Public Class Frm30DogrudanTemin
                 canvas.AddImage(image)
             Next
             temppdf.Close()
+            damgaAkışı.Close()
             ılkpdf.Close()
             Varmı = File.Exists(dosya)
             If Varmı = True Then
@@ -494,7 +498,8 @@ Partial Public Class Frm30DogrudanTemin
 
         '******************************************************************
         pdfDoc = New iTextSharp.text.Document(iTextSharp.text.PageSize.A4.Rotate(), 20, 20, 20, 20)
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(Dosya, FileMode.OpenOrCreate))  'PDF Belgesinin hangi dosyaya yazdırılacağı bilgisi 
+        Dim belgeAkışı As New System.IO.FileStream(Dosya, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)  'PDF Belgesinin hangi dosyaya yazdırılacağı bilgisi 
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", "Identity-H", BaseFont.EMBEDDED)
         font0 = New Font(arial, 18, iTextSharp.text.Font.BOLD)
         font1 = New Font(arial, 8, iTextSharp.text.Font.BOLD)
@@ -535,6 +540,7 @@ Partial Public Class Frm30DogrudanTemin
         ' The source file is no longer needed once all pages are imported.
         reader.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
         '*******************************************************************
         If DemoBoolean = False Then
             Dim ılkpdf As PdfReader = Nothing
@@ -550,7 +556,8 @@ Partial Public Class Frm30DogrudanTemin
             ' The finished landscape file is the input for the stamp.
             ılkpdf = New PdfReader(Dosya)
             rectangle = ılkpdf.GetPageSizeWithRotation(1)
-            temppdf = New PdfStamper(ılkpdf, New FileStream(damgalıPDF, FileMode.Create))
+            Dim damgaAkışı As New FileStream(damgalıPDF, FileMode.Create)
+            temppdf = New PdfStamper(ılkpdf, damgaAkışı)
             Varmı = File.Exists(ResimDosyası)
             If Varmı = False Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
@@ -576,6 +583,7 @@ Partial Public Class Frm30DogrudanTemin
                 canvas.AddImage(image)
             Next
             temppdf.Close()
+            damgaAkışı.Close()
             reader.Close()
             If File.Exists(Dosya) = True Then
                 IO.File.Delete(Dosya)

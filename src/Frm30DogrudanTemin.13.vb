@@ -124,7 +124,8 @@ repeat:
         ' Landscape A4 with 20-point side and bottom margins; the 100-point top margin starts the
         ' list lower on the page.
         Dim pdfBelge As New iTextSharp.text.Document(PageSize.A4.Rotate, 20, 20, 100, 20)
-        PdfWriter.GetInstance(pdfBelge, New FileStream(adres.ToString(), FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(adres.ToString(), FileMode.OpenOrCreate)
+        PdfWriter.GetInstance(pdfBelge, belgeAkışı)
         Dim fontPath As String = "C:\windows\fonts\tahoma.ttf"
         Dim BF As BaseFont = BaseFont.CreateFont(fontPath, BaseFont.IDENTITY_H, True)
         Dim TitleFont As New iTextSharp.text.Font(BF, 14, iTextSharp.text.Font.BOLD)
@@ -212,6 +213,7 @@ repeat:
         ' Close finishes writing the file, which has to happen before AddHeaderToPDF, since it
         ' receives only the path.
         pdfBelge.Close()
+        belgeAkışı.Close()
         AddHeaderToPDF(adres, xSözTürü)
         ' Once AddHeaderToPDF has returned, the file at adres is removed, so nothing written by
         ' this method stays at that path.

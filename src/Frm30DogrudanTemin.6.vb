@@ -46,7 +46,8 @@ Partial Public Class Frm30DogrudanTemin
         Dim dosya As New Document(PageSize.A4, 20, 20, 20, 20)
         ' The chosen name was just found absent or deleted, so OpenOrCreate starts from an empty
         ' file here.
-        PdfWriter.GetInstance(dosya, New FileStream(dosyaYolu0.ToString, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(dosyaYolu0.ToString, FileMode.OpenOrCreate)
+        PdfWriter.GetInstance(dosya, belgeAkışı)
 
         ' Tahoma is embedded with Identity-H encoding so Turkish letters such as İ, Ş and Ü print.
         ' The call fails if the font is not at this fixed path.
@@ -265,6 +266,7 @@ Partial Public Class Frm30DogrudanTemin
         dosya.Add(fTablo)
         ' The document must be closed before PdfReader can read the finished file.
         dosya.Close()
+        belgeAkışı.Close()
 
         ' Outside demo mode the stamped copy is written to itkdemorapor.pdf, which is overwritten
         ' on every run. The numbered file is then removed.
@@ -285,7 +287,8 @@ Partial Public Class Frm30DogrudanTemin
 
             ' Page 1's size is used to centre the image on every page.
             rect = reader.GetPageSizeWithRotation(1)
-            stamper = New PdfStamper(reader, New FileStream(outputpdf, FileMode.Create))
+            Dim damgaAkışı As New FileStream(outputpdf, FileMode.Create)
+            stamper = New PdfStamper(reader, damgaAkışı)
 
             t = File.Exists(_image)
             If t = False Then
@@ -313,6 +316,7 @@ Partial Public Class Frm30DogrudanTemin
                     content.AddImage(imagex)
                 Next
                 stamper.Close()
+                damgaAkışı.Close()
                 reader.Close()
 
                 t = File.Exists(dosyaYolu0)

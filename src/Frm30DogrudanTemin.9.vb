@@ -43,7 +43,8 @@ Partial Public Class Frm30DogrudanTemin
         Dim st As Integer = 6
         Dim doc As New Document(PageSize.A4, 20.0F, 20.0F, 20.0F, 20.0F)
         ' The loop above leaves no file at dosyaAdi, so OpenOrCreate begins an empty file.
-        Dim yazıcı As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(dosyaAdi.ToString, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(dosyaAdi.ToString, FileMode.OpenOrCreate)
+        Dim yazıcı As PdfWriter = PdfWriter.GetInstance(doc, belgeAkışı)
         ' Identity-H with the font embedded lets Turkish letters such as İ, Ş and ğ print the same
         ' on any machine. Tahoma must exist at this fixed path.
         Dim bf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
@@ -600,6 +601,7 @@ Partial Public Class Frm30DogrudanTemin
 
         ' Closing writes out the PDF, and the PdfReader below needs the finished file at dosyaAdi.
         doc.Close()
+        belgeAkışı.Close()
         If DemoBoolean = False Then
             '            -----------------------itk.jpg demo resmi ----------------------------------------------
             Dim reader As PdfReader = Nothing
@@ -618,7 +620,8 @@ Partial Public Class Frm30DogrudanTemin
             reader = New PdfReader(dosyaAdi)
             r = reader.GetPageSizeWithRotation(1)
             'create stamper
-            stamper = New PdfStamper(reader, New FileStream(fileout, FileMode.Create))
+            Dim damgaAkışı As New FileStream(fileout, FileMode.Create)
+            stamper = New PdfStamper(reader, damgaAkışı)
             ' Without itk.jpg the generated file is deleted and nothing is opened.
             If Not System.IO.File.Exists(itk) Then
                 MsgBox("Programı DEMO olarak çalıştırdığınız için raporlar bölümünü kullanamazsınız.", MsgBoxStyle.Critical, "UYARI")
@@ -654,6 +657,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' Closing the stamper finishes fileout, and this must happen before fileout is
                 ' opened.
                 stamper.Close()
+                damgaAkışı.Close()
                 reader.Close()
 
                 ' Only the stamped copy is kept; the unstamped dosyaAdi is removed.

@@ -263,7 +263,8 @@ TekrarDene:
         ToplamSayfa = r.NumberOfPages
 
         pdfDoc = New iTextSharp.text.Document(iTextSharp.text.PageSize.A4, 20, 20, 20, 20)
-        pdfyazar = iTextSharp.text.pdf.PdfWriter.GetInstance(pdfDoc, New IO.FileStream(FileNameNEW, IO.FileMode.OpenOrCreate))
+        Dim belgeAkışı As New IO.FileStream(FileNameNEW, IO.FileMode.OpenOrCreate)
+        pdfyazar = iTextSharp.text.pdf.PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         arial = iTextSharp.text.pdf.BaseFont.CreateFont("C:\windows\fonts\arial.ttf", iTextSharp.text.pdf.BaseFont.IDENTITY_H, iTextSharp.text.pdf.BaseFont.EMBEDDED)
         font0 = New iTextSharp.text.Font(arial, 18, 1)
@@ -304,6 +305,7 @@ TekrarDene:
         Next
         r.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
 
 #Region "SERTİFİKA İLE RAPORLARI İMZALAMA"
         ' This branch copies FileNameNEW into itkdemorapor.pdf with itk.jpg under every page,
@@ -325,7 +327,8 @@ TekrarDene:
             ' every page.
             rect = unterRead.GetPageSizeWithRotation(1)
 
-            stamp = New iTextSharp.text.pdf.PdfStamper(unterRead, New System.IO.FileStream(signedFile, IO.FileMode.Create))
+            Dim damgaAkışı As New System.IO.FileStream(signedFile, IO.FileMode.Create)
+            stamp = New iTextSharp.text.pdf.PdfStamper(unterRead, damgaAkışı)
             fileEx = IO.File.Exists(resim)
 
             ' Without the image file, a message is shown, the generated PDF is deleted and nothing
@@ -357,6 +360,7 @@ TekrarDene:
                 underContentİMZA.AddImage(img)
             Next
             stamp.Close()
+            damgaAkışı.Close()
             r.Close()
             fileEx = IO.File.Exists(FileNameNEW)
             If fileEx = True Then

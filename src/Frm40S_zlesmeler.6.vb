@@ -39,7 +39,8 @@ AdimTekrar:
 
         ' OpenOrCreate does not truncate. A fresh file is guaranteed only because any existing
         ' file was deleted above.
-        PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(KayıtDosyaAdi.ToString, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New System.IO.FileStream(KayıtDosyaAdi.ToString, FileMode.OpenOrCreate)
+        PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         ' IDENTITY_H with embedding lets Turkish letters print whatever the code page.
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
@@ -239,6 +240,7 @@ AdimTekrar:
         ' The document is closed before its path is handed on, so the next step gets a finished
         ' file.
         pdfDoc.Close()
+        belgeAkışı.Close()
         '****************************    Sayfanın her sayfasına üstbaşlık ekleniyor. **************************************************
         AddHeaderToPDFsözlesme(KayıtDosyaAdi)
         '************************ ÜstBAŞLIK ekleme bitişi *******************************************************
@@ -323,7 +325,8 @@ AdimTekrar:
 
         ' The document and writer go into the class fields because PDF_üst_baslik reads them.
         pdfDoc = New Document(PageSize.A4.Rotate, 20, 20, 20, 20)
-        pdfyazar = PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(KayıtDosyaAdisl, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New System.IO.FileStream(KayıtDosyaAdisl, FileMode.OpenOrCreate)
+        pdfyazar = PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         arial = BaseFont.CreateFont("C:\windows\fonts\arial.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
@@ -365,6 +368,7 @@ AdimTekrar:
         Next
         reader.Close()
         pdfDoc.Close()
+        belgeAkışı.Close()
 
         'Eğer programın DEMO sürümü çalıştırılıyorsa
         If ihaleModülPssw.DemoBoolean = False Then
@@ -383,7 +387,8 @@ AdimTekrar:
             ' Page 1's size is used for every page. All pages here are landscape A4, so they share
             ' it.
             xRectangle = pdfReader.GetPageSizeWithRotation(1)
-            pdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, New FileStream(PdfKAdı, FileMode.Create))
+            Dim damgaAkışı As New FileStream(PdfKAdı, FileMode.Create)
+            pdfStamper = New iTextSharp.text.pdf.PdfStamper(pdfReader, damgaAkışı)
             dosyavar = File.Exists(PdfAdi)
             ' When the image file is missing, nothing is opened and the landscape file is removed.
             If dosyavar = False Then
@@ -411,6 +416,7 @@ AdimTekrar:
                     imageUnderPdf.AddImage(watermarkImage)
                 Next
                 pdfStamper.Close()
+                damgaAkışı.Close()
                 reader.Close()
                 ' Only the stamped copy is kept.
                 If File.Exists(KayıtDosyaAdisl) Then System.IO.File.Delete(KayıtDosyaAdisl)
@@ -584,7 +590,8 @@ AdimTekrar:
         ' margin, so the header fills that band.
         Dim pdfDoc As New Document(PageSize.A4.Rotate, 20, 20, 88, 20)
 
-        PdfWriter.GetInstance(pdfDoc, New System.IO.FileStream(KayıtDosyaAdi.ToString, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New System.IO.FileStream(KayıtDosyaAdi.ToString, FileMode.OpenOrCreate)
+        PdfWriter.GetInstance(pdfDoc, belgeAkışı)
 
         Dim arial As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
 
@@ -643,6 +650,7 @@ AdimTekrar:
         End With
         pdfDoc.Add(PTable)
         pdfDoc.Close()
+        belgeAkışı.Close()
         '****************************    Sayfanın her sayfasına üstbaşlık ekleniyor. **************************************************
         AddHeaderToPDF(KayıtDosyaAdi)
 

@@ -47,7 +47,8 @@ Partial Public Class Frm30DogrudanTemin
         Dim document As New Document(PageSize.A4, 20, 20, 20, 20)
         ' The path is absent at this point, or was just deleted, so OpenOrCreate always starts an
         ' empty file.
-        PdfWriter.GetInstance(document, New FileStream(dosyaAdi.ToString, FileMode.OpenOrCreate))
+        Dim belgeAkışı As New FileStream(dosyaAdi.ToString, FileMode.OpenOrCreate)
+        PdfWriter.GetInstance(document, belgeAkışı)
         ' Tahoma is embedded with IDENTITY_H encoding so that Turkish letters such as ş, ı and İ
         ' render. The font is read from a fixed Windows path.
         Dim Arialbf As BaseFont = BaseFont.CreateFont("C:\windows\fonts\tahoma.ttf", BaseFont.IDENTITY_H, BaseFont.EMBEDDED)
@@ -463,6 +464,7 @@ Partial Public Class Frm30DogrudanTemin
         document.Add(AciklamaAltBilgi3Table)
 
         document.Close()
+        belgeAkışı.Close()
 
         ' When DemoBoolean is False, the report is re-stamped with the itk.jpg watermark into
         ' itkdemorapor.pdf. When it is True, the plain file is opened as is.
@@ -480,7 +482,8 @@ Partial Public Class Frm30DogrudanTemin
             reader = New PdfReader(dosyaAdi)
             rect = reader.GetPageSizeWithRotation(1)
             ' FileMode.Create overwrites any earlier itkdemorapor.pdf.
-            stamper = New PdfStamper(reader, New FileStream(pdfFilePath, FileMode.Create))
+            Dim damgaAkışı As New FileStream(pdfFilePath, FileMode.Create)
+            stamper = New PdfStamper(reader, damgaAkışı)
             DosyaAciksa = System.IO.File.Exists(imageFilePath)
             ' Without the watermark image, the user is warned and the generated report is deleted,
             ' so no report is opened.
@@ -511,6 +514,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' The stamper is closed before the reader, and both before the source is deleted,
                 ' because the reader still reads from dosyaAdi until it is closed.
                 stamper.Close()
+                damgaAkışı.Close()
                 reader.Close()
                 If System.IO.File.Exists(dosyaAdi) Then File.Delete(dosyaAdi)
                 BelgeAç(pdfFilePath)

@@ -74,4 +74,20 @@ Public Class FaturaTests
         Assert.Equal(1, RaporSayfaları())
         Assert.Contains("Un", RaporMetni())
     End Sub
+
+    <Fact>
+    Public Sub Raporlar_ArkaArkayaYazdirilir_HepsiAcilir()
+        Aç()
+        FaturaKaydet("FTR10", "50")
+        ' Reports printed one after the other as a user does: no file is deleted in between.
+        Dim başlıklar As New List(Of String)
+        Dim açılanlar = AçılanRaporlar(Sub()
+                                          For Each düğme In {frm.BtnYazdir, frm.BtnStokYazdir, frm.BtnYazdir, frm.BtnStokYazdir}
+                                              Cevapla(Sub() düğme.PerformClick())
+                                              başlıklar.Add(RaporMetni().Split({vbLf}, StringSplitOptions.None)(0))
+                                          Next
+                                      End Sub, 4)
+        Assert.Equal({"FATURA BİLGİLERİ", "İHALE STOK DURUMU", "FATURA BİLGİLERİ", "İHALE STOK DURUMU"}, başlıklar)
+        Assert.Equal(Enumerable.Repeat(DemoRapor, 4), açılanlar)
+    End Sub
 End Class

@@ -218,4 +218,28 @@ Module Rapor
             Return süreç.StandardOutput.ReadToEnd()
         End Using
     End Function
+
+    ''' <summary>
+    ''' Runs iş with a viewer (BROWSER, which xdg-open hands a report to) that notes each file it is
+    ''' given; returns the files opened, waiting a while for the expected count.
+    ''' </summary>
+    Function AçılanRaporlar(iş As Action, beklenen As Integer) As String()
+        Dim günlük = Path.Combine(Application.StartupPath, "açılanlar.txt")
+        Dim görüntüleyici = Path.Combine(Application.StartupPath, "görüntüleyici.sh")
+        File.Delete(günlük)
+        File.WriteAllText(görüntüleyici, "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & günlük & """" & vbLf)
+        Process.Start("chmod", "+x """ & görüntüleyici & """").WaitForExit()
+        Dim önceki = Environment.GetEnvironmentVariable("BROWSER")
+        Environment.SetEnvironmentVariable("BROWSER", görüntüleyici)
+        Try
+            iş()
+        Finally
+            Environment.SetEnvironmentVariable("BROWSER", önceki)
+        End Try
+        For i As Integer = 1 To 50
+            If File.Exists(günlük) AndAlso File.ReadAllLines(günlük).Length >= beklenen Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return If(File.Exists(günlük), File.ReadAllLines(günlük), {})
+    End Function
 End Module
