@@ -42,7 +42,8 @@ Partial Public Class Frm40Sözlesmeler
         ' Nothing at the end.
         rs = New ADODB.Recordset
         rs.Open(sql, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        ' EOF and BOF both true means no clauses; the grid is then left as it was, not cleared.
+        ' The grid is cleared first, so a contract with no clauses (EOF and BOF both true) shows none.
+        GridSözlesmeMetni.Rows.Clear()
         If rs.EOF And rs.BOF Then
             GoTo siz
         Else
@@ -50,7 +51,6 @@ Partial Public Class Frm40Sözlesmeler
         End If
 
         With GridSözlesmeMetni
-            .Rows.Clear()
             Dim i As Integer
             While Not rs.EOF
                 i = .Rows.Count + 1

@@ -137,5 +137,14 @@ Public Class SozlesmeTests
         Assert.Contains("Gıda alımı", RaporMetni())
 
         Assert.Equal({"UYARI"}, Cevapla(Sub() Tıkla(frm.BtnExcel)))
+
+        ' A contract with no text yet shows none, not the one selected before it.
+        İhaledenKaydet()
+        For Each satır In {0, 1}
+            frm.GridSözlesmeler.CurrentCell = frm.GridSözlesmeler.Rows(satır).Cells(1)
+            Olay(frm.GridSözlesmeler, "OnCellClick", New DataGridViewCellEventArgs(1, satır))
+        Next
+        Assert.Equal("SÖZ002", frm.txtSözNo.Text)
+        Assert.Equal(0, frm.GridSözlesmeMetni.Rows.Count)
     End Sub
 End Class
