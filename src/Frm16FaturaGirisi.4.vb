@@ -18,10 +18,8 @@ Partial Public Class Frm16FaturaGirisi
 
         If xFaturaTarihi = "" Then Exit Sub
 
-        ' An empty number becomes "0", which has length 1, so it exits on the next line. Any
-        ' number of one character or fewer adds nothing.
-        If xFaturaNo = "" Then xFaturaNo = 0
-        If Not xFaturaNo.Length > 1 Then Exit Sub
+        ' An empty number adds nothing.
+        If xFaturaNo = "" Then Exit Sub
 
         With GridMalzemeler
             xMalKodu = .Rows(xRowİnd).Cells(1).Value.ToString
@@ -53,8 +51,8 @@ Partial Public Class Frm16FaturaGirisi
     End Sub
 
     ''' <summary>
-    ''' With FaturaNo left empty, DahaÖnceAlınan returns at once for every row, so a new invoice
-    ''' starts from freshly loaded quantities.
+    ''' A new invoice comes after every saved one, so DahaÖnceAlınan counts them all (a number
+    ''' above any other) into freshly loaded quantities.
     ''' </summary>
     Private Sub BtnYeni_Click(sender As Object, e As EventArgs) Handles BtnYeni.Click
         DTfaturaTarihi.Value = Now.Date
@@ -66,7 +64,7 @@ Partial Public Class Frm16FaturaGirisi
         FaturaNo = ""
         With GridMalzemeler
             For i = 0 To .Rows.Count - 1
-                DahaÖnceAlınan(i, İhlKayıtNo, FaturaTarihi, FaturaNo)
+                DahaÖnceAlınan(i, İhlKayıtNo, FaturaTarihi, Double.PositiveInfinity)
                 TabloHesapla(i)
             Next
         End With

@@ -27,24 +27,28 @@ Public Class FaturaTests
     Public Sub Fatura_Yeni_Miktarlar_Kaydedilir_Secilir_Silinir()
         Aç()
         Assert.Equal("2026/1", frm.Gridİhaleler.Rows(0).Cells(1).Value)
-        Assert.Equal({"BİLGİ"}, FaturaKaydet("FTR10", "50"))
+        Assert.Equal({"BİLGİ"}, FaturaKaydet("FTR1", "50"))
         ' The amount, its VAT and the total are stored in their own columns.
         Dim satır = Satırlar("select * from faturalar").Single()
-        Assert.Equal("FTR10|100|50|50|12.5|625|125|750",
+        Assert.Equal("FTR1|100|50|50|12.5|625|125|750",
                      String.Join("|", satır("faturano"), satır("ihalemiktarı"), satır("alımmiktarı"), satır("kalanmiktar"), satır("birimfiyatı"), satır("tutar"), satır("kdv"), satır("toplam")))
 
-        FaturaKaydet("FTR11", "30")
+        ' A new invoice counts every saved one's purchase as earlier, on screen and in what it saves.
+        frm.BtnYeni.PerformClick()
+        Assert.Equal({50.0, 50.0}, {frm.GridMalzemeler.Rows(0).Cells(5).Value, frm.GridMalzemeler.Rows(0).Cells(6).Value})
+        FaturaKaydet("FTR2", "30")
+        Assert.Equal("20", Satırlar("select * from faturalar where faturano='FTR2'").Single()("kalanmiktar"))
         Assert.Equal(2, frm.GridFaturalar.Rows.Count)
-        ' Selecting the second invoice counts the first one's purchase as earlier (the code compares
-        ' the numbers after a three-letter prefix, and only from two digits on).
+        ' Selecting the second invoice counts the first one's purchase as earlier (the numbers after
+        ' a three-letter prefix are compared).
         frm.GridFaturalar.CurrentCell = frm.GridFaturalar.Rows(1).Cells(1)
         frm.FaturaSeç()
-        Assert.Equal("FTR11", frm.DTFaturaNo.Text)
+        Assert.Equal("FTR2", frm.DTFaturaNo.Text)
         Assert.Equal({50.0, 20.0, 30.0}, {frm.GridMalzemeler.Rows(0).Cells(5).Value, frm.GridMalzemeler.Rows(0).Cells(6).Value, frm.GridMalzemeler.Rows(0).Cells(7).Value})
         Assert.Equal(Format(450.0, "N"), frm.LBLgenToplam.Text)
 
         Cevapla(Sub() frm.BtnSil.PerformClick(), Evet)
-        Assert.Equal("FTR10", Satırlar("select * from faturalar").Single()("faturano"))
+        Assert.Equal("FTR1", Satırlar("select * from faturalar").Single()("faturano"))
         Assert.Equal(1, frm.GridFaturalar.Rows.Count)
     End Sub
 
