@@ -88,16 +88,17 @@ Public Class Frm30AsilTeklif
     End Sub
 
     ''' <summary>
-    ''' tutar = miktar × fiyat, KDV = tutar × oran / 100, toplam = tutar + KDV, each to 2 places.
+    ''' tutar = miktar × fiyat (both as shown, to 2 places), KDV = tutar × oran / 100, toplam =
+    ''' tutar + KDV, each to 2 places.
     ''' </summary>
     Private Sub SatırHesapla(xSatır As Integer)
         With GridKalemler.Rows(xSatır)
-            Dim Miktar As Double = Sayı(.Cells(5).Value)
-            Dim Fiyat As Double = Sayı(.Cells(6).Value)
+            Dim Miktar As Double = Math.Round(Sayı(.Cells(5).Value), 2)
+            Dim Fiyat As Double = Math.Round(Sayı(.Cells(6).Value), 2)
             Dim Tutar As Double = Miktar * Fiyat
             Dim KDV As Double = Tutar * CDbl(.Cells(7).Value) / 100
-            .Cells(5).Value = Math.Round(Miktar, 2)
-            .Cells(6).Value = Math.Round(Fiyat, 2)
+            .Cells(5).Value = Miktar
+            .Cells(6).Value = Fiyat
             .Cells(8).Value = Math.Round(Tutar, 2)
             .Cells(9).Value = Math.Round(KDV, 2)
             .Cells(10).Value = Math.Round(Tutar + KDV, 2)

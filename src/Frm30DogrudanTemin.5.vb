@@ -286,6 +286,8 @@ Partial Public Class Frm30DogrudanTemin
         If Weekday(DTmalzemeTalep.Value, vbMonday) = 6 Then        'Cumartesi
             DTmalzemeTalep.Value = DateAdd("d", -1, DTmalzemeTalep.Value)
         End If
+        ' Set here as well: the chain above stops where a date does not change.
+        DTmuayeneKabul.Value = DTFaturaTarihi.Value
     End Sub
 
     Private Sub DTmalzemeTalep_ValueChanged(sender As Object, e As EventArgs) Handles DTmalzemeTalep.ValueChanged
@@ -313,8 +315,13 @@ Partial Public Class Frm30DogrudanTemin
     End Sub
 
     Private Sub DTAsılTeklif_ValueChanged(sender As Object, e As EventArgs) Handles DTAsılTeklif.ValueChanged
-        ' This date is not checked for weekends. Only the approval date derived from it is.
         DTpiyasaAraştırma.Value = DateAdd("d", 1, DTAsılTeklif.Value)
+        If Weekday(DTpiyasaAraştırma.Value, vbMonday) = 7 Then        'Pazar
+            DTpiyasaAraştırma.Value = DateAdd("d", -1, DTpiyasaAraştırma.Value)
+        End If
+        If Weekday(DTpiyasaAraştırma.Value, vbMonday) = 6 Then        'Cumartesi
+            DTpiyasaAraştırma.Value = DateAdd("d", -1, DTpiyasaAraştırma.Value)
+        End If
         DTYanTeklif1.Value = DTAsılTeklif.Value
         DTyanTeklif2.Value = DTAsılTeklif.Value
     End Sub

@@ -127,9 +127,10 @@ Public Class DogrudanTeminTests
         Assert.Equal(49.5.ToString("N"), frm.LBLteklifTutar2.Text)
         Assert.Equal(54.0.ToString("N"), frm.LBLteklifTutar3.Text)
         Assert.Equal("F2-Beta", Satırlar("select * from dtteklifler where teklifdurumu='YAN TEKLİF 1'").First()("firma"))
-        Assert.Equal(47.25.ToString("N"), frm.LBLmaliyetTutar1.Text)
+        ' Amounts come from the unit prices as shown: 2.5 + 5 % = 2.625 shows 2.62, so 10 × 2.62 + 4 × 5.25.
+        Assert.Equal(47.2.ToString("N"), frm.LBLmaliyetTutar1.Text)
         Assert.Equal(49.5.ToString("N"), frm.LBLmaliyetTutar2.Text)
-        Assert.Equal(51.75.ToString("N"), frm.LBLmaliyetTutar3.Text)
+        Assert.Equal(51.8.ToString("N"), frm.LBLmaliyetTutar3.Text)
         Assert.Equal(6, Satırlar("select * from dtmaliyet").Count)
         Dim kayıt = Satırlar("select * from dogrudantemin").Single()
         Assert.Equal(49.5.ToString("N") & "|14|F1-Alfa|F2-Beta|F6-Zeta", String.Join("|", kayıt("maliyet"), kayıt("miktar"), kayıt("teklif1"), kayıt("teklif2"), kayıt("maliyet3")))
@@ -187,7 +188,12 @@ Public Class DogrudanTeminTests
         Assert.Equal(New Date(2026, 12, 11), frm.DTyaklaşıkMaliyet.Value.Date)
         Assert.Equal(New Date(2026, 12, 11), frm.DTAsılTeklif.Value.Date)
         Assert.Equal(frm.DTAsılTeklif.Value, frm.DTYanTeklif2.Value)
-        Assert.Equal(New Date(2026, 12, 12), frm.DTpiyasaAraştırma.Value.Date)
+        Assert.Equal(New Date(2026, 12, 11), frm.DTpiyasaAraştırma.Value.Date)
+        Assert.Equal(New Date(2026, 12, 11), frm.DTihaleOnay.Value.Date)
+        Assert.Equal(New Date(2026, 12, 18), frm.DTmuayeneKabul.Value.Date)
+        ' Wednesday 16 December gives the same request date; the inspection date follows the invoice.
+        frm.DTFaturaTarihi.Value = New Date(2026, 12, 16)
+        Assert.Equal(New Date(2026, 12, 16), frm.DTmuayeneKabul.Value.Date)
     End Sub
 
     <Fact>
