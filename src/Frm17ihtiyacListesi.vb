@@ -391,6 +391,7 @@ Hata1:
                     .Columns(n).HeaderText = "FİRMA" & n - 5
                 Next
             End With
+            GenelToplamAl()
             With GridFirmalar
                 Dim n As Integer
                 For n = 0 To .Rows.Count - 1
@@ -500,9 +501,13 @@ Hata1:
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        CetvelKomisyonKaydet(CboxKomisyonAdi.Text)
+        Dim xKomAdi As String = CboxKomisyonAdi.Text
+        CetvelKomisyonKaydet(xKomAdi)
 
         CboxKomisyonAdi.DropDownStyle = ComboBoxStyle.DropDownList
+        ' The list is reloaded as Load does, with the saved committee selected again.
+        KomisyonYükle()
+        CboxKomisyonAdi.SelectedItem = xKomAdi
     End Sub
 
     Private Sub TabControl1_Resize(sender As Object, e As EventArgs) Handles TabControl1.Resize

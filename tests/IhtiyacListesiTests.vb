@@ -57,16 +57,17 @@ Public Class IhtiyacListesiTests
         frm.txtBaskan.Text = "Ayşe"
         frm.txtÜye1.Text = "Mehmet"
         Assert.Equal({"BİLGİ"}, Cevapla(Sub() frm.Button2.PerformClick()))
-        ' The new committee is listed when the screen opens again; saving it then updates it.
-        frm.Close()
-        frm = New Frm17ihtiyacListesi
-        frm.Show()
-        Assert.Equal("Mehmet", frm.txtÜye1.Text)
-        frm.TabControl1.SelectedIndex = 2
+        ' The saved committee stays selected, and saving it again updates it.
+        Assert.Equal("Satın Alma", frm.CboxKomisyonAdi.Text)
         frm.txtÜye1.Text = "Ali"
         Cevapla(Sub() frm.Button2.PerformClick())
         Dim komisyon = Satırlar("select * from cetvelkomisyonlar").Single()
         Assert.Equal("Satın Alma|Ayşe|Ali", komisyon("komisyonadi") & "|" & komisyon("Başkan") & "|" & komisyon("Üye1"))
+        ' It is listed when the screen opens again.
+        frm.Close()
+        frm = New Frm17ihtiyacListesi
+        frm.Show()
+        Assert.Equal("Ali", frm.txtÜye1.Text)
 
         RaporuSil()
         frm.TabControl1.SelectedIndex = 0
@@ -79,18 +80,21 @@ Public Class IhtiyacListesiTests
         Assert.Equal(1, RaporSayfaları())
         Dim metin = RaporMetni()
         Assert.Contains("Şeker", metin)
-        Assert.Contains("Ayşe", metin)
+        Assert.Contains("Satın Alma BAŞKANI", metin)
     End Sub
 
     <Fact>
     Public Sub MaliyetCetveli_Temizlenir()
         Aç()
         FirmaSeç(0)
+        Gir(frm.GridCetvel, 0, 5, "5")
+        Gir(frm.GridCetvel, 0, 6, "10")
         frm.TabControl1.SelectedIndex = 3
         Assert.Equal({"UYARI"}, Cevapla(Sub() frm.BtnTemizle.PerformClick(), Hayır))
         Assert.Equal(2, frm.GridCetvel.Rows.Count)
         Assert.Equal({"UYARI"}, Cevapla(Sub() frm.BtnTemizle.PerformClick(), Evet))
         Assert.Equal(0, frm.GridCetvel.Rows.Count)
+        Assert.Equal(Format(0.0, "N"), frm.LBLgenToplam.Text)
         Assert.Equal("FİRMA1", frm.GridCetvel.Columns(6).HeaderText)
     End Sub
 End Class
