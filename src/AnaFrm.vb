@@ -6,8 +6,10 @@ Public Class AnaFrm
         TabloKontrolKullanıcı()
         KurumBilgileriYükleme()
         DemoKontrol()
-        ' Cancel on the login ends the program.
-        If New FrmGiris().ShowDialog() <> DialogResult.OK Then Me.Close()
+        ' Cancel on the login ends the program. The dialog is disposed once the login is over.
+        Using giriş As New FrmGiris
+            If giriş.ShowDialog() <> DialogResult.OK Then Me.Close()
+        End Using
     End Sub
 
     Private Sub AnaFrm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

@@ -70,6 +70,17 @@ Public Class GirisTests
     End Sub
 
     <Fact>
+    Public Sub Giris_BitinceGirisPenceresiAtilir()
+        ProgramıBaşlat()
+        Dim pencere As Form = Nothing
+        YenidenBaşlat(Sub(f)
+                          pencere = f
+                          Giriş("Genel", "yönetici", GenelParola)(f)
+                      End Sub)
+        Assert.True(pencere.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub Giris_IptalProgramiKapatir()
         ProgramıBaşlat()
         Dim ana = YenidenBaşlat(Sub(f) f.Close())
