@@ -37,6 +37,7 @@ HataVar:
         Call TablolarınKontrolü()
         Sorgu = "select * from kurum"
         rs = New ADODB.Recordset
+        Try
         rs.Open(Sorgu, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rs.AddNew()
         rs.Fields("kurumkodu").Value = KurumKodu
@@ -50,7 +51,12 @@ HataVar:
         rs.Fields("kurumvergino").Value = KurumVergiNo
         rs.Fields("kurummail").Value = KurumMail
         rs.Update()
-        rs.Close()
+        Finally
+            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+                rs.Close()
+            End If
+        End Try
         rs = Nothing
         MsgBox("KAYIT TAMAMLANDI.", 64, "BİLGİ")
 

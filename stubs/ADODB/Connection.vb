@@ -93,3 +93,14 @@ End Enum
 Public Enum SchemaEnum
     adSchemaTables = 20
 End Enum
+
+Public Enum ObjectStateEnum
+    adStateClosed = 0
+    adStateOpen = 1
+End Enum
+
+Public Enum EditModeEnum
+    adEditNone = 0
+    adEditInProgress = 1
+    adEditAdd = 2
+End Enum

@@ -9,8 +9,8 @@ Public Class Recordset
     Private tablo As String
     Private satırlar As New List(Of Object())
     Private ilkDegerler As Object()
-    Private yeniSatır, degisti As Boolean
-    Private konum As Integer
+    Private yeniSatır, degisti, açık As Boolean
+    Private konum, eklemedenÖnce As Integer
     Public ReadOnly Property Fields As New Fields(Me)
 
     Public Sub Open(Source As Object, Optional ActiveConnection As Object = Nothing, Optional CursorType As CursorTypeEnum = CursorTypeEnum.adOpenDynamic, Optional LockType As LockTypeEnum = LockTypeEnum.adLockOptimistic, Optional Options As Integer = -1)
@@ -44,7 +44,21 @@ Public Class Recordset
             End Using
         End Using
         ilkDegerler = If(satırlar.Count > 0, satırlar(0).Clone, Nothing)
+        açık = True
     End Sub
+
+    ''' <summary>Open only after a SELECT: a statement that returns no rows leaves it closed.</summary>
+    Public ReadOnly Property State As ObjectStateEnum
+        Get
+            Return If(açık, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+        End Get
+    End Property
+
+    Public ReadOnly Property EditMode As EditModeEnum
+        Get
+            Return If(yeniSatır, EditModeEnum.adEditAdd, If(degisti, EditModeEnum.adEditInProgress, EditModeEnum.adEditNone))
+        End Get
+    End Property
 
     Public ReadOnly Property EOF As Boolean
         Get
@@ -80,8 +94,20 @@ Public Class Recordset
             satır(i) = DBNull.Value
         Next
         satırlar.Add(satır)
+        eklemedenÖnce = konum
         konum = satırlar.Count - 1
         yeniSatır = True
+    End Sub
+
+    ''' <summary>Drops the row that AddNew added, going back to the row before it, or the changes of the current row.</summary>
+    Public Sub CancelUpdate()
+        If yeniSatır Then
+            satırlar.RemoveAt(konum)
+            konum = eklemedenÖnce
+        ElseIf degisti Then
+            satırlar(konum) = ilkDegerler.Clone
+        End If
+        yeniSatır = False : degisti = False
     End Sub
 
     Public Sub Update()
@@ -109,7 +135,7 @@ Public Class Recordset
 
     Public Sub Close()
         satırlar.Clear()
-        konum = 0 : yeniSatır = False : degisti = False
+        konum = 0 : yeniSatır = False : degisti = False : açık = False
     End Sub
 
     ''' <summary>rs!ad reads the value of the field ad.</summary>
