@@ -204,7 +204,7 @@ hata:
         Dim strSQL As String = "select * from firma where kodu='" & Replace(xFirmaKodu, "'", "''") & "'"
         rs = New ADODB.Recordset
         rs.Open(strSQL, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        If rs.EOF And rs.BOF Then Exit Sub Else rs.MoveFirst()
+        If rs.EOF And rs.BOF Then GoTo 10 Else rs.MoveFirst()
         Do While rs.EOF = False
             TxtFirmaKodu.Text = rs.Fields("kodu").Value & ""
             TxtFirmaAdi.Text = rs.Fields("adi").Value & ""
