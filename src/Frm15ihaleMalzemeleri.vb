@@ -200,7 +200,7 @@ L0:
         With GridMalzemeler
             For i As Integer = 0 To .Rows.Count - 1
                 MalAdet += 1
-                If Val(.Rows(i).Cells(6).Value & "") > 0 Then MalKayıtlı += 1
+                If Sayı(.Rows(i).Cells(6).Value) > 0 Then MalKayıtlı += 1
             Next i
             LBLaçıklama1.Text = "MALZEME SAYISI: " & MalAdet
             LBLaçıklama2.Text = "GİRİŞ YAPILAN : " & MalKayıtlı
@@ -280,8 +280,8 @@ L0:
         With GridMalzemeler
             ' Column 3 holds the material code.
             xKDVoranı = KDVoranıAl(.Rows(.CurrentCell.RowIndex).Cells(3).Value)
-            Miktar = .Rows(.CurrentCell.RowIndex).Cells(6).Value
-            Fiyat = .Rows(.CurrentCell.RowIndex).Cells(7).Value
+            Miktar = Sayı(.Rows(.CurrentCell.RowIndex).Cells(6).Value)
+            Fiyat = Sayı(.Rows(.CurrentCell.RowIndex).Cells(7).Value)
             Tutar = Miktar * Fiyat
             xKDV = Tutar * xKDVoranı / 100
             xTopTutar = Tutar + xKDV
@@ -429,8 +429,8 @@ L0:
     End Sub
 
     ''' <summary>
-    ''' Enables delete only while at least one row is ticked. A cell that was never set holds
-    ''' Nothing, which counts as unticked.
+    ''' Enables delete only while at least one row is ticked and the tender has not ended. A cell
+    ''' that was never set holds Nothing, which counts as unticked.
     ''' </summary>
     Sub GridSeçimi()
         Dim kayıtsayısı As Integer = 0
@@ -441,7 +441,7 @@ L0:
                     kayıtsayısı += 1
                 End If
             Next i
-            If kayıtsayısı > 0 Then
+            If kayıtsayısı > 0 AndAlso İhlDurumu <> "SONA ERDİ" Then
                 BtnSil.Enabled = True
             End If
         End With

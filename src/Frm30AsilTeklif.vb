@@ -77,12 +77,6 @@ Public Class Frm30AsilTeklif
         Next
     End Function
 
-    ''' <summary>A number of a cell or a field, an empty one being 0.</summary>
-    Private Function Sayı(xDeger As Object) As Double
-        If xDeger & "" = "" Then Return 0
-        Return CDbl(xDeger)
-    End Function
-
     Private Sub GridKalemler_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GridKalemler.CellEndEdit
         SatırHesapla(e.RowIndex)
     End Sub

@@ -623,6 +623,11 @@ Hata:
 
     End Sub
     '======================================================================================================================
+    ''' <summary>A number of a cell or a field in the current culture, an empty or non-numeric one being 0.</summary>
+    Function Sayı(xDeger As Object) As Double
+        Double.TryParse(xDeger & "", Sayı)
+    End Function
+    '======================================================================================================================
     Function ParaCevir(ByVal para As Double)
         If Not IsNumeric(sayi) Then
             Return "Hata"
