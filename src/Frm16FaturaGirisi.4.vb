@@ -38,9 +38,8 @@ Partial Public Class Frm16FaturaGirisi
                     SatırNo1 = Mid(rs1.Fields("faturano").Value & "", 4, rs1.Fields("faturano").Value.Length - 3)
                     ' Only invoices numbered strictly below xFaturaNo count, so the current
                     ' invoice is excluded. The string is converted to a number for the comparison,
-                    ' so it must be numeric. Appending "" turns a DBNull quantity into an empty
-                    ' string.
-                    If SatırNo1 < xFaturaNo Then .Rows(xRowİnd).Cells(5).Value = CDbl(.Rows(xRowİnd).Cells(5).Value) + CDbl(rs1.Fields("alımmiktarı").Value & "")
+                    ' so it must be numeric. A DBNull quantity adds nothing.
+                    If SatırNo1 < xFaturaNo AndAlso Not IsDBNull(rs1.Fields("alımmiktarı").Value) Then .Rows(xRowİnd).Cells(5).Value = CDbl(.Rows(xRowİnd).Cells(5).Value) + CDbl(rs1.Fields("alımmiktarı").Value)
                     rs1.MoveNext()
                 Loop
             End If
@@ -153,7 +152,6 @@ Partial Public Class Frm16FaturaGirisi
         Dim PDFDosyaAdi As String = "fatura_detay"
         Dim basimDosyasi As String
         Dim i As Integer
-        Dim myprocess As Process
         Dim ex As Exception
         PDFDosyaNo = 0
 ' Tries fatura_detay0.pdf, then fatura_detay1.pdf and so on. A name is used once it is free or its
@@ -164,8 +162,6 @@ dosya_kullanimda:
         Try
             DosyaBasarisi = File.Exists(basimDosyasi)
             If DosyaBasarisi Then
-                myprocess = Process.Start(basimDosyasi)
-                myprocess.Kill()
                 File.Delete(basimDosyasi)
             End If
         Catch ex
