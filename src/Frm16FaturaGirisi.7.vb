@@ -72,12 +72,12 @@ devam:
 
                 If Stok = 0 Then
                     .Rows(i).Cells(8).Value = "ALIM BİTMİŞTİR"
-                ElseIf Stok < Limit Then
-                    .Rows(i).Cells(8).Value = "STOK AZALDI"
+                ElseIf (Miktar + Limit) < AlımMiktarı Then
+                    .Rows(i).Cells(8).Value = "İHALE LİMİTİNİ AŞTINIZ"
                 ElseIf Miktar < AlımMiktarı Then
                     .Rows(i).Cells(8).Value = "LİMİT AŞIMI"
-                ElseIf Miktar < (AlımMiktarı + Limit) Then
-                    .Rows(i).Cells(8).Value = "İHALE LİMİTİNİ AŞTINIZ"
+                ElseIf Stok < Limit Then
+                    .Rows(i).Cells(8).Value = "STOK AZALDI"
                 End If
 siradaki:
             Next
