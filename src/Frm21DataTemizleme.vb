@@ -48,6 +48,7 @@ Public Class Frm21DataTemizleme
     Private rsYedek As New ADODB.Recordset
 
     Private Bugün As Date
+    Private YedekHatası As Boolean
 
     Private Sub BtnTemizle_Click(sender As System.Object, e As System.EventArgs) Handles BtnTemizle.Click
         On Error GoTo Hata
@@ -57,7 +58,12 @@ Public Class Frm21DataTemizleme
         If MsgBox("Seçtiğiniz tabloların içeriğini temizlemek / silmek istiyor musunuz?", vbQuestion + vbYesNo, "UYARI") = vbYes Then
             msj = "VERİTABANINI (DATAYI) TEMİZLEMEDEN / SİLMEDEN ÖNCE YEDEK ALMANIZ TAVSİYE EDİLİR."
             ' The backup is optional: answering No still proceeds to the deletion below.
+            YedekHatası = False
             If MsgBox(msj & vbNewLine & vbNewLine & "Şimdi yedek almak istiyor musunuz?", vbQuestion + vbYesNo, "UYARI") = vbYes Then VeriTabanıYedekle()
+            If YedekHatası = True Then
+                Cursor = Cursors.Default
+                Exit Sub
+            End If
 
             If CheckBox1.Checked = True Then TabloSil("kurum")
             If CheckBox2.Checked = True Then TabloSil("firma")
@@ -87,6 +93,7 @@ Public Class Frm21DataTemizleme
         Cursor = Cursors.Default
         Exit Sub
 Hata:
+        Cursor = Cursors.Default
         Call RealHata(Err.Number, Err.Description)
     End Sub
 
@@ -102,21 +109,27 @@ Hata:
             YedekAdı = saveDialog.FileName
             Dim DosyaVarmı As Boolean = False
             DosyaVarmı = System.IO.File.Exists(YedekAdı)
+            YedekYolu = YedekAdı
             If DosyaVarmı = True Then
-                ' File.Copy without an overwrite flag throws if the target exists, so a file the
-                ' user chose to replace is deleted first.
-                System.IO.File.Delete(YedekAdı)
+                ' A file the user chose to replace is only swapped out after the new copy
+                ' has been written completely.
+                YedekYolu = YedekAdı & ".tmp"
             End If
 
-            YedekYolu = YedekAdı
             Call BaglantıKapat()
-10:         System.IO.File.Copy(mdbYolu, YedekYolu)
+10:         System.IO.File.Copy(mdbYolu, YedekYolu, True)
+            If DosyaVarmı = True Then
+                System.IO.File.Delete(YedekAdı)
+                System.IO.File.Move(YedekYolu, YedekAdı)
+                YedekYolu = YedekAdı
+            End If
             Call BaglantıAc()
             MsgBox("Veritabanı Yedekleme İşlemi Tamamlandı.", vbInformation, "BİLGİ")
 
         End If
         Exit Sub
 Hata:
+        YedekHatası = True
         Call RealHata(Err.Number, Err.Description)
     End Sub
 
