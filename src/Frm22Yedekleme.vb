@@ -23,8 +23,8 @@ Public Class Frm22Yedekleme
             DosyaVarMı = False
             DosyaVarMı = System.IO.File.Exists(YeniYedekYolu)
             ' File.Copy below runs without overwrite and throws if the target already exists, so
-            ' any file at the chosen path is deleted first.
-            If DosyaVarMı = True Then
+            ' any other file at the chosen path is deleted first.
+            If DosyaVarMı = True AndAlso Not String.Equals(System.IO.Path.GetFullPath(YeniYedekYolu), System.IO.Path.GetFullPath(mdbYolu), StringComparison.OrdinalIgnoreCase) Then
                 System.IO.File.Delete(YeniYedekYolu)
             End If
             YedekYolu = YeniYedekYolu
@@ -36,8 +36,12 @@ Public Class Frm22Yedekleme
             MsgBox("Veritabanı Yedekleme İşlemi Tamamlandı.", MsgBoxStyle.Information, "BİLGİ")
         End If
 
+        SaveFD.Dispose()
         Exit Sub
 Hata:
         RealHata(Err.Number, Err.Description)
+        ' A failed copy leaves the database closed: it is opened again.
+        If conn Is Nothing Then BaglantıAc()
+        If SaveFD IsNot Nothing Then SaveFD.Dispose()
     End Sub
 End Class
