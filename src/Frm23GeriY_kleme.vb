@@ -22,11 +22,12 @@ Public Class Frm23GeriYükleme
 
             YedekYolu = YeniYedekYolu
             BaglantıKapat()
-            ' The current database is deleted first because File.Copy without overwrite fails when
-            ' the destination exists. The connection is closed above before the file is touched.
+            ' The backup is copied beside the current database first; the current database is deleted
+            ' only after that copy succeeds. The connection is closed above before the file is touched.
+            System.IO.File.Copy(YedekYolu, mdbYolu & ".tmp", True)
             System.IO.File.Delete(mdbYolu)
 
-            System.IO.File.Copy(YedekYolu, (mdbYolu))
+            System.IO.File.Move(mdbYolu & ".tmp", (mdbYolu))
 
             BaglantıAc()
             TablolarınKontrolü()
