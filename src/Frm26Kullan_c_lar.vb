@@ -119,8 +119,6 @@ TekrarEvrak:
         Try
             Dim fvarmi As Boolean = File.Exists(kayıteklsrcyol)
             If fvarmi = True Then
-                Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(kayıteklsrcyol)
-                proc.Kill()
                 File.Delete(kayıteklsrcyol)
             End If
         Catch ex As Exception
