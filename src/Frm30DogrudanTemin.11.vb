@@ -27,8 +27,6 @@ tekrar:
         Try
             If File.Exists(asil) Then
 
-                Dim oku = System.Diagnostics.Process.Start(asil)
-                oku.Kill()
                 File.Delete(asil)
 
             End If
