@@ -199,6 +199,7 @@ Partial Public Class Frm30DogrudanTemin
         If rs0.EOF And rs0.BOF = True Then
         Else
             rs0.MoveFirst()
+            Try
             Do While rs0.EOF <> True
                 sütunicerik = satırsrs.ToString
                 sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font6))
@@ -262,6 +263,13 @@ Partial Public Class Frm30DogrudanTemin
                 GENELTOPLAM += TOPLAM_tutar
                 rs0.MoveNext()
             Loop
+            Catch ex As Exception
+                rs0.Close()
+                rs0 = Nothing
+                pdfDoc.Close()
+                belgeAkışı.Close()
+                Throw
+            End Try
         End If
 50:
         ' Closed whether or not any rows were found.
