@@ -1,6 +1,7 @@
 Imports System.ComponentModel
 Partial Public Class Frm30DogrudanTemin
     Inherits Form
+    Private xAltKayıtHatası As Boolean
 
     Sub YaklaşıkMaliyetHesapla()
         Dim xToplam As Double = 0
@@ -28,7 +29,7 @@ Partial Public Class Frm30DogrudanTemin
         Else
             rs0.MoveFirst()
             Do While rs0.EOF = False
-                xMiktar = xMiktar + CDbl(rs0.Fields("miktar").Value & "")
+                If rs0.Fields("miktar").Value & "" <> "" Then xMiktar = xMiktar + CDbl(rs0.Fields("miktar").Value & "")
                 rs0.MoveNext()
             Loop
         End If
@@ -93,14 +94,15 @@ Partial Public Class Frm30DogrudanTemin
         rs.Close()
         rs = Nothing
         ' These two have their own error handlers, so a failure inside them shows its own message
-        ' and this method still goes on to the completion message.
+        ' and this method then skips the completion message.
+        xAltKayıtHatası = False
         DTmalzemeKaydet(xDTseriNo)
         DTfirmaKaydet(xDTseriNo)
         DTYükle()
-        MsgBox("KAYIT TAMAMLANDI.", MsgBoxStyle.Information, "BİLGİ")
+        If Not xAltKayıtHatası Then MsgBox("KAYIT TAMAMLANDI.", MsgBoxStyle.Information, "BİLGİ")
         Exit Sub
 L0:
-        rs.Close()
+        If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         rs = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
@@ -129,7 +131,8 @@ L0:
         rs = Nothing
         Exit Sub
 L0:
-        rs.Close()
+        xAltKayıtHatası = True
+        If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         rs = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
@@ -155,7 +158,8 @@ L0:
         rs = Nothing
         Exit Sub
 L0:
-        rs.Close()
+        xAltKayıtHatası = True
+        If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         rs = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
@@ -353,6 +357,8 @@ L0:
         rs2 = New ADODB.Recordset
         rs2.Open(SQLStr, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If rs2.EOF And rs2.BOF Then
+            rs2.Close()
+            rs2 = Nothing
             Exit Sub
         End If
         rs2.MoveFirst()
@@ -382,6 +388,8 @@ L0:
         rs2 = Nothing
         Exit Sub
 L0:
+        If rs2 IsNot Nothing AndAlso rs2.State <> ADODB.ObjectStateEnum.adStateClosed Then rs2.Close()
+        rs2 = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
     Sub TxtTemizleFirma()
