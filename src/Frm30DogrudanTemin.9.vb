@@ -208,8 +208,10 @@ Partial Public Class Frm30DogrudanTemin
         Dim table2 As PdfPTable, k As Integer, miktart As Double, toptut As Double
         sorgu = "select * from firma"
         rs0 = New ADODB.Recordset : rs0.Open(sorgu, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        ' With no firma rows, block2, the item header and table2 are not built in this branch.
+        ' With no firma rows, block2 and the item header are not built in this branch, and table2
+        ' holds only the TOPLAM row.
         If rs0.EOF And rs0.BOF Then
+            table2 = New PdfPTable(8)
         Else
             rs0.MoveFirst()
             Do While Not rs0.EOF
@@ -461,7 +463,7 @@ Partial Public Class Frm30DogrudanTemin
                     Cell.BorderWidth = 0.2
                     table2.AddCell(Cell)
                     'miktar
-                    miktart = miktart + CDbl(rs0.Fields("miktar").Value & "")
+                    miktart = miktart + Sayı(rs0.Fields("miktar").Value)
                     s = rs0.Fields("miktar").Value & ""
                     Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
@@ -470,7 +472,7 @@ Partial Public Class Frm30DogrudanTemin
                     Cell.BorderWidth = 0.2
                     table2.AddCell(Cell)
                     'birim fiyatı
-                    birimfiyatt = (rs0.Fields("fiyat").Value & "")
+                    birimfiyatt = Sayı(rs0.Fields("fiyat").Value)
                     s = birimfiyatt.ToString("N")
                     Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
@@ -479,7 +481,7 @@ Partial Public Class Frm30DogrudanTemin
                     Cell.BorderWidth = 0.2
                     table2.AddCell(Cell)
                     'Kdv oranı
-                    kdvtutar = (rs0.Fields("kdvoranı").Value & "")
+                    kdvtutar = Sayı(rs0.Fields("kdvoranı").Value)
                     s = kdvtutar.ToString("N")
                     Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
@@ -488,7 +490,7 @@ Partial Public Class Frm30DogrudanTemin
                     Cell.BorderWidth = 0.2
                     table2.AddCell(Cell)
                     'tutarı
-                    tutar = (rs0.Fields("tutar").Value & "")
+                    tutar = Sayı(rs0.Fields("tutar").Value)
                     s = tutar.ToString("N")
                     Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
