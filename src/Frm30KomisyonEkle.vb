@@ -8,6 +8,7 @@ Public Class Frm30KomisyonEkle
         SQL2 = "select * from dtkomisyonlar where komisyonadi='" & komadi.Replace("'", "''") & "'"
         rs2 = New ADODB.Recordset
         rs2.Open(SQL2, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         ' EOF and BOF are both true only when no row matched the name, so that case adds a new
         ' committee.
         If Not (rs2.EOF And rs2.BOF) Then
@@ -36,8 +37,11 @@ Public Class Frm30KomisyonEkle
             rs2.Fields("Üye5").Value = txtÜye5.Text
             rs2.Update()
         End If
-        rs2.Close()
-        rs2 = Nothing
+        Finally
+            If rs2.EditMode <> ADODB.EditModeEnum.adEditNone Then rs2.CancelUpdate()
+            rs2.Close()
+            rs2 = Nothing
+        End Try
         Me.Close()
     End Sub
 
