@@ -126,10 +126,11 @@ Partial Public Class Frm40Sözlesmeler
 
                     .Rows(satir - 1).Cells(6).Value = rs!fiyat & ""
                     ' The price is converted through its text to a Double and rounded to 2
-                    ' decimals, so 12.3456 becomes 12.35. An empty fiyat makes this conversion
-                    ' fail.
-                    Dim xFiyat As Double = .Rows(satir - 1).Cells(6).Value & ""
-                    .Rows(satir - 1).Cells(6).Value = Math.Round(xFiyat, 2)
+                    ' decimals, so 12.3456 becomes 12.35. An empty fiyat leaves the cell empty.
+                    If .Rows(satir - 1).Cells(6).Value & "" <> "" Then
+                        Dim xFiyat As Double = .Rows(satir - 1).Cells(6).Value & ""
+                        .Rows(satir - 1).Cells(6).Value = Math.Round(xFiyat, 2)
+                    End If
 
                     BtnSatirSil.Enabled = True
                     satir = satir + 1
@@ -240,7 +241,7 @@ Partial Public Class Frm40Sözlesmeler
         Dim pagefont As iTextSharp.text.Font = iTextSharp.text.FontFactory.GetFont("Helvetica", 12, iTextSharp.text.Font.BOLD, iTextSharp.text.BaseColor.BLUE)
         Dim xDeneme As Integer = 0
         Dim DosyaAdi As String = "sözlesme_" & SözNo & "-"
-' If the target file exists, it is opened, its process killed and the file deleted. Any exception
+' If the target file exists, it is deleted. Any exception
 ' raises the numeric suffix and retries with the next name, so a locked "-0" file leads to "-1",
 ' "-2" and so on. The loop ends only when no exception occurs.
 TekrarDene:
@@ -248,8 +249,6 @@ TekrarDene:
         Try
             fileEx = IO.File.Exists(FileNameNEW)
             If fileEx = True Then
-                Dim myprocess As System.Diagnostics.Process = System.Diagnostics.Process.Start(FileNameNEW)
-                myprocess.Kill()
                 IO.File.Delete(FileNameNEW)
             End If
         Catch ex As Exception
