@@ -56,7 +56,7 @@ Module ihaleModül
 
         Exit Sub
 Hata:
-11:     rs.Close()
+11:     If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
 12:     rs = Nothing
 13:     MsgBox(Err.Description.ToString, MsgBoxStyle.MsgBoxHelp, "Hata Uyarısı")
 
@@ -107,6 +107,7 @@ Hata:
         ' Opens and closes connKUL itself and leaves it as Nothing on return, so it must not be
         ' called while other code is still using connKUL.
         BaglantıAcKul()
+        Try
 
         Dim Tsql As String
 
@@ -123,9 +124,14 @@ Hata:
         rs.Fields("tarih").Value = Now()
         rs.Fields("islem").Value = xİslem
         rs.Update()
-        rs.Close()
-        rs = Nothing
-        BaglantıKapatKul()
+        Finally
+            If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
+                If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
+                rs.Close()
+            End If
+            rs = Nothing
+            BaglantıKapatKul()
+        End Try
     End Sub
     '======================================================================================================================
     Public Function BelgeAç(ByVal DosyaYolu As String) As Process
@@ -629,7 +635,7 @@ Hata:
     End Function
     '======================================================================================================================
     Function ParaCevir(ByVal para As Double)
-        If Not IsNumeric(sayi) Then
+        If Not IsNumeric(para) Then
             Return "Hata"
         End If
         ' A whole amount gets only the lira part, as in 150 giving "YüzElli  TL ". Otherwise the
@@ -646,7 +652,7 @@ Hata:
     End Function
     '************************************************************************************************
     Function YaziyaCevir(ByVal para As Double)
-        If Not IsNumeric(sayi) Then
+        If Not IsNumeric(para) Then
             Return "Hata"
         End If
 
