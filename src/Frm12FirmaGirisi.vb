@@ -321,8 +321,6 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
             Try
                 ImzalıPDF = File.Exists(DosyaAdi)
                 If ImzalıPDF = True Then
-                    Dim cmd As System.Diagnostics.Process = System.Diagnostics.Process.Start(DosyaAdi)
-                    cmd.Kill()
                     File.Delete(DosyaAdi)
                 End If
             Catch ex As Exception
@@ -645,7 +643,7 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
 
         'PDF dosyası kullanımdaysa sıradaki dosya adı denenir
         Dim DosyaAdi As String
-        ' An existing file is opened, its process killed and the file deleted. Any exception on
+        ' An existing file is deleted. Any exception on
         ' the way moves on to the next number, e.g. firmalistesi0.pdf then firmalistesi1.pdf. The
         ' loop stops at the first name that is free.
         Do
@@ -653,8 +651,6 @@ hata:   MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA U
             Try
                 dosyavar = File.Exists(DosyaAdi)
                 If dosyavar = True Then
-                    Dim cmd As System.Diagnostics.Process = System.Diagnostics.Process.Start(DosyaAdi)
-                    cmd.Kill()
                     File.Delete(DosyaAdi)
                 End If
             Catch ex As Exception

@@ -542,8 +542,6 @@ Public Class Frm13MalzeemeGirisi
             Try
                 kontrol = IO.File.Exists(KayıtDosyaAdi1)
                 If kontrol = True Then
-                    Dim xProcess = Process.Start(KayıtDosyaAdi1)
-                    xProcess.Kill()
                     IO.File.Delete(KayıtDosyaAdi1)
                 End If
             Catch ex As Exception
@@ -761,8 +759,7 @@ Public Class Frm13MalzeemeGirisi
         Dim sayac As Integer = 0
         Dim dosyaAdı As String = "malzemelistesi"
         Dim dosya_adı As String
-        ' Looks for a usable file name. An existing file is opened, its process killed and the
-        ' file deleted. Any exception, including Start returning Nothing when a viewer is reused,
+        ' Looks for a usable file name. An existing file is deleted. Any exception
         ' moves on to the next number. For example, if malzemelistesi0.pdf is locked,
         ' malzemelistesi1.pdf is used.
         Do
@@ -770,8 +767,6 @@ Public Class Frm13MalzeemeGirisi
             Try
                 kontrol = IO.File.Exists(dosya_adı)
                 If kontrol = True Then
-                    Dim xProcess = Process.Start(dosya_adı)
-                    xProcess.Kill()
                     IO.File.Delete(dosya_adı)
                 End If
             Catch ex As Exception

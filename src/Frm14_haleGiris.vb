@@ -564,10 +564,8 @@ son:
         Dim YaziFont As iTextSharp.text.Font = FontFactory.GetFont("Helvetica", 12, iTextSharp.text.Font.BOLD, BaseColor.BLUE)
         Dim SiraNo As Integer = 0
         Dim dosyavar As Boolean
-' Finds a free output name. If the file exists and cannot be opened, killed and deleted, the
-' suffix goes up by one, so İhale_listesi0.pdf becomes İhale_listesi1.pdf. Any exception moves to
-' the next suffix, including Process.Start returning Nothing for a document handled by an already
-' running viewer.
+' Finds a free output name. If the file exists and cannot be deleted, the
+' suffix goes up by one, so İhale_listesi0.pdf becomes İhale_listesi1.pdf.
 step5:
 10:
         Dim dosyaAd As String = "İhale_listesi"
@@ -575,8 +573,6 @@ step5:
         Try
             dosyavar = File.Exists(pdfBelgeYeri)
             If dosyavar Then
-                Dim Fso As Process = Process.Start(pdfBelgeYeri)
-                Fso.Kill()
                 File.Delete(pdfBelgeYeri)
             End If
         Catch ex As Exception
@@ -810,8 +806,6 @@ step5:
         Try
             yanitlayici = File.Exists(pdfdosyayeri)
             If yanitlayici Then
-                Dim Fso As Process = Process.Start(pdfdosyayeri)
-                Fso.Kill()
                 File.Delete(pdfdosyayeri)
             End If
         Catch ex As Exception

@@ -529,16 +529,14 @@ L0:
         Dim RaporOnDosyaAdi As String
         Dim y As Integer = 0
         RaporOnDosyaAdi = "İhale_maalzeme_listesi"
-        ' Looks for a usable file name. An existing file with the current number is opened, its
-        ' process ended and the file deleted; any exception in that step moves on to the next
+        ' Looks for a usable file name. An existing file with the current number is
+        ' deleted; any exception in that step moves on to the next
         ' number. The loop ends only when a number is free or its file was removed.
         Do
 10:         xRapPath = Application.StartupPath & "\" & RaporOnDosyaAdi & y & ".pdf"
             Try
                 VarMı = File.Exists(xRapPath)
                 If VarMı = True Then
-                    Dim AcikPdf As Process = Process.Start(xRapPath)
-                    AcikPdf.Kill()
                     File.Delete(xRapPath)
                 End If
             Catch ex As Exception
@@ -904,16 +902,14 @@ L0:
         RaporOnDosyaAdi = "ihalemalzemelistesi"
         Dim i As Integer = 1
         Dim pdfDosyaYolu As String
-        ' Same file-name search as in AddHeaderToPDF: an existing file is opened, its process
-        ' ended and the file deleted. On any exception the next number is tried.
+        ' Same file-name search as in AddHeaderToPDF: an existing file is
+        ' deleted. On any exception the next number is tried.
         Do
 10:         pdfDosyaYolu = Application.StartupPath & "\" & RaporOnDosyaAdi & xsayacı & ".pdf"
             Try
                 VarMı = File.Exists(pdfDosyaYolu)
 
                 If VarMı = True Then
-                    Dim AcikPdf As Process = Process.Start(pdfDosyaYolu)
-                    AcikPdf.Kill()
                     File.Delete(pdfDosyaYolu)
                 End If
             Catch ex As Exception

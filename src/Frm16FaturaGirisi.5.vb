@@ -18,9 +18,6 @@ Partial Public Class Frm16FaturaGirisi
             Try
                 Dosyavarmı = System.IO.File.Exists(KayıtDosyaAdi)
                 If Dosyavarmı = True Then
-                    Dim Proc1 As System.Diagnostics.Process
-                    Proc1 = System.Diagnostics.Process.Start(KayıtDosyaAdi)
-                    Proc1.Kill()
                     System.IO.File.Delete(KayıtDosyaAdi)
                 End If
             Catch ex As Exception
@@ -372,9 +369,6 @@ Partial Public Class Frm16FaturaGirisi
             Try
                 Dosyavarmı = System.IO.File.Exists(KayıtDosyaAdi1)
                 If Dosyavarmı = True Then
-                    Dim Proc1 As System.Diagnostics.Process
-                    Proc1 = System.Diagnostics.Process.Start(KayıtDosyaAdi1)
-                    Proc1.Kill()
                     System.IO.File.Delete(KayıtDosyaAdi1)
                 End If
             Catch ex As Exception

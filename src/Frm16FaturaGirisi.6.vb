@@ -295,15 +295,13 @@ Hatatekrar:
         ' PDF Yazdığımız Dosyanın Adı
         PDFTarihDosyaAdi = Application.StartupPath & "\" & TabloAdı & xxx & ".pdf"
 
-        ' Any exception while checking, opening, killing or deleting an existing file sends
+        ' Any exception while checking or deleting an existing file sends
         ' control back to Hatatekrar with the counter raised. The report then moves to the next
         ' name, e.g. fatura-tutarları1.pdf. There is no retry limit.
         Try
             'Pdf dosyası daha önce üretilmiş olabilir o değilse kısmı.
             Varmi = File.Exists(PDFTarihDosyaAdi)
             If Varmi = True Then
-                Dim yenipdf As Process = Process.Start(PDFTarihDosyaAdi)
-                yenipdf.Kill()
                 File.Delete(PDFTarihDosyaAdi)
             End If
         Catch ex As Exception

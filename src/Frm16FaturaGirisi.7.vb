@@ -110,15 +110,13 @@ siradaki:
         Dim DosyaAdi As String
         Dim PDF_ADI As String = "İhale_stok"
 
-' Any exception while replacing an existing file, including from starting or killing the viewer,
+' Any exception while replacing an existing file
 ' moves on to the next numbered name. After this block the chosen name does not exist as a file.
 hata:
 10:     DosyaAdi = Application.StartupPath & "\" & PDF_ADI & i & ".pdf"
         Try
             dosyavarmi = File.Exists(DosyaAdi)
             If dosyavarmi = True Then
-                Dim attachment As System.Diagnostics.Process = System.Diagnostics.Process.Start(DosyaAdi)
-                attachment.Kill()
                 File.Delete(DosyaAdi)
             End If
         Catch ex As Exception
@@ -455,8 +453,6 @@ hata:
         Try
             dosyavarmi = File.Exists(DosyaAdi)
             If dosyavarmi = True Then
-                Dim prc As System.Diagnostics.Process = System.Diagnostics.Process.Start(DosyaAdi)
-                prc.Kill()
                 File.Delete(DosyaAdi)
             End If
         Catch ex As Exception

@@ -553,8 +553,6 @@ Hata1:
                 dosyavarmi = File.Exists(path)
                 ' This uses the same free-name search as YazdirPDF.
                 If dosyavarmi = True Then
-                    Dim pdfdosya = System.Diagnostics.Process.Start(path)
-                    pdfdosya.Kill()
                     System.IO.File.Delete(path)
                 End If
             Catch ex As Exception
@@ -795,12 +793,10 @@ Hata1:
 10:         RaporadiPDF = Application.StartupPath + "\" & dosyaadi & x & ".pdf"
             Try
                 dosyavarmi = File.Exists(RaporadiPDF)
-                ' An existing file is opened and its process killed before deleting. If any step
+                ' An existing file is deleted. If that
                 ' throws, the next number is tried (maliyet-cetveli0.pdf, maliyet-cetveli1.pdf and
                 ' so on).
                 If dosyavarmi = True Then
-                    Dim pdfdosya = System.Diagnostics.Process.Start(RaporadiPDF)
-                    pdfdosya.Kill()
                     System.IO.File.Delete(RaporadiPDF)
                 End If
             Catch ex As Exception

@@ -326,8 +326,6 @@ TekrarFolder:
         Try
             mevcutkontrol = File.Exists(fna)
             If mevcutkontrol = True Then
-                Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start(fna)
-                proc.Kill()
                 File.Delete(fna)
             End If
         Catch ex As Exception

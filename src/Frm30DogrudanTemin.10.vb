@@ -28,8 +28,6 @@ Partial Public Class Frm30DogrudanTemin
 
             Try
                 If System.IO.File.Exists(DosyaAdi) Then
-                    Dim Proc As Process = process.Start(DosyaAdi)
-                    Proc.Kill()
                     System.IO.File.Delete(DosyaAdi)
                 End If
             Catch ex As Exception

@@ -17,13 +17,11 @@ Partial Public Class Frm30DogrudanTemin
         Dim dosya = Application.StartupPath & "\" & dosyayeri & sayı & ".pdf"
         Dim MalzemeTalep As String = DTmalzemeTalep.Value.ToShortDateString
         Try
-            ' If a file with this name exists it is opened, its process ended and the file
+            ' If a file with this name exists it is
             ' deleted. Any exception here, such as the file still being in use, raises the number
             ' and retries: muayene-kabul-tutanagi0.pdf, then ...1.pdf, and so on.
             Varmı = IO.File.Exists(dosya)
             If Varmı = True Then
-                Dim proc = System.Diagnostics.Process.Start(dosya)
-                proc.Kill()
                 IO.File.Delete(dosya)
             End If
         Catch ex As Exception
@@ -491,8 +489,6 @@ Partial Public Class Frm30DogrudanTemin
         Try
             Varmı = File.Exists(Dosya)
             If Varmı = True Then
-                Dim proc = System.Diagnostics.Process.Start(Dosya)
-                proc.Kill()
                 File.Delete(Dosya)
             End If
         Catch ex As Exception

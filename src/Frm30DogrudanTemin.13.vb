@@ -112,8 +112,6 @@ repeat:
         Try
             IsExists = File.Exists(adres)
             If IsExists Then
-                Dim stp As Process = Process.Start(adres)
-                stp.Kill()
                 System.IO.File.Delete(adres)
             End If
         Catch ex As Exception

@@ -25,9 +25,6 @@ Partial Public Class Frm30DogrudanTemin
             t = File.Exists(dosyaYolu0)
             If t Then
 
-                Dim Proc As System.Diagnostics.Process
-                Proc = Process.Start(dosyaYolu0)
-                Proc.Kill()
                 File.Delete(dosyaYolu0)
             End If
         Catch ex As Exception

@@ -23,12 +23,10 @@ Partial Public Class Frm30DogrudanTemin
             tr = DTmalzemeTalep.Value.ToShortDateString
             Try
                 If System.IO.File.Exists(dosyaAdi) Then
-                    Dim p1 As Process = System.Diagnostics.Process.Start(dosyaAdi)  'açık ise kapatıp siliyoruz
-                    p1.Kill()
                     System.IO.File.Delete(dosyaAdi) 'sonra silip yenisi oluşturuluyor.
                 End If
             Catch ex As Exception
-                ' Any failure while starting, killing or deleting moves on to the next number.
+                ' Any failure while deleting moves on to the next number.
                 no += 1
                 Continue Do
             End Try

@@ -26,9 +26,8 @@ AdimTekrar:
 
         dosyavar1 = File.Exists(KayıtDosyaAdi)
         If dosyavar1 = True Then
-            ' An existing file is opened in its default viewer, that process is killed, and the
-            ' file is deleted. If the delete fails, the error moves on to the next number.
-            Dim kapat = Process.Start(KayıtDosyaAdi) : kapat.Kill() : System.IO.File.Delete(KayıtDosyaAdi)
+            ' An existing file is deleted. If the delete fails, the error moves on to the next number.
+            System.IO.File.Delete(KayıtDosyaAdi)
         End If
 
         ' From here on, errors show a message and remove the partly written file.
@@ -312,7 +311,7 @@ AdimTekrar:
 
         dosyavar = File.Exists(KayıtDosyaAdisl)
         If dosyavar = True Then
-            Dim kapat = Process.Start(KayıtDosyaAdisl) : kapat.Kill() : System.IO.File.Delete(KayıtDosyaAdisl)
+            System.IO.File.Delete(KayıtDosyaAdisl)
         End If
 
         ' The output name is settled, so later errors go back to the caller instead of retrying.
@@ -578,7 +577,7 @@ AdimTekrar:
 
         dosyavar = File.Exists(KayıtDosyaAdi)
         If dosyavar = True Then
-            Dim kapat = Process.Start(KayıtDosyaAdi) : kapat.Kill() : System.IO.File.Delete(KayıtDosyaAdi)
+            System.IO.File.Delete(KayıtDosyaAdi)
         End If
 
         ' Errors from here on go back to the caller.

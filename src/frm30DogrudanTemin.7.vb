@@ -22,15 +22,12 @@ Partial Public Class Frm30DogrudanTemin
         ''''bu 10 etiketli kısmı silmeyiniz
 10:     dosyaAdi = Application.StartupPath & "\" & dosyaismi & dosyayaz & ".pdf"
         MalzemeTalepTarihi = DTmalzemeTalep.Value.ToShortDateString
-        ' If the file exists, the viewer opened for it is killed and the file is deleted. Any
-        ' exception from these steps is caught and the next suffix is tried, so the loop ends only
+        ' If the file exists, it is deleted. Any
+        ' exception from this step is caught and the next suffix is tried, so the loop ends only
         ' on a name that is absent or could be deleted.
         Try
             DosyaAciksa = System.IO.File.Exists(dosyaAdi)
             If DosyaAciksa = True Then
-                Dim prc As System.Diagnostics.Process
-                prc = Process.Start(dosyaAdi)
-                prc.Kill()
                 File.Delete(dosyaAdi)
             End If
         Catch ex As Exception
