@@ -127,10 +127,14 @@ Hata:
             MsgBox("Veritabanı Yedekleme İşlemi Tamamlandı.", vbInformation, "BİLGİ")
 
         End If
+        saveDialog.Dispose()
         Exit Sub
 Hata:
         YedekHatası = True
         Call RealHata(Err.Number, Err.Description)
+        ' A failed copy leaves the database closed: it is opened again.
+        If conn Is Nothing Then BaglantıAc()
+        If saveDialog IsNot Nothing Then saveDialog.Dispose()
     End Sub
 
     Private Sub CheckBox3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox3.CheckedChanged

@@ -35,8 +35,12 @@ Public Class Frm23GeriYükleme
             MsgBox("Veritabanı geri yükleme işlemi tamamlandı.", MsgBoxStyle.Information, "BİLGİ")
         End If
 
+        OpenFD.Dispose()
         Exit Sub
 Hata:
         RealHata(Err.Number, Err.Description)
+        ' A failed copy leaves the database closed: it is opened again.
+        If conn Is Nothing Then BaglantıAc()
+        If OpenFD IsNot Nothing Then OpenFD.Dispose()
     End Sub
 End Class
