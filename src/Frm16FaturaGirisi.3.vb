@@ -247,7 +247,7 @@ atla:
             KDV = KDVoranıAl(.Rows(xRowindex).Cells(1).Value)
             İhaleMiktarı = CDbl(.Rows(xRowindex).Cells(4).Value)
             YapılanMiktar = CDbl(.Rows(xRowindex).Cells(5).Value)
-            AlımMiktarı = CDbl(.Rows(xRowindex).Cells(7).Value)
+            AlımMiktarı = Sayı(.Rows(xRowindex).Cells(7).Value)
             BirimFiyat = CDbl(.Rows(xRowindex).Cells(8).Value)
 
             KalanMiktar = İhaleMiktarı - (YapılanMiktar + AlımMiktarı)

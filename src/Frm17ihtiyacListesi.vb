@@ -351,10 +351,10 @@ Hata1:
             If .Rows(xRowindex).Cells(8).Value & "" = "" Then .Rows(xRowindex).Cells(8).Value = "0"
             If .Rows(xRowindex).Cells(9).Value & "" = "" Then .Rows(xRowindex).Cells(9).Value = "0"
             If .Rows(xRowindex).Cells(10).Value & "" = "" Then .Rows(xRowindex).Cells(10).Value = "0"
-            TmpMiktar = .Rows(xRowindex).Cells(5).Value
-            TmpFirma1 = .Rows(xRowindex).Cells(6).Value
-            TmpFirma2 = .Rows(xRowindex).Cells(7).Value
-            TmpFirma3 = .Rows(xRowindex).Cells(8).Value
+            TmpMiktar = Sayı(.Rows(xRowindex).Cells(5).Value)
+            TmpFirma1 = Sayı(.Rows(xRowindex).Cells(6).Value)
+            TmpFirma2 = Sayı(.Rows(xRowindex).Cells(7).Value)
+            TmpFirma3 = Sayı(.Rows(xRowindex).Cells(8).Value)
             ' The sum is always divided by three, so a firm left at 0 pulls the average down.
             ' Example: prices 10, 12 and 14 give 12, and a quantity of 5 gives a total of 60.
             OrtBirimMaliyet = (TmpFirma1 + TmpFirma2 + TmpFirma3) / 3

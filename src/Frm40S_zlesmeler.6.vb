@@ -272,7 +272,7 @@ Devam1:
     Private Sub GridMalzemeler_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GridMalzemeler.CellEndEdit
         With GridMalzemeler
 
-            Dim deger As Double = CDbl(.Rows(.CurrentCell.RowIndex).Cells(6).Value)
+            Dim deger As Double = Sayı(.Rows(.CurrentCell.RowIndex).Cells(6).Value)
             .Rows(.CurrentCell.RowIndex).Cells(6).Value = Math.Round(deger, 2)
 
         End With
