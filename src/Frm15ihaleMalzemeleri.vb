@@ -336,7 +336,7 @@ L0:
             For i As Integer = 0 To .Rows.Count - 1
                 VeriSil(İhlKayıtNo, .Rows(i).Cells(3).Value.ToString)
                 ' Column 8 is tutar; rows with a zero amount are not stored.
-                If Val(.Rows(i).Cells(8).Value) = 0 Then
+                If Sayı(.Rows(i).Cells(8).Value) = 0 Then
                     Continue For
                 End If
                 rs.AddNew()
