@@ -174,7 +174,7 @@ hata:
                 AX_GridFirmalarGrid.Rows(xRindex).Cells(1).Value = True
                 ' The stored price is rounded to 2 places, e.g. 3.14159 becomes 3.14; if several
                 ' rows match, the last price is kept.
-                AX_GridFirmalarGrid.Rows(xRindex).Cells(6).Value = Math.Round(CDbl(rs0.Fields("fiyat").Value & ""), 2)
+                AX_GridFirmalarGrid.Rows(xRindex).Cells(6).Value = Math.Round(Sayı(rs0.Fields("fiyat").Value), 2)
                 rs0.MoveNext()
             Loop
         End If
