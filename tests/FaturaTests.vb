@@ -60,6 +60,18 @@ Public Class FaturaTests
     End Sub
 
     <Fact>
+    Public Sub Stok_IhaleMiktariAsilincaDurumuLimitAsimi()
+        Aç()
+        FaturaKaydet("FTR1", "110")
+        Cevapla(Sub() frm.BtnStokYazdir.PerformClick())
+        Assert.Equal("LİMİT AŞIMI", frm.GridStok.Rows(0).Cells(8).Value)
+        ' Past the 20 percent allowed over the tender quantity.
+        FaturaKaydet("FTR2", "15")
+        Cevapla(Sub() frm.BtnStokYazdir.PerformClick())
+        Assert.Equal("İHALE LİMİTİNİ AŞTINIZ", frm.GridStok.Rows(0).Cells(8).Value)
+    End Sub
+
+    <Fact>
     Public Sub FaturaRaporlari_Detay_Tutarlar_Stok()
         Aç()
         FaturaKaydet("FTR10", "50")

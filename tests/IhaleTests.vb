@@ -95,12 +95,39 @@ Public Class IhaleTests
     End Sub
 
     <Fact>
-    Public Sub IhaleMalzemeleri_BitenIhaledeKaydedilemez()
+    Public Sub IhaleMalzemeleri_BitenIhaledeKaydedilemez_Silinemez()
         Aç()
         Dim mlz As New Frm15ihaleMalzemeleri("2025/9", "AÇIK İHALE", "Eski", "", "", "", "", {"GIDA"}, "SONA ERDİ")
         mlz.Show()
         Assert.False(mlz.BtnKaydet.Enabled)
         Assert.False(mlz.BtnSil.Enabled)
+        ' Ticking the rows does not let them be deleted either.
+        mlz.CBoxTümü.Checked = True
+        Assert.False(mlz.BtnSil.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub IhaleMalzemeleri_VirgulluKulturde_BirdenAzTutarYenidenKaydedilir()
+        Dim kültür = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("tr-TR")
+        Try
+            Aç()
+            Kaydet("2026/1", "Gıda alımı", Today, Today.AddDays(30))
+            Dim mlz As New Frm15ihaleMalzemeleri("2026/1", "AÇIK İHALE", "Gıda alımı", "F1-Alfa", "", "", "30", {"GIDA"}, "DEVAM EDİYOR")
+            mlz.Show()
+            Gir(mlz.GridMalzemeler, 0, 6, "0,5")
+            Gir(mlz.GridMalzemeler, 0, 7, "1")
+            Cevapla(Sub() mlz.BtnKaydet.PerformClick())
+            mlz.Close()
+            ' Reopened, the amount of 0,5 is read back as it is: the row counts and is saved again.
+            mlz = New Frm15ihaleMalzemeleri("2026/1", "AÇIK İHALE", "Gıda alımı", "F1-Alfa", "", "", "30", {"GIDA"}, "DEVAM EDİYOR")
+            mlz.Show()
+            Assert.Equal("GİRİŞ YAPILAN : 1", mlz.LBLaçıklama2.Text)
+            Cevapla(Sub() mlz.BtnKaydet.PerformClick())
+            Assert.Equal("0,5", Satırlar("select * from ihalemalzeme").Single()("tutar"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = kültür
+        End Try
     End Sub
 
     <Fact>

@@ -62,5 +62,14 @@ Public Class YedekTests
         geri.Show()
         Assert.Equal({"YEDEK VERİ TABANI KAYDET", "BİLGİ"}, Cevapla(Sub() geri.BtnYedekle.PerformClick(), DosyaSeç(yedek)))
         Assert.Equal("F1", Satırlar("select * from firma").Single()("kodu"))
+
+        ' The running database itself chosen as the backup or the restored file loses nothing.
+        Dim veritabanı = Path.Combine(Application.StartupPath, "dataitkp.mdb")
+        frm = New Frm22Yedekleme
+        frm.Show()
+        Assert.Equal({"YEDEK VERİ TABANI KAYDET", "Save", "HATA UYARISI"}, Cevapla(Sub() frm.BtnYedekle.PerformClick(), DosyaSeç(veritabanı), Evet))
+        Assert.Equal("F1", Satırlar("select * from firma").Single()("kodu"))
+        Assert.Equal({"YEDEK VERİ TABANI KAYDET", "BİLGİ"}, Cevapla(Sub() geri.BtnYedekle.PerformClick(), DosyaSeç(veritabanı)))
+        Assert.Equal("F1", Satırlar("select * from firma").Single()("kodu"))
     End Sub
 End Class
