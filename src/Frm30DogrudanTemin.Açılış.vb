@@ -81,7 +81,6 @@ Partial Public Class Frm30DogrudanTemin
     ''' column shows 1 to 6.
     ''' </summary>
     Public Sub GridKomisyonÜyeleriDüzenle()
-        Dim GridKon As DataGridView = Me.GridKomisyonÜyeleri
         Dim sira() As String, grup As String
         For i As Integer = 0 To 5
             sira = New String() {(i + 1).ToString()}
@@ -89,16 +88,15 @@ Partial Public Class Frm30DogrudanTemin
             If i = 0 Then grup = "Başkan"
             ' Rows are appended, so a second call would add six more, while Rows(i) would still
             ' address the first six.
-            GridKon.Rows.Add(sira)
+            GridKomisyonÜyeleri.Rows.Add(sira)
             ' Column index 1 must exist, so the grid needs at least two columns.
-            GridKon.Rows(i).Cells(1).Value = grup
+            GridKomisyonÜyeleri.Rows(i).Cells(1).Value = grup
         Next
 
         ' Sorting is turned off so the chair stays in row 0 and each row index keeps its role.
-        For i As Integer = 0 To GridKon.ColumnCount - 1
-            GridKon.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
+        For i As Integer = 0 To GridKomisyonÜyeleri.ColumnCount - 1
+            GridKomisyonÜyeleri.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
-        GridKon = Nothing
 
     End Sub
 

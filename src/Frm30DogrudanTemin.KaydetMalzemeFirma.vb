@@ -186,14 +186,11 @@ L0:
     End Sub
 
     Private Sub Gridihaleler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Gridihaleler.CellClick
-        Dim xDataGridView As DataGridView
-        xDataGridView = Gridihaleler
-        Rowindex = xDataGridView.CurrentCell.RowIndex
+        Rowindex = Gridihaleler.CurrentCell.RowIndex
         ' Column 1 of this list holds the serial, and the form-level DTserino is set from it for
         ' later calculations and saves.
-        DTserino = xDataGridView.Rows(Rowindex).Cells(1).Value.ToString
+        DTserino = Gridihaleler.Rows(Rowindex).Cells(1).Value.ToString
         DTSeç(DTserino)
-        xDataGridView = Nothing
     End Sub
 
 
@@ -213,49 +210,40 @@ L0:
     End Sub
 
     Private Sub GridMalzemeler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridMalzemeler.CellClick
-        Dim xDataGridView As DataGridView
-        xDataGridView = GridMalzemeler
         ' A negative row index is a header click and is ignored.
         If e.RowIndex < 0 Then
             Exit Sub
         End If
         If e.ColumnIndex = 1 Then
-            xDataGridView(e.ColumnIndex, e.RowIndex).Style.BackColor = xDataGridView(1, e.RowIndex).Style.BackColor
+            GridMalzemeler(e.ColumnIndex, e.RowIndex).Style.BackColor = GridMalzemeler(1, e.RowIndex).Style.BackColor
             ' The tick is toggled here in code on any click in column 1. Convert.ToBoolean turns
             ' an empty cell into False, so the first click ticks it.
-            xDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Not Convert.ToBoolean(xDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
-            If Convert.ToBoolean(xDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).EditedFormattedValue) Then
+            GridMalzemeler.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Not Convert.ToBoolean(GridMalzemeler.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+            If Convert.ToBoolean(GridMalzemeler.Rows(e.RowIndex).Cells(e.ColumnIndex).EditedFormattedValue) Then
             End If
             MalzemeSecimi()
         End If
-        xDataGridView = Nothing
     End Sub
     Private Sub CBoxTümü_CheckedChanged(sender As Object, e As EventArgs) Handles CBoxMalzemeSeçTümü.CheckedChanged
-        Dim xDataGridView As DataGridView
-        xDataGridView = GridMalzemeler
         If CBoxMalzemeSeçTümü.Checked = True Then
-            For i = 0 To xDataGridView.Rows.Count - 1
-                xDataGridView.Rows(i).Cells(1).Value = True
+            For i = 0 To GridMalzemeler.Rows.Count - 1
+                GridMalzemeler.Rows(i).Cells(1).Value = True
             Next
         Else
-            For i = 0 To xDataGridView.Rows.Count - 1
-                xDataGridView.Rows(i).Cells(1).Value = False
+            For i = 0 To GridMalzemeler.Rows.Count - 1
+                GridMalzemeler.Rows(i).Cells(1).Value = False
             Next
         End If
-        xDataGridView = Nothing
         ' Row colours follow the ticks after all rows are set.
         MalzemeSecimi()
     End Sub
     Sub MalzemeSecimi()
-        Dim xDataGridView As DataGridView
-        xDataGridView = GridMalzemeler
-        For i = 0 To xDataGridView.Rows.Count - 1
-            xDataGridView.Rows(i).DefaultCellStyle.BackColor = Color.White
-            If xDataGridView.Rows(i).Cells(1).Value = True Then
-                xDataGridView.Rows(i).DefaultCellStyle.BackColor = Color.LightBlue
+        For i = 0 To GridMalzemeler.Rows.Count - 1
+            GridMalzemeler.Rows(i).DefaultCellStyle.BackColor = Color.White
+            If GridMalzemeler.Rows(i).Cells(1).Value = True Then
+                GridMalzemeler.Rows(i).DefaultCellStyle.BackColor = Color.LightBlue
             End If
         Next
-        xDataGridView = Nothing
     End Sub
 
     Sub FirmaSecimi()
@@ -268,41 +256,35 @@ L0:
         CBoxMaliyet1.Items.Clear()
         CBoxMaliyet2.Items.Clear()
         CBoxMaliyet3.Items.Clear()
-        Dim xDataGridView As DataGridView
-        xDataGridView = GridFirmalar
-        For i = 0 To xDataGridView.Rows.Count - 1
-            xDataGridView.Rows(i).DefaultCellStyle.BackColor = Color.White
+        For i = 0 To GridFirmalar.Rows.Count - 1
+            GridFirmalar.Rows(i).DefaultCellStyle.BackColor = Color.White
             ' Checked firms feed the contractor list and the three offer lists, and unchecked
             ' firms feed the three cost lists, so a firm is never offered both as a bidder and as
             ' a cost source. Each item is "code-name", the form FirmaSeç matches on.
-            If xDataGridView.Rows(i).Cells(1).Value = True Then
-                xDataGridView.Rows(i).DefaultCellStyle.BackColor = Color.LightBlue
-                CBoxYükleniciFirma.Items.Add(xDataGridView.Rows(i).Cells(2).Value & "-" & xDataGridView.Rows(i).Cells(3).Value)
-                CBoxTeklif1.Items.Add(xDataGridView.Rows(i).Cells(2).Value & "-" & xDataGridView.Rows(i).Cells(3).Value)
-                CBoxTeklif2.Items.Add(xDataGridView.Rows(i).Cells(2).Value & "-" & xDataGridView.Rows(i).Cells(3).Value)
-                CBoxTeklif3.Items.Add(xDataGridView.Rows(i).Cells(2).Value & "-" & xDataGridView.Rows(i).Cells(3).Value)
+            If GridFirmalar.Rows(i).Cells(1).Value = True Then
+                GridFirmalar.Rows(i).DefaultCellStyle.BackColor = Color.LightBlue
+                CBoxYükleniciFirma.Items.Add(GridFirmalar.Rows(i).Cells(2).Value & "-" & GridFirmalar.Rows(i).Cells(3).Value)
+                CBoxTeklif1.Items.Add(GridFirmalar.Rows(i).Cells(2).Value & "-" & GridFirmalar.Rows(i).Cells(3).Value)
+                CBoxTeklif2.Items.Add(GridFirmalar.Rows(i).Cells(2).Value & "-" & GridFirmalar.Rows(i).Cells(3).Value)
+                CBoxTeklif3.Items.Add(GridFirmalar.Rows(i).Cells(2).Value & "-" & GridFirmalar.Rows(i).Cells(3).Value)
             Else
-                CBoxMaliyet1.Items.Add(xDataGridView.Rows(i).Cells(2).Value & "-" & xDataGridView.Rows(i).Cells(3).Value)
-                CBoxMaliyet2.Items.Add(xDataGridView.Rows(i).Cells(2).Value & "-" & xDataGridView.Rows(i).Cells(3).Value)
-                CBoxMaliyet3.Items.Add(xDataGridView.Rows(i).Cells(2).Value & "-" & xDataGridView.Rows(i).Cells(3).Value)
+                CBoxMaliyet1.Items.Add(GridFirmalar.Rows(i).Cells(2).Value & "-" & GridFirmalar.Rows(i).Cells(3).Value)
+                CBoxMaliyet2.Items.Add(GridFirmalar.Rows(i).Cells(2).Value & "-" & GridFirmalar.Rows(i).Cells(3).Value)
+                CBoxMaliyet3.Items.Add(GridFirmalar.Rows(i).Cells(2).Value & "-" & GridFirmalar.Rows(i).Cells(3).Value)
             End If
         Next
-        xDataGridView = Nothing
     End Sub
 
     Private Sub CBoxFirmaSeçTümü_CheckedChanged(sender As Object, e As EventArgs) Handles CBoxFirmaSeçTümü.CheckedChanged
-        Dim xDataGridView As DataGridView
-        xDataGridView = GridFirmalar
         If CBoxFirmaSeçTümü.Checked = True Then
-            For i = 0 To xDataGridView.Rows.Count - 1
-                xDataGridView.Rows(i).Cells(1).Value = True
+            For i = 0 To GridFirmalar.Rows.Count - 1
+                GridFirmalar.Rows(i).Cells(1).Value = True
             Next
         Else
-            For i = 0 To xDataGridView.Rows.Count - 1
-                xDataGridView.Rows(i).Cells(1).Value = False
+            For i = 0 To GridFirmalar.Rows.Count - 1
+                GridFirmalar.Rows(i).Cells(1).Value = False
             Next
         End If
-        xDataGridView = Nothing
         FirmaSecimi()
     End Sub
 
@@ -311,18 +293,15 @@ L0:
     End Sub
 
     Private Sub GridFirmalar_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridFirmalar.CellClick
-        Dim xDataGridView As DataGridView
-        xDataGridView = GridFirmalar
         If e.RowIndex < 0 Then
             Exit Sub
         End If
         If e.ColumnIndex = 1 Then
-            xDataGridView(e.ColumnIndex, e.RowIndex).Style.BackColor = xDataGridView(1, e.RowIndex).Style.BackColor
-            xDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Not Convert.ToBoolean(xDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
-            If Convert.ToBoolean(xDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).EditedFormattedValue) Then
+            GridFirmalar(e.ColumnIndex, e.RowIndex).Style.BackColor = GridFirmalar(1, e.RowIndex).Style.BackColor
+            GridFirmalar.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Not Convert.ToBoolean(GridFirmalar.Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+            If Convert.ToBoolean(GridFirmalar.Rows(e.RowIndex).Cells(e.ColumnIndex).EditedFormattedValue) Then
             End If
         End If
-        xDataGridView = Nothing
         ' Lists are rebuilt on every non-header click, even outside the tick column.
         FirmaSecimi()
     End Sub

@@ -14,9 +14,7 @@ Partial Public Class Frm30DogrudanTemin
         BtnSil.Enabled = False
 
         Dim Kayitno As Integer
-        Dim With1 As DataGridView
-        With1 = GridFirmalar
-        With1.Rows.Clear()
+        GridFirmalar.Rows.Clear()
         CBoxTeklif1.Items.Clear()
         CBoxTeklif2.Items.Clear()
         CBoxTeklif3.Items.Clear()
@@ -30,14 +28,14 @@ Partial Public Class Frm30DogrudanTemin
         Else
             rs.MoveFirst()
             Do While Not rs.EOF
-                Kayitno = With1.Rows.Count + 1
+                Kayitno = GridFirmalar.Rows.Count + 1
 
-                With1.Rows.Add(New String() {Kayitno.ToString})
-                With1.Rows(Kayitno - 1).Cells(1).Value = False
+                GridFirmalar.Rows.Add(New String() {Kayitno.ToString})
+                GridFirmalar.Rows(Kayitno - 1).Cells(1).Value = False
                 ' Appending "" turns a DBNull field into an empty string, so the cell never holds
                 ' DBNull.
-                With1.Rows(Kayitno - 1).Cells(2).Value = rs.Fields("kodu").Value & ""
-                With1.Rows(Kayitno - 1).Cells(3).Value = rs.Fields("adi").Value & ""
+                GridFirmalar.Rows(Kayitno - 1).Cells(2).Value = rs.Fields("kodu").Value & ""
+                GridFirmalar.Rows(Kayitno - 1).Cells(3).Value = rs.Fields("adi").Value & ""
 
                 ' CBoxMaliyet1-3 are not cleared here, so callers clear them first. TxtTemizle
                 ' does this; otherwise each call appends another full copy of the list.
@@ -53,11 +51,10 @@ Partial Public Class Frm30DogrudanTemin
         rs = Nothing
         ' Sorting scrambles the row numbers written in the loop, so column 0 is renumbered 1..n
         ' afterwards.
-        With1.Sort(With1.Columns(2), ListSortDirection.Ascending)
-        For Sn = 0 To With1.Rows.Count - 1
-            With1.Rows(Sn).Cells(0).Value = Sn + 1
+        GridFirmalar.Sort(GridFirmalar.Columns(2), ListSortDirection.Ascending)
+        For Sn = 0 To GridFirmalar.Rows.Count - 1
+            GridFirmalar.Rows(Sn).Cells(0).Value = Sn + 1
         Next
-        With1 = Nothing
 
 
     End Sub
@@ -73,64 +70,55 @@ Partial Public Class Frm30DogrudanTemin
         Dim _size As Drawing.Size
         _size = New Drawing.Size
 
-        Dim With1 As DataGridView
-        With1 = GridMalzemeler
 
-        If With1.Columns.Count < 2 Then Exit Sub
+        If GridMalzemeler.Columns.Count < 2 Then Exit Sub
 
-        _rect = With1.GetColumnDisplayRectangle(1, False).Location
+        _rect = GridMalzemeler.GetColumnDisplayRectangle(1, False).Location
         ' GetColumnDisplayRectangle is relative to the grid, so adding the grid's Location moves
         ' it into the grid's container. The overlay controls must share that container to line up.
-        _rect.X = _rect.X + With1.Location.X
+        _rect.X = _rect.X + GridMalzemeler.Location.X
         ' The 2 px downward shift and the 4 px height reduction keep the overlay inside the header
         ' cell border.
-        _rect.Y = _rect.Y + With1.Location.Y + 2
+        _rect.Y = _rect.Y + GridMalzemeler.Location.Y + 2
 
-        _size.Height = With1.Columns(1).HeaderCell.Size.Height - 4
-        _size.Width = With1.Columns(1).HeaderCell.Size.Width
+        _size.Height = GridMalzemeler.Columns(1).HeaderCell.Size.Height - 4
+        _size.Width = GridMalzemeler.Columns(1).HeaderCell.Size.Width
 
         CBoxMalzemeSeçTümü.Location = _rect
         CBoxMalzemeSeçTümü.Size = _size
         CBoxMalzemeSeçTümü.Visible = True
 
 
-        With1 = Nothing
 
-        Dim With2 As DataGridView
-        With2 = GridMalzemeler
-        If With2.Columns.Count < 2 Then Exit Sub
+        If GridMalzemeler.Columns.Count < 2 Then Exit Sub
 
-        _rect = With2.GetColumnDisplayRectangle(4, False).Location
-        _rect.X = _rect.X + With2.Location.X
-        _rect.Y = _rect.Y + With2.Location.Y + 2
+        _rect = GridMalzemeler.GetColumnDisplayRectangle(4, False).Location
+        _rect.X = _rect.X + GridMalzemeler.Location.X
+        _rect.Y = _rect.Y + GridMalzemeler.Location.Y + 2
 
-        _size.Height = With2.Columns(4).HeaderCell.Size.Height - 4
-        _size.Width = With2.Columns(4).HeaderCell.Size.Width
+        _size.Height = GridMalzemeler.Columns(4).HeaderCell.Size.Height - 4
+        _size.Width = GridMalzemeler.Columns(4).HeaderCell.Size.Width
 
         TxtMalzemeAdi.Location = _rect
         TxtMalzemeAdi.Size = _size
         TxtMalzemeAdi.Visible = True
 
 
-        With2 = Nothing
 
-        Dim With3 As DataGridView
-        With3 = GridFirmalar
-        If With3.Columns.Count < 2 Then Exit Sub
+        If GridFirmalar.Columns.Count < 2 Then Exit Sub
 
-        _rect = With3.GetColumnDisplayRectangle(1, False).Location
-        _rect.X = _rect.X + With3.Location.X
-        _rect.Y = _rect.Y + With3.Location.Y + 2
+        _rect = GridFirmalar.GetColumnDisplayRectangle(1, False).Location
+        _rect.X = _rect.X + GridFirmalar.Location.X
+        _rect.Y = _rect.Y + GridFirmalar.Location.Y + 2
 
-        _size.Height = With3.Columns(1).HeaderCell.Size.Height - 4
-        _size.Width = With3.Columns(1).HeaderCell.Size.Width
+        _size.Height = GridFirmalar.Columns(1).HeaderCell.Size.Height - 4
+        _size.Width = GridFirmalar.Columns(1).HeaderCell.Size.Width
 
         CBoxFirmaSeçTümü.Location = _rect
         CBoxFirmaSeçTümü.Size = _size
         CBoxFirmaSeçTümü.Visible = True
 
 
-        With3 = Nothing
 
     End Sub
 
@@ -139,9 +127,7 @@ Partial Public Class Frm30DogrudanTemin
         BtnSil.Enabled = False
 
         Dim Kayitno As Integer
-        Dim With1 As DataGridView
-        With1 = Gridihaleler
-        With1.Rows.Clear()
+        Gridihaleler.Rows.Clear()
 
         Dim sorgu As String = "select * from dogrudantemin"
         rs = New ADODB.Recordset
@@ -151,26 +137,26 @@ Partial Public Class Frm30DogrudanTemin
         Else
             rs.MoveFirst()
             Do While Not rs.EOF
-                Kayitno = With1.Rows.Count + 1
+                Kayitno = Gridihaleler.Rows.Count + 1
 
-                With1.Rows.Add(New String() {Kayitno.ToString})
-                With1.Rows(Kayitno - 1).Cells(1).Value = rs.Fields("serino").Value & ""
-                With1.Rows(Kayitno - 1).Cells(2).Value = rs.Fields("kayıtno").Value & ""
-                With1.Rows(Kayitno - 1).Cells(3).Value = rs.Fields("tarih").Value & ""
-                With1.Rows(Kayitno - 1).Cells(4).Value = rs.Fields("tanim").Value & ""
-                With1.Rows(Kayitno - 1).Cells(5).Value = rs.Fields("nitelik").Value & ""
-                With1.Rows(Kayitno - 1).Cells(6).Value = rs.Fields("yükfirma").Value & ""
-                With1.Rows(Kayitno - 1).Cells(7).Value = rs.Fields("maliyet").Value & ""
-                With1.Rows(Kayitno - 1).Cells(8).Value = rs.Fields("ihldurumu").Value & ""
+                Gridihaleler.Rows.Add(New String() {Kayitno.ToString})
+                Gridihaleler.Rows(Kayitno - 1).Cells(1).Value = rs.Fields("serino").Value & ""
+                Gridihaleler.Rows(Kayitno - 1).Cells(2).Value = rs.Fields("kayıtno").Value & ""
+                Gridihaleler.Rows(Kayitno - 1).Cells(3).Value = rs.Fields("tarih").Value & ""
+                Gridihaleler.Rows(Kayitno - 1).Cells(4).Value = rs.Fields("tanim").Value & ""
+                Gridihaleler.Rows(Kayitno - 1).Cells(5).Value = rs.Fields("nitelik").Value & ""
+                Gridihaleler.Rows(Kayitno - 1).Cells(6).Value = rs.Fields("yükfirma").Value & ""
+                Gridihaleler.Rows(Kayitno - 1).Cells(7).Value = rs.Fields("maliyet").Value & ""
+                Gridihaleler.Rows(Kayitno - 1).Cells(8).Value = rs.Fields("ihldurumu").Value & ""
 
                 ' Rows whose serial starts with "S" are pink. The "SONA ERDİ" check runs second,
                 ' so a finished record is OrangeRed even if it also starts with "S".
-                If Mid(With1.Rows(Kayitno - 1).Cells(1).Value, 1, 1) = "S" Then
-                    With1.Rows(Kayitno - 1).DefaultCellStyle.BackColor = Color.LightPink
+                If Mid(Gridihaleler.Rows(Kayitno - 1).Cells(1).Value, 1, 1) = "S" Then
+                    Gridihaleler.Rows(Kayitno - 1).DefaultCellStyle.BackColor = Color.LightPink
                 End If
 
-                If With1.Rows(Kayitno - 1).Cells(8).Value = "SONA ERDİ" Then
-                    With1.Rows(Kayitno - 1).DefaultCellStyle.BackColor = Color.OrangeRed
+                If Gridihaleler.Rows(Kayitno - 1).Cells(8).Value = "SONA ERDİ" Then
+                    Gridihaleler.Rows(Kayitno - 1).DefaultCellStyle.BackColor = Color.OrangeRed
                 End If
 
                 Kayitno = Kayitno + 1
@@ -179,34 +165,33 @@ Partial Public Class Frm30DogrudanTemin
         End If
         rs.Close()
         rs = Nothing
-        With1.Sort(With1.Columns(1), ListSortDirection.Ascending)
-        For Sn = 0 To With1.Rows.Count - 1
-            With1.Rows(Sn).Cells(0).Value = Sn + 1
+        Gridihaleler.Sort(Gridihaleler.Columns(1), ListSortDirection.Ascending)
+        For Sn = 0 To Gridihaleler.Rows.Count - 1
+            Gridihaleler.Rows(Sn).Cells(0).Value = Sn + 1
         Next
-        If With1.Rows.Count > 0 Then
+        If Gridihaleler.Rows.Count > 0 Then
             BtnSil.Enabled = True
             ' Reselects the previously shown record by serial. If that serial is no longer found,
             ' Rowindex keeps its old value and is reset to 0 only when out of range.
             If DTserino = "" Then
                 Rowindex = 0
             Else
-                For Sn = 0 To With1.Rows.Count - 1
-                    If With1.Rows(Sn).Cells(1).Value = DTserino Then
+                For Sn = 0 To Gridihaleler.Rows.Count - 1
+                    If Gridihaleler.Rows(Sn).Cells(1).Value = DTserino Then
                         Rowindex = Sn
                         Exit For
                     End If
                 Next
             End If
-            If Rowindex >= With1.Rows.Count Then Rowindex = 0
+            If Rowindex >= Gridihaleler.Rows.Count Then Rowindex = 0
 
-            With1.CurrentCell = With1.Rows(Rowindex).Cells(1)
-            DTserino = With1.Rows(Rowindex).Cells(1).Value.ToString
+            Gridihaleler.CurrentCell = Gridihaleler.Rows(Rowindex).Cells(1)
+            DTserino = Gridihaleler.Rows(Rowindex).Cells(1).Value.ToString
             ' DTserino is updated before DTSeç because TeklifVerenFirmalar and MalzemeCinsiGöster
             ' read the global, not the parameter.
             DTSeç(DTserino)
 
         End If
-        With1 = Nothing
 
     End Sub
     Sub DTSeç(ByVal xDTserino As String)
@@ -281,9 +266,7 @@ Partial Public Class Frm30DogrudanTemin
     End Sub
     Sub MalzemeCinsiGöster(ByVal xMalCinsi As String)
 
-        Dim With1 As DataGridView
-        With1 = GridMalzemeler
-        With1.Rows.Clear()
+        GridMalzemeler.Rows.Clear()
 
         Dim Kayitno As Integer
 
@@ -297,13 +280,13 @@ Partial Public Class Frm30DogrudanTemin
         Else
             rs1.MoveFirst()
             Do While Not rs1.EOF
-                Kayitno = With1.Rows.Count + 1
-                With1.Rows.Add(New String() {Kayitno.ToString})
-                With1.Rows(Kayitno - 1).Cells(1).Value = False
-                With1.Rows(Kayitno - 1).Cells(2).Value = rs1.Fields("cinsi").Value & ""
-                With1.Rows(Kayitno - 1).Cells(3).Value = rs1.Fields("kodu").Value & ""
-                With1.Rows(Kayitno - 1).Cells(4).Value = rs1.Fields("adi").Value & ""
-                With1.Rows(Kayitno - 1).Cells(5).Value = rs1.Fields("birimi").Value & ""
+                Kayitno = GridMalzemeler.Rows.Count + 1
+                GridMalzemeler.Rows.Add(New String() {Kayitno.ToString})
+                GridMalzemeler.Rows(Kayitno - 1).Cells(1).Value = False
+                GridMalzemeler.Rows(Kayitno - 1).Cells(2).Value = rs1.Fields("cinsi").Value & ""
+                GridMalzemeler.Rows(Kayitno - 1).Cells(3).Value = rs1.Fields("kodu").Value & ""
+                GridMalzemeler.Rows(Kayitno - 1).Cells(4).Value = rs1.Fields("adi").Value & ""
+                GridMalzemeler.Rows(Kayitno - 1).Cells(5).Value = rs1.Fields("birimi").Value & ""
 
                 ' Ticks are set by pre-sort row index. They are cell values, so they move with
                 ' their rows when the grid is sorted.
@@ -315,24 +298,21 @@ Partial Public Class Frm30DogrudanTemin
         rs1.Close()
         rs1 = Nothing
 
-        With1.Sort(With1.Columns(2), ListSortDirection.Ascending)
-        For Sn = 0 To With1.Rows.Count - 1
-            With1.Rows(Sn).Cells(0).Value = Sn + 1
+        GridMalzemeler.Sort(GridMalzemeler.Columns(2), ListSortDirection.Ascending)
+        For Sn = 0 To GridMalzemeler.Rows.Count - 1
+            GridMalzemeler.Rows(Sn).Cells(0).Value = Sn + 1
         Next
-        With1 = Nothing
 
         MalzemeSecimi()
     End Sub
     Sub TeklifVerenFirmalar()
 
-        Dim with1 As DataGridView
-        with1 = GridFirmalar
 
         ' Runs one query per listed firm, with the firm code taken from column 2. It only sets
         ' ticks and never clears them.
-        For Sn = 0 To with1.Rows.Count - 1
+        For Sn = 0 To GridFirmalar.Rows.Count - 1
             Dim FirCinsi As String
-            FirCinsi = with1.Rows(Sn).Cells(2).Value
+            FirCinsi = GridFirmalar.Rows(Sn).Cells(2).Value
 
             Dim sorgu As String = "select * from dtfirmalar where serino='" & Replace(DTserino, "'", "''") & "' and firmakodu='" & Replace(FirCinsi, "'", "''") & "'"
             rs0 = New ADODB.Recordset
@@ -342,7 +322,7 @@ Partial Public Class Frm30DogrudanTemin
             Else
                 rs0.MoveFirst()
                 Do While Not rs0.EOF
-                    with1.Rows(Sn).Cells(1).Value = True
+                    GridFirmalar.Rows(Sn).Cells(1).Value = True
 
                     rs0.MoveNext()
                 Loop
@@ -350,13 +330,10 @@ Partial Public Class Frm30DogrudanTemin
             rs0.Close()
             rs0 = Nothing
         Next
-        with1 = Nothing
         FirmaSecimi()
     End Sub
     Sub MalzemeİhaledeVarmi(ByVal xDTseriNo As String, ByVal xMalKodu As String, ByVal xRindex As Integer)
 
-        Dim with1 As DataGridView
-        with1 = GridMalzemeler
         Dim sorgu As String = "select * from dtmalzemeler where serino='" & Replace(xDTseriNo, "'", "''") & "' and malkodu='" & Replace(xMalKodu, "'", "''") & "'"
         rs0 = New ADODB.Recordset
         rs0.Open(sorgu, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -365,14 +342,13 @@ Partial Public Class Frm30DogrudanTemin
         Else
             rs0.MoveFirst()
             Do While Not rs0.EOF
-                with1.Rows(xRindex).Cells(1).Value = True
+                GridMalzemeler.Rows(xRindex).Cells(1).Value = True
 
                 rs0.MoveNext()
             Loop
         End If
         rs0.Close()
         rs0 = Nothing
-        with1 = Nothing
 
     End Sub
 
@@ -448,14 +424,11 @@ Partial Public Class Frm30DogrudanTemin
     ''' </summary>
     Function DTsayisi(ByVal xDTkod As String) As Integer
         Dim A As Integer = 0
-        Dim with1 As DataGridView
-        with1 = Gridihaleler
-        For Sn = 0 To with1.Rows.Count - 1
-            If Mid(with1.Rows(Sn).Cells(1).Value, 1, 3) = xDTkod Then
+        For Sn = 0 To Gridihaleler.Rows.Count - 1
+            If Mid(Gridihaleler.Rows(Sn).Cells(1).Value, 1, 3) = xDTkod Then
                 A = A + 1
             End If
         Next
-        with1 = Nothing
         Return A + 1
     End Function
     Sub TxtTemizle()

@@ -14,33 +14,31 @@ Partial Public Class Frm40Sözlesmeler
         Dim zPoint As New System.Drawing.Point()
         Dim zSize As New System.Drawing.Size()
 
-        Dim GridFirma As DataGridView = GridMalzemeler
 
-        If GridFirma.Columns.Count < 2 Then Exit Sub
+        If GridMalzemeler.Columns.Count < 2 Then Exit Sub
 
-        zPoint = GridFirma.GetColumnDisplayRectangle(1, False).Location
+        zPoint = GridMalzemeler.GetColumnDisplayRectangle(1, False).Location
         ' The header rectangle is relative to the grid, so the grid's location is added to place
         ' the controls on the grid's parent.
-        zPoint.X = zPoint.X + GridFirma.Location.X
+        zPoint.X = zPoint.X + GridMalzemeler.Location.X
         ' The 2-pixel offset and the 4-pixel smaller height keep the controls inside the header
         ' border.
-        zPoint.Y = zPoint.Y + GridFirma.Location.Y + 2
-        zSize.Height = GridFirma.Columns(1).HeaderCell.Size.Height - 4
-        zSize.Width = GridFirma.Columns(1).HeaderCell.Size.Width
+        zPoint.Y = zPoint.Y + GridMalzemeler.Location.Y + 2
+        zSize.Height = GridMalzemeler.Columns(1).HeaderCell.Size.Height - 4
+        zSize.Width = GridMalzemeler.Columns(1).HeaderCell.Size.Width
         CBoxMalzemeSeçTümü.Location = zPoint
         CBoxMalzemeSeçTümü.Size = zSize
         CBoxMalzemeSeçTümü.Visible = True
 
-        zPoint = GridFirma.GetColumnDisplayRectangle(4, False).Location
-        zPoint.X = zPoint.X + GridFirma.Location.X
-        zPoint.Y = zPoint.Y + GridFirma.Location.Y + 2
-        zSize.Height = GridFirma.Columns(4).HeaderCell.Size.Height - 4
-        zSize.Width = GridFirma.Columns(4).HeaderCell.Size.Width
+        zPoint = GridMalzemeler.GetColumnDisplayRectangle(4, False).Location
+        zPoint.X = zPoint.X + GridMalzemeler.Location.X
+        zPoint.Y = zPoint.Y + GridMalzemeler.Location.Y + 2
+        zSize.Height = GridMalzemeler.Columns(4).HeaderCell.Size.Height - 4
+        zSize.Width = GridMalzemeler.Columns(4).HeaderCell.Size.Width
         TxtMalzemeAdi.Location = zPoint
         TxtMalzemeAdi.Size = zSize
         TxtMalzemeAdi.Visible = True
 
-        GridFirma = Nothing
     End Sub
     Sub TxtTemizle()
         TxtihaleUsul.Text = ""
@@ -111,8 +109,7 @@ Partial Public Class Frm40Sözlesmeler
     ''' </summary>
     Sub MalzemeCinsiGöster(xMalCinsi As String)
         On Error GoTo hata
-        Dim GridFirma As DataGridView = GridMalzemeler
-        GridFirma.Rows.Clear()
+        GridMalzemeler.Rows.Clear()
         BtnSatirSil.Enabled = False
         Dim strQuery As String
         strQuery = "select * from malzeme where cinsi=?"
@@ -125,14 +122,14 @@ Partial Public Class Frm40Sözlesmeler
             Dim Rindex As Integer
             Do While Not rs1.EOF
                 ' Rows.Add appends the row, so Rindex - 1 is the index of the row just added.
-                Rindex = GridFirma.Rows.Count + 1
+                Rindex = GridMalzemeler.Rows.Count + 1
                 Dim Rows() As String = {Rindex.ToString}
-                GridFirma.Rows.Add(Rows)
-                GridFirma.Rows(Rindex - 1).Cells(1).Value = False
-                GridFirma.Rows(Rindex - 1).Cells(2).Value = rs1.Fields("cinsi").Value & ""
-                GridFirma.Rows(Rindex - 1).Cells(3).Value = rs1.Fields("kodu").Value & ""
-                GridFirma.Rows(Rindex - 1).Cells(4).Value = rs1.Fields("adi").Value & ""
-                GridFirma.Rows(Rindex - 1).Cells(5).Value = rs1.Fields("birimi").Value & ""
+                GridMalzemeler.Rows.Add(Rows)
+                GridMalzemeler.Rows(Rindex - 1).Cells(1).Value = False
+                GridMalzemeler.Rows(Rindex - 1).Cells(2).Value = rs1.Fields("cinsi").Value & ""
+                GridMalzemeler.Rows(Rindex - 1).Cells(3).Value = rs1.Fields("kodu").Value & ""
+                GridMalzemeler.Rows(Rindex - 1).Cells(4).Value = rs1.Fields("adi").Value & ""
+                GridMalzemeler.Rows(Rindex - 1).Cells(5).Value = rs1.Fields("birimi").Value & ""
                 BtnSatirSil.Enabled = True
                 İhlSeriNo = txtSeriNo.Text
                 ' The contract number comes from SözNo, not from txtSözNo.
@@ -145,14 +142,13 @@ Partial Public Class Frm40Sözlesmeler
         rs1 = Nothing
         ' The rows are sorted by material code, then renumbered because sorting moves the numbers
         ' in column 0.
-        GridFirma.Sort(GridFirma.Columns(3), System.ComponentModel.ListSortDirection.Ascending)
+        GridMalzemeler.Sort(GridMalzemeler.Columns(3), System.ComponentModel.ListSortDirection.Ascending)
         'Satır Numaralarının Düzenlenmesi
         Dim i As Integer
-        For i = 0 To GridFirma.Rows.Count - 1
-            GridFirma.Rows(i).Cells(0).Value = i + 1
+        For i = 0 To GridMalzemeler.Rows.Count - 1
+            GridMalzemeler.Rows(i).Cells(0).Value = i + 1
         Next i
 
-        GridFirma = Nothing
         ' Row colours are set only after the checks are loaded.
         MalzemeSecimi()
         Exit Sub
@@ -160,7 +156,6 @@ hata:
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
     Sub MalzemesözlesmedeVarmi(xSözNo As String, xMalKodu As String, xRindex As Integer)
-        Dim AX_GridFirmalarGrid As DataGridView = GridMalzemeler
 
         Dim strQuery As String
         strQuery = "select * from sözmalzemeler where sözno=? and malkodu=?"
@@ -171,34 +166,31 @@ hata:
         Else
             rs0.MoveFirst()
             Do While Not rs0.EOF
-                AX_GridFirmalarGrid.Rows(xRindex).Cells(1).Value = True
+                GridMalzemeler.Rows(xRindex).Cells(1).Value = True
                 ' The stored price is rounded to 2 places, e.g. 3.14159 becomes 3.14; if several
                 ' rows match, the last price is kept.
-                AX_GridFirmalarGrid.Rows(xRindex).Cells(6).Value = Math.Round(Sayı(rs0.Fields("fiyat").Value), 2)
+                GridMalzemeler.Rows(xRindex).Cells(6).Value = Math.Round(Sayı(rs0.Fields("fiyat").Value), 2)
                 rs0.MoveNext()
             Loop
         End If
         rs0.Close()
         rs0 = Nothing
-        AX_GridFirmalarGrid = Nothing
     End Sub
     ''' <summary>
     ''' Sets every row back to white first, so rows that were unchecked lose their blue colour.
     ''' </summary>
     Sub MalzemeSecimi()
-        Dim AX_GridFirmalarGrid As DataGridView = GridMalzemeler
         Dim i As Integer
-        For i = 0 To AX_GridFirmalarGrid.Rows.Count - 1
+        For i = 0 To GridMalzemeler.Rows.Count - 1
 
-            AX_GridFirmalarGrid.Rows(i).DefaultCellStyle.BackColor = System.Drawing.Color.White
+            GridMalzemeler.Rows(i).DefaultCellStyle.BackColor = System.Drawing.Color.White
 
-            If AX_GridFirmalarGrid.Rows(i).Cells(1).Value = True Then
-                AX_GridFirmalarGrid.Rows(i).DefaultCellStyle.BackColor = System.Drawing.Color.LightBlue
+            If GridMalzemeler.Rows(i).Cells(1).Value = True Then
+                GridMalzemeler.Rows(i).DefaultCellStyle.BackColor = System.Drawing.Color.LightBlue
             End If
 
         Next
 
-        AX_GridFirmalarGrid = Nothing
     End Sub
     Private Sub GridMalzemeler_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridMalzemeler.CellContentClick
 
@@ -208,36 +200,32 @@ hata:
         CBoxGöster()
     End Sub
     Private Sub GridMalzemeler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridMalzemeler.CellClick
-        Dim AX_GridFirmalarGrid As DataGridView = GridMalzemeler
         ' Clicks on a column header have RowIndex -1 and are ignored.
         If e.RowIndex < 0 Then Exit Sub
         If e.ColumnIndex = 1 Then
-            AX_GridFirmalarGrid.Item(e.ColumnIndex, e.RowIndex).Style.BackColor = AX_GridFirmalarGrid.Item(1, e.RowIndex).Style.BackColor
+            GridMalzemeler.Item(e.ColumnIndex, e.RowIndex).Style.BackColor = GridMalzemeler.Item(1, e.RowIndex).Style.BackColor
             ' The check box is toggled here on each click in column 1.
-            AX_GridFirmalarGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Not (Convert.ToBoolean(AX_GridFirmalarGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
+            GridMalzemeler.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = Not (Convert.ToBoolean(GridMalzemeler.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))
 
-            If Convert.ToBoolean(AX_GridFirmalarGrid.Rows(e.RowIndex).Cells(e.ColumnIndex).EditedFormattedValue) Then
+            If Convert.ToBoolean(GridMalzemeler.Rows(e.RowIndex).Cells(e.ColumnIndex).EditedFormattedValue) Then
             Else
             End If
 
             MalzemeSecimi()
         End If
 
-        AX_GridFirmalarGrid = Nothing
     End Sub
     Private Sub CBoxMalzemeSeçTümü_CheckedChanged(sender As Object, e As EventArgs) Handles CBoxMalzemeSeçTümü.CheckedChanged
-        Dim GridFirma As DataGridView = GridMalzemeler
         Dim i As Integer
         If CBoxMalzemeSeçTümü.Checked Then
-            For i = 0 To GridFirma.Rows.Count - 1
-                GridFirma.Rows(i).Cells(1).Value = True
+            For i = 0 To GridMalzemeler.Rows.Count - 1
+                GridMalzemeler.Rows(i).Cells(1).Value = True
             Next
         Else
-            For i = 0 To GridFirma.Rows.Count - 1
-                GridFirma.Rows(i).Cells(1).Value = False
+            For i = 0 To GridMalzemeler.Rows.Count - 1
+                GridMalzemeler.Rows(i).Cells(1).Value = False
             Next
         End If
-        GridFirma = Nothing
         ' Colours are set again after every row has been changed.
         MalzemeSecimi()
     End Sub
@@ -263,18 +251,16 @@ Tekrar:
         End If
 
         'Sözleşme kontrolü ()
-        Dim GridFirma As DataGridView = GridSözlesmeler
         Dim index As Integer
-        For index = 0 To GridFirma.Rows.Count - 1
+        For index = 0 To GridSözlesmeler.Rows.Count - 1
             ' The number is compared in its full "SÖZ" form, e.g. "SÖZ007".
-            If GridFirma.Rows(index).Cells(2).Value = "SÖZ" & SözNo Then
+            If GridSözlesmeler.Rows(index).Cells(2).Value = "SÖZ" & SözNo Then
                 ' Adding 1 to "007" gives the number 8, stored as "8"; the jump back pads it to
                 ' "008" and checks the whole list again.
                 SözNo = SözNo + 1
                 GoTo Tekrar
             End If
         Next
-        GridFirma = Nothing
         TxtTemizle()
         txtSözNo.Text = "SÖZ" & SözNo
         Me.SözNo = txtSözNo.Text
@@ -355,18 +341,16 @@ hata:
         strQuery = "select * from sözmetni where sözno=?"
         rs = New ADODB.Recordset
         rs.Open(KomutHazırla(strQuery, xSözNo), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        Dim GridFirma As DataGridView = GridSözlesmeMetni
         Dim i As Integer
-        For i = 0 To GridFirma.Rows.Count - 1
+        For i = 0 To GridSözlesmeMetni.Rows.Count - 1
             rs.AddNew()
             rs.Fields("sözno").Value = xSözNo
-            rs.Fields("sıra").Value = GridFirma.Rows(i).Cells(0).Value
-            rs.Fields("maddeno").Value = GridFirma.Rows(i).Cells(1).Value
-            rs.Fields("maddebaslik").Value = GridFirma.Rows(i).Cells(2).Value
-            rs.Fields("maddemetni").Value = GridFirma.Rows(i).Cells(3).Value
+            rs.Fields("sıra").Value = GridSözlesmeMetni.Rows(i).Cells(0).Value
+            rs.Fields("maddeno").Value = GridSözlesmeMetni.Rows(i).Cells(1).Value
+            rs.Fields("maddebaslik").Value = GridSözlesmeMetni.Rows(i).Cells(2).Value
+            rs.Fields("maddemetni").Value = GridSözlesmeMetni.Rows(i).Cells(3).Value
             rs.Update()
         Next
-        GridFirma = Nothing
         rs.Close()
         rs = Nothing
         MsgBox("Sözleşme Metni Güncellendi.", MsgBoxStyle.Information, "BİLGİ")
@@ -389,22 +373,20 @@ hata:
         strQuery = "select * from sözmalzemeler where sözno=?"
         rs = New ADODB.Recordset
         rs.Open(KomutHazırla(strQuery, xSözNo), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        Dim GridFirma As DataGridView = GridMalzemeler
         Dim i As Integer
-        For i = 0 To GridFirma.Rows.Count - 1
+        For i = 0 To GridMalzemeler.Rows.Count - 1
             ' Only checked rows are saved; the price comes from column 6 as text.
-            If GridFirma.Rows(i).Cells(1).Value = True Then
+            If GridMalzemeler.Rows(i).Cells(1).Value = True Then
                 rs.AddNew()
                 rs.Fields("sözno").Value = xSözNo
-                rs.Fields("cins").Value = GridFirma.Rows(i).Cells(2).Value.ToString
-                rs.Fields("malkodu").Value = GridFirma.Rows(i).Cells(3).Value.ToString
-                rs.Fields("maladi").Value = GridFirma.Rows(i).Cells(4).Value.ToString
-                rs.Fields("birim").Value = GridFirma.Rows(i).Cells(5).Value.ToString
-                rs.Fields("fiyat").Value = GridFirma.Rows(i).Cells(6).Value.ToString
+                rs.Fields("cins").Value = GridMalzemeler.Rows(i).Cells(2).Value.ToString
+                rs.Fields("malkodu").Value = GridMalzemeler.Rows(i).Cells(3).Value.ToString
+                rs.Fields("maladi").Value = GridMalzemeler.Rows(i).Cells(4).Value.ToString
+                rs.Fields("birim").Value = GridMalzemeler.Rows(i).Cells(5).Value.ToString
+                rs.Fields("fiyat").Value = GridMalzemeler.Rows(i).Cells(6).Value.ToString
                 rs.Update()
             End If
         Next
-        GridFirma = Nothing
         rs.Close()
         rs = Nothing
         Exit Sub
@@ -458,8 +440,7 @@ hata:
         End If
     End Sub
     Sub UsulDogrudanTemin()
-        Dim GridFirma As DataGridView = Gridİhaleler
-        GridFirma.Rows.Clear()
+        Gridİhaleler.Rows.Clear()
         BtnİhaleBilgiGetir.Enabled = False
         Dim strQuery As String
         strQuery = "select * from dogrudantemin"
@@ -470,12 +451,12 @@ hata:
         Else
             rs.MoveFirst()
             Do While Not rs.EOF
-                Rindex = GridFirma.Rows.Count + 1
+                Rindex = Gridİhaleler.Rows.Count + 1
                 Dim Rows() As String = {Rindex.ToString}
-                GridFirma.Rows.Add(Rows)
+                Gridİhaleler.Rows.Add(Rows)
                 ' Direct purchases are keyed by serino, while tenders use kayitno.
-                GridFirma.Rows(Rindex - 1).Cells(1).Value = rs.Fields("serino").Value & ""
-                GridFirma.Rows(Rindex - 1).Cells(2).Value = rs.Fields("tanim").Value & ""
+                Gridİhaleler.Rows(Rindex - 1).Cells(1).Value = rs.Fields("serino").Value & ""
+                Gridİhaleler.Rows(Rindex - 1).Cells(2).Value = rs.Fields("tanim").Value & ""
                 ' The button is enabled only when at least one row was loaded.
                 BtnİhaleBilgiGetir.Enabled = True
                 Rindex = Rindex + 1
@@ -486,19 +467,17 @@ hata:
         rs = Nothing
 
         ' The cells hold text, so the sort is textual: "10" comes before "9".
-        GridFirma.Sort(GridFirma.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
+        Gridİhaleler.Sort(Gridİhaleler.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
 
         Dim i As Integer
         ' Sorting moves the rows, so the row numbers in column 0 are written again.
-        For i = 0 To GridFirma.Rows.Count - 1
-            GridFirma.Rows(i).Cells(0).Value = i + 1
+        For i = 0 To Gridİhaleler.Rows.Count - 1
+            Gridİhaleler.Rows(i).Cells(0).Value = i + 1
         Next i
 
-        GridFirma = Nothing
     End Sub
     Sub Usulİhale(xİhlUsulü As String)
-        Dim GridFirma As DataGridView = Gridİhaleler
-        GridFirma.Rows.Clear()
+        Gridİhaleler.Rows.Clear()
         BtnİhaleBilgiGetir.Enabled = False
         Dim strQuery As String = "select * from ihale where türü=?"
         rs = New ADODB.Recordset
@@ -508,11 +487,11 @@ hata:
         Else
             rs.MoveFirst()
             Do While Not rs.EOF
-                Rindex = GridFirma.Rows.Count + 1
+                Rindex = Gridİhaleler.Rows.Count + 1
                 Dim Rows() As String = {Rindex.ToString}
-                GridFirma.Rows.Add(Rows)
-                GridFirma.Rows(Rindex - 1).Cells(1).Value = rs.Fields("kayitno").Value & ""
-                GridFirma.Rows(Rindex - 1).Cells(2).Value = rs.Fields("adi").Value & ""
+                Gridİhaleler.Rows.Add(Rows)
+                Gridİhaleler.Rows(Rindex - 1).Cells(1).Value = rs.Fields("kayitno").Value & ""
+                Gridİhaleler.Rows(Rindex - 1).Cells(2).Value = rs.Fields("adi").Value & ""
                 BtnİhaleBilgiGetir.Enabled = True
                 Rindex = Rindex + 1
                 rs.MoveNext()
@@ -521,14 +500,13 @@ hata:
         rs.Close()
         rs = Nothing
 
-        GridFirma.Sort(GridFirma.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
+        Gridİhaleler.Sort(Gridİhaleler.Columns(1), System.ComponentModel.ListSortDirection.Ascending)
 
         Dim i As Integer
-        For i = 0 To GridFirma.Rows.Count - 1
-            GridFirma.Rows(i).Cells(0).Value = i + 1
+        For i = 0 To Gridİhaleler.Rows.Count - 1
+            Gridİhaleler.Rows(i).Cells(0).Value = i + 1
         Next i
 
-        GridFirma = Nothing
     End Sub
     Private Sub BtnGöster_Click(sender As Object, e As EventArgs) Handles BtnGöster.Click
         SözMalzemeCinsi = CBoxCins.Text
