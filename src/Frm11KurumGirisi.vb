@@ -58,7 +58,7 @@ HataVar:
             End If
         End Try
         rs = Nothing
-        MsgBox("KAYIT TAMAMLANDI.", 64, "BİLGİ")
+        MsgBox("KAYIT TAMAMLANDI.", MsgBoxStyle.Information, "BİLGİ")
 
     End Sub
 
@@ -86,7 +86,7 @@ HataVar:
         Exit Sub
 
 HataVar:
-        MsgBox(Err.Number & " " & Err.Description, 16, "HATA UYARISI ...")
+        MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
 
 End Class

@@ -721,14 +721,14 @@ step5:
         PdfBaslikTablo.LockedWidth = True
         Yazi = KurumAdı
         Dim kurumadicell As Pdf.PdfPCell = New Pdf.PdfPCell(New Phrase(Yazi, baslikfont2))
-        kurumadicell.VerticalAlignment = 5
-        kurumadicell.HorizontalAlignment = 1
+        kurumadicell.VerticalAlignment = Element.ALIGN_MIDDLE
+        kurumadicell.HorizontalAlignment = Element.ALIGN_CENTER
         kurumadicell.BorderWidth = 0
         kurumadicell.MinimumHeight = 22
         PdfBaslikTablo.AddCell(kurumadicell)
         kurumadicell = New Pdf.PdfPCell(New Phrase("İ H A L E    L İ S T E S İ", baslikfont1))
-        kurumadicell.VerticalAlignment = 5
-        kurumadicell.HorizontalAlignment = 1
+        kurumadicell.VerticalAlignment = Element.ALIGN_MIDDLE
+        kurumadicell.HorizontalAlignment = Element.ALIGN_CENTER
         kurumadicell.BorderWidth = 0
         kurumadicell.MinimumHeight = 22
         PdfBaslikTablo.AddCell(kurumadicell)
@@ -761,8 +761,8 @@ step5:
 
             Yazi = Gridihaleler.Columns(sütun).HeaderText
             kurumadicell = New Pdf.PdfPCell(New Phrase(Yazi, baslikfont3))
-            kurumadicell.VerticalAlignment = 5
-            kurumadicell.HorizontalAlignment = 1
+            kurumadicell.VerticalAlignment = Element.ALIGN_MIDDLE
+            kurumadicell.HorizontalAlignment = Element.ALIGN_CENTER
             kurumadicell.MinimumHeight = 45
             kurumadicell.BorderWidth = 0.3
             kurumadicell.BackgroundColor = BlueColor
@@ -884,12 +884,12 @@ step5:
                                 End If
 
                                 pdfskandcell = New Pdf.PdfPCell(New Phrase(sonuc, baslikfont6))
-                                pdfskandcell.VerticalAlignment = 5
-                                pdfskandcell.HorizontalAlignment = 1
+                                pdfskandcell.VerticalAlignment = Element.ALIGN_MIDDLE
+                                pdfskandcell.HorizontalAlignment = Element.ALIGN_CENTER
                                 ' The name and firm columns are left aligned (0). The others are
                                 ' centred (1), and 5 is vertical middle.
                                 If sütun = 3 Or sütun = 4 Then
-                                    pdfskandcell.HorizontalAlignment = 0
+                                    pdfskandcell.HorizontalAlignment = Element.ALIGN_LEFT
                                 End If
                                 pdfskandcell.MinimumHeight = 15
                                 pdfskandcell.BorderWidth = 0.3

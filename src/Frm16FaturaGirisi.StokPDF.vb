@@ -35,7 +35,7 @@ Partial Public Class Frm16FaturaGirisi
                 sorgu = "Select * from faturalar where kayitno='" & Replace(İhlKayıtNo, "'", "''") & "' and malkodu='" & Replace(MalKodu, "'", "''") & "'"
 
                 rs0 = New ADODB.Recordset
-                rs0.Open(sorgu, conn, 2, 3)
+                rs0.Open(sorgu, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                 ' EOF and BOF both true means there are no invoice rows, and the jump still
                 ' reaches Close.

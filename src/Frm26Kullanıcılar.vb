@@ -249,8 +249,8 @@ TekrarEvrak:
         pdftablo.SetWidths(widths)
         Dim cell As New PdfPCell(New Phrase("İHALE TAKİP" & vbCrLf & "KULLANICI İŞLEM KAYITLARI", font1))
         ' 5 is Element.ALIGN_MIDDLE and 1 is Element.ALIGN_CENTER.
-        cell.VerticalAlignment = 5
-        cell.HorizontalAlignment = 1
+        cell.VerticalAlignment = Element.ALIGN_MIDDLE
+        cell.HorizontalAlignment = Element.ALIGN_CENTER
         cell.BorderWidth = 0.0F
         pdftablo.AddCell(cell)
         pdfDoc.Add(pdftablo)
@@ -278,8 +278,8 @@ TekrarEvrak:
             For x As Integer = 0 To .ColumnCount - 1
                 ColumnHeaderText = .Columns(x).HeaderText & ""
                 cell = New PdfPCell(New Phrase(ColumnHeaderText.ToString(), font3))
-                cell.HorizontalAlignment = 1
-                cell.VerticalAlignment = 5
+                cell.HorizontalAlignment = Element.ALIGN_CENTER
+                cell.VerticalAlignment = Element.ALIGN_MIDDLE
                 cell.MinimumHeight = RowHeight
                 cell.BorderWidth = 0.2F
                 cell.BackgroundColor = R1
@@ -373,8 +373,8 @@ TekrarFolder:
                     cell = New PdfPCell(New Phrase(Yazi.ToString(), font2))
                     cell.MinimumHeight = RowHeight
                     cell.BorderWidth = 0.2F
-                    cell.HorizontalAlignment = 0
-                    cell.VerticalAlignment = 5
+                    cell.HorizontalAlignment = Element.ALIGN_LEFT
+                    cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     pdfTable.AddCell(cell)
                     If ix = .ColumnCount - 1 Then toplampara += Val(Yazi)
                 Next

@@ -370,13 +370,13 @@ Partial Public Class Frm30DogrudanTemin
         document.Add(tableFooter)
 
         Dim AciklamaAltBilgi1Table As New PdfPTable(1)
-        AciklamaAltBilgi1Table.HorizontalAlignment = 0
+        AciklamaAltBilgi1Table.HorizontalAlignment = Element.ALIGN_LEFT
         AciklamaAltBilgi1Table.SpacingBefore = 5
         AciklamaAltBilgi1Table.TotalWidth = document.PageSize.Width - document.LeftMargin - document.RightMargin
         AciklamaAltBilgi1Table.LockedWidth = True
         text = "      Yukarıda açıklandığı üzere, İdaremizce temini düşünülen mal/hizmetlerin fiyat araştırması neticesinde; 4734 Sayılı İhale Kanununun 9. maddesi gereğince yaklaşık maliyetinin KDV hariç yukarıda belirtildiği gibi takdir ve tesbit edillerek iş bu hesap cetveli tarafımca/tarafımızca düzenlenmiştir."
         cell = New PdfPCell(New Phrase(text, YaziFont6))
-        cell.HorizontalAlignment = 0
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         cell.VerticalAlignment = (Element.ALIGN_MIDDLE)
         cell.Border = 0
         AciklamaAltBilgi1Table.AddCell(cell)
@@ -414,7 +414,7 @@ Partial Public Class Frm30DogrudanTemin
         Next
 
         Dim ImzaTable As New PdfPTable(SayfayaSutunOlacakKadarUye)
-        ImzaTable.HorizontalAlignment = 0
+        ImzaTable.HorizontalAlignment = Element.ALIGN_LEFT
         ImzaTable.SpacingBefore = 7
         ImzaTable.TotalWidth = document.PageSize.Width - document.LeftMargin - document.RightMargin
         ImzaTable.LockedWidth = True
@@ -441,19 +441,19 @@ Partial Public Class Frm30DogrudanTemin
         document.Add(ImzaTable)
 
         Dim AciklamaAltBilgi3Table As New PdfPTable(1)
-        AciklamaAltBilgi3Table.HorizontalAlignment = 0
+        AciklamaAltBilgi3Table.HorizontalAlignment = Element.ALIGN_LEFT
         AciklamaAltBilgi3Table.SpacingBefore = 5
         AciklamaAltBilgi3Table.TotalWidth = document.PageSize.Width - document.LeftMargin - document.RightMargin
         AciklamaAltBilgi3Table.LockedWidth = True
         text = "EKLER: 3 Adet Fiyat İsteme Yazısı"
         cell = New PdfPCell(New Phrase(text, YaziFont6Kucuk))
-        cell.HorizontalAlignment = 0
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         cell.VerticalAlignment = (Element.ALIGN_MIDDLE)
         cell.Border = 0
         AciklamaAltBilgi3Table.AddCell(cell)
         text = "Not: Yaklaşık Maliyet Hesap Cetveli ve Ekleri, İhale Onay Belgesine Eklenecektir."
         cell = New PdfPCell(New Phrase(text, YaziFont6Kucuk))
-        cell.HorizontalAlignment = 0
+        cell.HorizontalAlignment = Element.ALIGN_LEFT
         cell.VerticalAlignment = (Element.ALIGN_MIDDLE)
         cell.Border = 0
         AciklamaAltBilgi3Table.AddCell(cell)

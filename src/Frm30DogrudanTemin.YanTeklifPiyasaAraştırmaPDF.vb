@@ -390,7 +390,7 @@ Partial Public Class Frm30DogrudanTemin
         belge.Add(table5)
 
         Dim table6 As New PdfPTable(1)
-        table6.HorizontalAlignment = 0
+        table6.HorizontalAlignment = Element.ALIGN_LEFT
         table6.SpacingBefore = 5.0F
         table6.TotalWidth = belge.PageSize.Width - belge.LeftMargin - belge.RightMargin
         table6.LockedWidth = True
@@ -399,7 +399,7 @@ Partial Public Class Frm30DogrudanTemin
         satir = "       4734 sayılı Kamu İhale Kanununun 22. maddesi uyarınca doğrudan temin usulü ile yapılacak alımlara ilişkin yapılan piyasa araştırmasında firmalarca/kişilerce teklif edilen fiyatlar tarafımca/tarafımızca değerlendirilerek yukarıda adı ve adresleri belirtilen kişi/firma/firmalardan alınması uygun görülmüştür."
 
         Dim TeklifCell As PdfPCell = New PdfPCell(New Phrase(satir, fnH1))
-        TeklifCell.HorizontalAlignment = 0
+        TeklifCell.HorizontalAlignment = Element.ALIGN_LEFT
         TeklifCell.VerticalAlignment = PdfPCell.ALIGN_MIDDLE
         TeklifCell.Border = 0
         TeklifCell.MinimumHeight = 30 '//Boyunu değiştiriyor
@@ -408,14 +408,14 @@ Partial Public Class Frm30DogrudanTemin
 
 
         Dim Table7 As New PdfPTable(1)
-        Table7.HorizontalAlignment = 0
+        Table7.HorizontalAlignment = Element.ALIGN_LEFT
         Table7.SpacingBefore = 4.0F
         Table7.TotalWidth = belge.PageSize.Width - belge.LeftMargin - belge.RightMargin
         Table7.LockedWidth = True
         satir = "Piyasa fiyat araştırması yapılacak kişi / firma yer sayısına ihale yetkilisi karar verebilecektir."
         satir = satir & vbNewLine & "Piyasa fiyat araştırması için görevlendirilecek personelin sayısına ihale yetkilisi karar verebilecektir. "
         Dim satır1 As PdfPCell = New PdfPCell(New Phrase(satir, fnH1))
-        satır1.HorizontalAlignment = 0
+        satır1.HorizontalAlignment = Element.ALIGN_LEFT
         satır1.VerticalAlignment = PdfPCell.ALIGN_MIDDLE
         satır1.Border = 0
         Table7.AddCell(satır1)
@@ -469,7 +469,7 @@ Partial Public Class Frm30DogrudanTemin
         Next
 
         Dim table8 As New PdfPTable(SutunSayisi)
-        table8.HorizontalAlignment = 0
+        table8.HorizontalAlignment = Element.ALIGN_LEFT
         table8.SpacingBefore = 7.0F
         table8.TotalWidth = belge.PageSize.Width - belge.LeftMargin - belge.RightMargin
         table8.LockedWidth = True
@@ -479,7 +479,7 @@ Partial Public Class Frm30DogrudanTemin
         satir = DTpiyasaAraştırma.Value.ToShortDateString & vbCrLf & BaskanAd & vbCrLf & KomisyonÜyeleri & " Başkanı"
 
         Dim imzabaslik As PdfPCell = New PdfPCell(New Phrase(satir, fnH1))
-        imzabaslik.HorizontalAlignment = 1
+        imzabaslik.HorizontalAlignment = Element.ALIGN_CENTER
         imzabaslik.VerticalAlignment = PdfPCell.ALIGN_MIDDLE
         imzabaslik.Border = 0
         imzabaslik.MinimumHeight = 44
@@ -494,7 +494,7 @@ Partial Public Class Frm30DogrudanTemin
                 satir = uyeler(Sıra) & vbCrLf & "Üye"
                 'sınır kaldırıldı
                 imzabaslik = New PdfPCell(New Phrase(satir, fnH1))
-                imzabaslik.HorizontalAlignment = 1
+                imzabaslik.HorizontalAlignment = Element.ALIGN_CENTER
                 imzabaslik.VerticalAlignment = PdfPCell.ALIGN_MIDDLE
                 imzabaslik.Border = 0
                 imzabaslik.MinimumHeight = 44

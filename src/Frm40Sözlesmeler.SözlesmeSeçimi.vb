@@ -404,8 +404,8 @@ TekrarDene:
 
 
         Dim LK11 As New iTextSharp.text.pdf.PdfPCell(New iTextSharp.text.Phrase(Sözlesmetitle, font))
-        LK11.VerticalAlignment = 4
-        LK11.HorizontalAlignment = 1
+        LK11.VerticalAlignment = iTextSharp.text.Element.ALIGN_TOP
+        LK11.HorizontalAlignment = iTextSharp.text.Element.ALIGN_CENTER
         LK11.BorderWidth = 0
         LK11.BorderWidthBottom = 2
         LK11.MinimumHeight = YükseklikStd
