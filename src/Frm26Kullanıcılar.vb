@@ -370,7 +370,7 @@ TekrarFolder:
             For aa As Integer = 0 To .Rows.Count - 1
                 For ix As Integer = 0 To .ColumnCount - 1
                     Yazi = .Rows(aa).Cells(ix).Value & ""
-                    cell = New PdfPCell(New Phrase(Yazi.ToString(), font2))
+                    cell = New PdfPCell(New Phrase(Yazi, font2))
                     cell.MinimumHeight = RowHeight
                     cell.BorderWidth = 0.2F
                     cell.HorizontalAlignment = Element.ALIGN_LEFT

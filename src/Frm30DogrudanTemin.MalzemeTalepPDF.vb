@@ -186,7 +186,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' Rows are numbered from 1 in the order the recordset returns them.
                 s = rr.ToString
 
-                c1 = New PdfPCell(New Phrase(s.ToString, font6k))
+                c1 = New PdfPCell(New Phrase(s, font6k))
                 c1.HorizontalAlignment = Element.ALIGN_CENTER
                 c1.VerticalAlignment = Element.ALIGN_MIDDLE
                 c1.MinimumHeight = yalc
@@ -196,7 +196,7 @@ Partial Public Class Frm30DogrudanTemin
 
                 ' Appending "" makes a null field print as an empty cell.
                 s = rs0.Fields("malkodu").Value & ""
-                c1 = New PdfPCell(New Phrase(s.ToString, font6k))
+                c1 = New PdfPCell(New Phrase(s, font6k))
                 c1.HorizontalAlignment = Element.ALIGN_LEFT
                 c1.VerticalAlignment = Element.ALIGN_MIDDLE
                 c1.MinimumHeight = yalc
@@ -204,7 +204,7 @@ Partial Public Class Frm30DogrudanTemin
                 kTablo.AddCell(c1)
 
                 s = rs0.Fields("maladi").Value & ""
-                c1 = New PdfPCell(New Phrase(s.ToString, font6k))
+                c1 = New PdfPCell(New Phrase(s, font6k))
                 c1.HorizontalAlignment = Element.ALIGN_LEFT
                 c1.VerticalAlignment = Element.ALIGN_MIDDLE
                 c1.MinimumHeight = yalc
@@ -212,7 +212,7 @@ Partial Public Class Frm30DogrudanTemin
                 kTablo.AddCell(c1)
 
                 s = rs0.Fields("birim").Value & ""
-                c1 = New PdfPCell(New Phrase(s.ToString, font6k))
+                c1 = New PdfPCell(New Phrase(s, font6k))
                 c1.HorizontalAlignment = Element.ALIGN_CENTER
                 c1.VerticalAlignment = Element.ALIGN_MIDDLE
                 c1.MinimumHeight = yalc
@@ -220,7 +220,7 @@ Partial Public Class Frm30DogrudanTemin
                 kTablo.AddCell(c1)
 
                 s = rs0.Fields("miktar").Value & ""
-                c1 = New PdfPCell(New Phrase(s.ToString, font6k))
+                c1 = New PdfPCell(New Phrase(s, font6k))
                 c1.HorizontalAlignment = Element.ALIGN_CENTER
                 c1.VerticalAlignment = Element.ALIGN_MIDDLE
                 c1.MinimumHeight = yalc

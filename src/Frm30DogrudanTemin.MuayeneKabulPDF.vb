@@ -36,7 +36,7 @@ Partial Public Class Frm30DogrudanTemin
         Dim pdfDoc As iTextSharp.text.Document
         Dim pdfyazar As iTextSharp.text.pdf.PdfWriter
         pdfDoc = New iTextSharp.text.Document(iTextSharp.text.PageSize.A4, 20, 20, 20, 20)
-        Dim belgeAkışı As New System.IO.FileStream(dosya.ToString, IO.FileMode.OpenOrCreate)
+        Dim belgeAkışı As New System.IO.FileStream(dosya, IO.FileMode.OpenOrCreate)
         pdfyazar = iTextSharp.text.pdf.PdfWriter.GetInstance(pdfDoc, belgeAkışı)  'PDF dosyasının oluşturulacağı yer
         ' Identity-H with the font embedded lets Turkish letters such as İ, ş and ğ print. The
         ' font file must exist at this path.
@@ -200,7 +200,7 @@ Partial Public Class Frm30DogrudanTemin
             Try
             Do While rs0.EOF <> True
                 sütunicerik = satırsrs.ToString
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font6))
+                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -208,21 +208,21 @@ Partial Public Class Frm30DogrudanTemin
                 Tablo2.AddCell(sütün1)
                 satırsrs = satırsrs + 1
                 sütunicerik = rs0.Fields("malkodu").Value & ""
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font6))
+                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_LEFT
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
                 sütün1.BorderWidth = 0.2F
                 Tablo2.AddCell(sütün1)
                 sütunicerik = rs0.Fields("maladi").Value & ""
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font6))
+                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_LEFT
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
                 sütün1.BorderWidth = 0.2F
                 Tablo2.AddCell(sütün1)
                 sütunicerik = rs0.Fields("birim").Value & ""
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font6))
+                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -232,7 +232,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' raises on it. Parsing follows the current culture.
                 TOPLAM_miktar += CDbl(rs0.Fields("miktar").Value & "")
                 sütunicerik = rs0.Fields("miktar").Value & ""
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font6))
+                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -241,7 +241,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' Holds only the current row's unit price; it is overwritten on each row.
                 TOPLAM_birimFiyat = CDbl(rs0.Fields("fiyat").Value & "")
                 sütunicerik = TOPLAM_birimFiyat.ToString("N")  'sayı formatı para gibi yapılır
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font6))
+                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -252,7 +252,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' printed as "35,00" under a Turkish culture.
                 TOPLAM_tutar = CDbl(rs0.Fields("tutar").Value & "")
                 sütunicerik = TOPLAM_tutar.ToString("N")  'sayı formatı para gibi yapılır
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font6))
+                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -279,7 +279,7 @@ Partial Public Class Frm30DogrudanTemin
         ' Every row of Tablo2 must fill exactly seven columns. This cell spans SR, KODU, MALZEME
         ' ADI and BİRİMİ, so the quantity sum falls under MİKTARI, a blank cell under BİRİM FİYATI
         ' and the grand total under TUTARI: 4+1+1+1 = 7.
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font4))
+        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font4))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.MinimumHeight = SutunyükseklikSabit
@@ -289,21 +289,21 @@ Partial Public Class Frm30DogrudanTemin
 
         satırsrs = satırsrs + 1
         sütunicerik = TOPLAM_miktar.ToString
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font4))
+        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font4))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.MinimumHeight = SutunyükseklikSabit
         sütün1.BorderWidth = 0.2F
         Tablo2.AddCell(sütün1)
         sütunicerik = ""
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font4))
+        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font4))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.MinimumHeight = SutunyükseklikSabit
         sütün1.BorderWidth = 0.2F
         Tablo2.AddCell(sütün1)
         sütunicerik = GENELTOPLAM.ToString("N")
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik.ToString, font4))
+        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font4))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.MinimumHeight = SutunyükseklikSabit

@@ -430,7 +430,7 @@ Partial Public Class Frm30DogrudanTemin
                 Do While Not rs0.EOF
 
                     s = k.ToString
-                    Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
+                    Cell = New PdfPCell(New Phrase(s, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
                     Cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     Cell.MinimumHeight = rowH
@@ -439,14 +439,14 @@ Partial Public Class Frm30DogrudanTemin
                     k = k + 1
 
                     s = rs0.Fields("malkodu").Value & ""
-                    Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
+                    Cell = New PdfPCell(New Phrase(s, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_LEFT
                     Cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     Cell.MinimumHeight = rowH
                     Cell.BorderWidth = 0.2
                     table2.AddCell(Cell)
                     s = rs0.Fields("maladi").Value & ""
-                    Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
+                    Cell = New PdfPCell(New Phrase(s, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_LEFT
                     Cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     Cell.MinimumHeight = rowH
@@ -454,7 +454,7 @@ Partial Public Class Frm30DogrudanTemin
                     table2.AddCell(Cell)
 
                     s = rs0.Fields("birim").Value & ""
-                    Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
+                    Cell = New PdfPCell(New Phrase(s, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
                     Cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     Cell.MinimumHeight = rowH
@@ -463,7 +463,7 @@ Partial Public Class Frm30DogrudanTemin
                     'miktar
                     miktart = miktart + Sayı(rs0.Fields("miktar").Value)
                     s = rs0.Fields("miktar").Value & ""
-                    Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
+                    Cell = New PdfPCell(New Phrase(s, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
                     Cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     Cell.MinimumHeight = rowH
@@ -472,7 +472,7 @@ Partial Public Class Frm30DogrudanTemin
                     'birim fiyatı
                     birimfiyatt = Sayı(rs0.Fields("fiyat").Value)
                     s = birimfiyatt.ToString("N")
-                    Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
+                    Cell = New PdfPCell(New Phrase(s, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
                     Cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     Cell.MinimumHeight = rowH
@@ -481,7 +481,7 @@ Partial Public Class Frm30DogrudanTemin
                     'Kdv oranı
                     kdvtutar = Sayı(rs0.Fields("kdvoranı").Value)
                     s = kdvtutar.ToString("N")
-                    Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
+                    Cell = New PdfPCell(New Phrase(s, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
                     Cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     Cell.MinimumHeight = rowH
@@ -490,7 +490,7 @@ Partial Public Class Frm30DogrudanTemin
                     'tutarı
                     tutar = Sayı(rs0.Fields("tutar").Value)
                     s = tutar.ToString("N")
-                    Cell = New PdfPCell(New Phrase(s.ToString, fontTabloAlt))
+                    Cell = New PdfPCell(New Phrase(s, fontTabloAlt))
                     Cell.HorizontalAlignment = Element.ALIGN_CENTER
                     Cell.VerticalAlignment = Element.ALIGN_MIDDLE
                     Cell.MinimumHeight = rowH
@@ -512,7 +512,7 @@ Partial Public Class Frm30DogrudanTemin
 
 
         s = "TOPLAM"
-        Cell = New PdfPCell(New Phrase(s.ToString, fontonalti))
+        Cell = New PdfPCell(New Phrase(s, fontonalti))
         Cell.HorizontalAlignment = Element.ALIGN_CENTER
         Cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Cell.MinimumHeight = rowH
@@ -526,7 +526,7 @@ Partial Public Class Frm30DogrudanTemin
 
         ' Plain ToString, unlike the "N" amounts, so a quantity total of 8 prints as "8".
         s = miktart.ToString
-        Cell = New PdfPCell(New Phrase(s.ToString, fontonalti))
+        Cell = New PdfPCell(New Phrase(s, fontonalti))
         Cell.HorizontalAlignment = Element.ALIGN_CENTER
         Cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Cell.MinimumHeight = rowH
@@ -534,14 +534,14 @@ Partial Public Class Frm30DogrudanTemin
         table2.AddCell(Cell)
 
         s = ""
-        Cell = New PdfPCell(New Phrase(s.ToString, fontonalti))
+        Cell = New PdfPCell(New Phrase(s, fontonalti))
         Cell.HorizontalAlignment = Element.ALIGN_CENTER
         Cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Cell.MinimumHeight = rowH
         Cell.BorderWidth = 0.2
         table2.AddCell(Cell)
         s = ""
-        Cell = New PdfPCell(New Phrase(s.ToString, fontonalti))
+        Cell = New PdfPCell(New Phrase(s, fontonalti))
         Cell.HorizontalAlignment = Element.ALIGN_CENTER
         Cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Cell.MinimumHeight = rowH
@@ -549,7 +549,7 @@ Partial Public Class Frm30DogrudanTemin
         table2.AddCell(Cell)
 
         s = toptut.ToString("N")
-        Cell = New PdfPCell(New Phrase(s.ToString, fontonalti))
+        Cell = New PdfPCell(New Phrase(s, fontonalti))
         Cell.HorizontalAlignment = Element.ALIGN_CENTER
         Cell.VerticalAlignment = Element.ALIGN_MIDDLE
         Cell.MinimumHeight = rowH
