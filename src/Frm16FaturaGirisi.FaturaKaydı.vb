@@ -288,7 +288,6 @@ atla:
         Dim GenelToplamKDV20 As Double = 0
         Dim GenelToplamKDV As Double = 0
         Dim GenelToplam As Double = 0
-        Dim gntpl As String
 
         With GridMalzemeler
             For i As Integer = 0 To .Rows.Count - 1
@@ -301,7 +300,6 @@ atla:
                 GenelToplam += CDbl(.Rows(i).Cells(.ColumnCount - 1).Value)
             Next
         End With
-        gntpl = GenelToplam.ToString()
         LBLtopTutar.Text = Format(GenelTutar, "N")
         LblTopKDV1.Text = Format(GenelToplamKDV1, "N")
         LblTopKDV10.Text = Format(GenelToplamKDV10, "N")

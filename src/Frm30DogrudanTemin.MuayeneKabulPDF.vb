@@ -460,12 +460,12 @@ Partial Public Class Frm30DogrudanTemin
     End Sub
 
     Private Sub BtnYazdir_Click(sender As Object, e As EventArgs) Handles BtnYazdir.Click
-        Dim Frm30LsteYazdr = New Frm30ListeYazdir
-        Dim result As DialogResult = Frm30LsteYazdr.ShowDialog()
+        Dim frmListe = New Frm30ListeYazdir
+        Dim result As DialogResult = frmListe.ShowDialog()
         ' Printing happens only when the dialog is confirmed; the chosen contract type is passed
         ' on.
         If (result = DialogResult.OK) Then
-            ListeYazdir(Frm30LsteYazdr.SözlesmeTürü)
+            ListeYazdir(frmListe.SözlesmeTürü)
         End If
     End Sub
 
