@@ -523,7 +523,7 @@ Public Class Frm13MalzeemeGirisi
     Sub AddHeaderToPDF(KayıtDosyaAdi As String)
         Dim KayıtDosyaAdi1 As String = ""
         Dim kontrol As Boolean = False
-        Dim i, RowIdx As Integer
+        Dim i As Integer
         Dim ColIdx As String = String.Empty
         Dim reader As iTextSharp.text.pdf.PdfReader = Nothing
         Dim cb As iTextSharp.text.pdf.PdfContentByte = Nothing  'PDF oluşturmak için nesneler kullanacağız..

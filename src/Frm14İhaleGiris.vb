@@ -553,8 +553,6 @@ son:
     ''' </summary>
     Public Sub AddHeaderToPDF(ByVal KayıtDosyaAdi As String)
         Dim yanitlayici As Boolean = False
-        Dim hata As Integer
-        Dim Newtur As Integer
         Dim yardimci As String = String.Empty
         Dim PdfReader As PdfReader = Nothing
         Dim aralik As Integer

@@ -136,10 +136,7 @@ Partial Public Class Frm16FaturaGirisi
     ''' page number on each. When DemoBoolean is False it also stamps the itk.jpg watermark.
     ''' </summary>
     Sub AddHeaderToPDFFaturaDetay(ByVal KayıtDosyaAdi As String)
-        Dim engelleme As Boolean
         Dim sayfano As Integer
-        Dim rotasyon As Integer
-        Dim yazdi As String
         Dim Reader As iTextSharp.text.pdf.PdfReader = Nothing
         Dim sayfasayisi As Integer
         Dim basimicerik As iTextSharp.text.pdf.PdfContentByte = Nothing

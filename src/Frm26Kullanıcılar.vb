@@ -99,8 +99,6 @@ Public Class Frm26Kullanıcılar
     ''' </summary>
     Public Sub AddHeaderToPDF(ByVal KayıtDosyaAdi As String)
         Dim mevcutolusturdu As Boolean = False
-        Dim sayimix As Integer
-        Dim sayimiy As Integer
         Dim originalPagesPath As String = String.Empty
         Dim originalPages As PdfReader = Nothing
         Dim originalPageCount As Integer

@@ -226,7 +226,7 @@ Partial Public Class Frm40Sözlesmeler
     ''' </summary>
     Public Sub AddHeaderToPDFsözlesme(ByVal KayıtDosyaAdi As String)
         Dim fileEx As Boolean = False
-        Dim ToplamSayfa, nextpagepos As Integer
+        Dim ToplamSayfa As Integer
         Dim xtext As String = String.Empty
 
         Dim r As iTextSharp.text.pdf.PdfReader = Nothing
