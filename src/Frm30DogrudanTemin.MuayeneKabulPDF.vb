@@ -1,6 +1,5 @@
 Imports iTextSharp.text
 Imports iTextSharp.text.pdf
-Imports PdfTable = iTextSharp.text.pdf
 
 Imports System.IO
 Imports System.Data.OleDb
@@ -58,14 +57,14 @@ Partial Public Class Frm30DogrudanTemin
         If pdfDoc.IsOpen = False Then
             pdfDoc.Open()
         End If
-        Dim Tablo0 As New PdfTable.PdfPTable(2)
+        Dim Tablo0 As New PdfPTable(2)
         Tablo0.SpacingAfter = 1
         ' Locking the width makes relative column widths apply to exactly the page width minus
         ' margins.
         Tablo0.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin
         Tablo0.LockedWidth = True
         Dim baslık As String = KurumAdı
-        Dim sütün0 As New PdfTable.PdfPCell(New Phrase(baslık, font2))
+        Dim sütün0 As New PdfPCell(New Phrase(baslık, font2))
         sütün0.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün0.HorizontalAlignment = Element.ALIGN_CENTER
         sütün0.BorderWidth = 0.0F
@@ -74,7 +73,7 @@ Partial Public Class Frm30DogrudanTemin
         Tablo0.AddCell(sütün0)
 
         baslık = "M U A Y E N E   V E   K A B U L   B E L G E S İ"
-        sütün0 = New PdfTable.PdfPCell(New Phrase(baslık, font1))
+        sütün0 = New PdfPCell(New Phrase(baslık, font1))
         sütün0.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün0.HorizontalAlignment = Element.ALIGN_CENTER
         sütün0.BorderWidth = 0.0F
@@ -86,7 +85,7 @@ Partial Public Class Frm30DogrudanTemin
 
         'üst sütunlar  #######################################################################################
         Dim tutanakSütunSayısı = 7
-        Dim Tablo1 As New PdfTable.PdfPTable(tutanakSütunSayısı)
+        Dim Tablo1 As New PdfPTable(tutanakSütunSayısı)
         Tablo1.WidthPercentage = 100
         Tablo1.SpacingBefore = 3
         Tablo1.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin
@@ -110,8 +109,8 @@ Partial Public Class Frm30DogrudanTemin
 
         Dim cmbŞartnameAdi As String = ""
 
-        Dim sütün1 = New PdfTable.PdfPCell(New Phrase(cmbŞartnameAdi, font2))
-        sütün1 = New PdfTable.PdfPCell(
+        Dim sütün1 = New PdfPCell(New Phrase(cmbŞartnameAdi, font2))
+        sütün1 = New PdfPCell(
                  New Phrase("SATIN ALINACAK MALIN / HİZMETİN / YAPIM İŞİNİN", font23))
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
@@ -123,32 +122,32 @@ Partial Public Class Frm30DogrudanTemin
         Tablo1.AddCell(sütün1)
 
 
-        sütün1 = New PdfTable.PdfPCell(New Phrase("SR", font3))
+        sütün1 = New PdfPCell(New Phrase("SR", font3))
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.BorderWidth = 0.2F
         sütün1.MinimumHeight = 26.0F
         sütün1.BackgroundColor = New BaseColor(Color.LightCyan)
         Tablo1.AddCell(sütün1)
-        sütün1 = New PdfTable.PdfPCell(New Phrase("KODU", font3))
+        sütün1 = New PdfPCell(New Phrase("KODU", font3))
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.BorderWidth = 0.2F
         sütün1.BackgroundColor = New BaseColor(Color.LightCyan)
         Tablo1.AddCell(sütün1)
-        sütün1 = New PdfTable.PdfPCell(New Phrase("MALZEME ADI", font3))
+        sütün1 = New PdfPCell(New Phrase("MALZEME ADI", font3))
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.BorderWidth = 0.2F
         sütün1.BackgroundColor = New BaseColor(Color.LightCyan)
         Tablo1.AddCell(sütün1)
-        sütün1 = New PdfTable.PdfPCell(New Phrase("BİRİMİ", font3))
+        sütün1 = New PdfPCell(New Phrase("BİRİMİ", font3))
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.BorderWidth = 0.2F
         sütün1.BackgroundColor = New BaseColor(Color.LightCyan)
         Tablo1.AddCell(sütün1)
-        sütün1 = New PdfTable.PdfPCell(New Phrase("MİKTARI", font3))
+        sütün1 = New PdfPCell(New Phrase("MİKTARI", font3))
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.BorderWidth = 0.2F
@@ -156,14 +155,14 @@ Partial Public Class Frm30DogrudanTemin
         Tablo1.AddCell(sütün1)
 
         baslık = "BİRİM FİYATI"
-        sütün1 = New PdfTable.PdfPCell(New Phrase(baslık, font3))
+        sütün1 = New PdfPCell(New Phrase(baslık, font3))
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.BorderWidth = 0.2F
         sütün1.BackgroundColor = New BaseColor(Color.LightCyan)
         Tablo1.AddCell(sütün1)
         baslık = "TUTARI"
-        sütün1 = New PdfTable.PdfPCell(New Phrase(baslık, font3))
+        sütün1 = New PdfPCell(New Phrase(baslık, font3))
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.BorderWidth = 0.2F
@@ -174,7 +173,7 @@ Partial Public Class Frm30DogrudanTemin
 
 
         'satırlar  #######################################################################################
-        Dim Tablo2 As New PdfTable.PdfPTable(tutanakSütunSayısı)
+        Dim Tablo2 As New PdfPTable(tutanakSütunSayısı)
         Tablo2.WidthPercentage = 100
         Tablo2.SpacingAfter = 1
         Tablo2.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin
@@ -200,7 +199,7 @@ Partial Public Class Frm30DogrudanTemin
             Try
             Do While rs0.EOF <> True
                 sütunicerik = satırsrs.ToString
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
+                sütün1 = New PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -208,21 +207,21 @@ Partial Public Class Frm30DogrudanTemin
                 Tablo2.AddCell(sütün1)
                 satırsrs = satırsrs + 1
                 sütunicerik = rs0.Fields("malkodu").Value & ""
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
+                sütün1 = New PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_LEFT
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
                 sütün1.BorderWidth = 0.2F
                 Tablo2.AddCell(sütün1)
                 sütunicerik = rs0.Fields("maladi").Value & ""
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
+                sütün1 = New PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_LEFT
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
                 sütün1.BorderWidth = 0.2F
                 Tablo2.AddCell(sütün1)
                 sütunicerik = rs0.Fields("birim").Value & ""
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
+                sütün1 = New PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -232,7 +231,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' raises on it. Parsing follows the current culture.
                 TOPLAM_miktar += CDbl(rs0.Fields("miktar").Value & "")
                 sütunicerik = rs0.Fields("miktar").Value & ""
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
+                sütün1 = New PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -241,7 +240,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' Holds only the current row's unit price; it is overwritten on each row.
                 TOPLAM_birimFiyat = CDbl(rs0.Fields("fiyat").Value & "")
                 sütunicerik = TOPLAM_birimFiyat.ToString("N")  'sayı formatı para gibi yapılır
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
+                sütün1 = New PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -252,7 +251,7 @@ Partial Public Class Frm30DogrudanTemin
                 ' printed as "35,00" under a Turkish culture.
                 TOPLAM_tutar = CDbl(rs0.Fields("tutar").Value & "")
                 sütunicerik = TOPLAM_tutar.ToString("N")  'sayı formatı para gibi yapılır
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font6))
+                sütün1 = New PdfPCell(New Phrase(sütunicerik, font6))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.MinimumHeight = SutunyükseklikSabit
@@ -279,7 +278,7 @@ Partial Public Class Frm30DogrudanTemin
         ' Every row of Tablo2 must fill exactly seven columns. This cell spans SR, KODU, MALZEME
         ' ADI and BİRİMİ, so the quantity sum falls under MİKTARI, a blank cell under BİRİM FİYATI
         ' and the grand total under TUTARI: 4+1+1+1 = 7.
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font4))
+        sütün1 = New PdfPCell(New Phrase(sütunicerik, font4))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.MinimumHeight = SutunyükseklikSabit
@@ -289,21 +288,21 @@ Partial Public Class Frm30DogrudanTemin
 
         satırsrs = satırsrs + 1
         sütunicerik = TOPLAM_miktar.ToString
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font4))
+        sütün1 = New PdfPCell(New Phrase(sütunicerik, font4))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.MinimumHeight = SutunyükseklikSabit
         sütün1.BorderWidth = 0.2F
         Tablo2.AddCell(sütün1)
         sütunicerik = ""
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font4))
+        sütün1 = New PdfPCell(New Phrase(sütunicerik, font4))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.MinimumHeight = SutunyükseklikSabit
         sütün1.BorderWidth = 0.2F
         Tablo2.AddCell(sütün1)
         sütunicerik = GENELTOPLAM.ToString("N")
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font4))
+        sütün1 = New PdfPCell(New Phrase(sütunicerik, font4))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.MinimumHeight = SutunyükseklikSabit
@@ -313,13 +312,13 @@ Partial Public Class Frm30DogrudanTemin
         pdfDoc.Add(Tablo2)  'tabloyu belgeye ekle
 
         '###################################################################################
-        Dim Tablo3 As New PdfTable.PdfPTable(1)
+        Dim Tablo3 As New PdfPTable(1)
         Tablo3.HorizontalAlignment = Element.ALIGN_LEFT
         Tablo3.SpacingBefore = 5
         Tablo3.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin
         Tablo3.LockedWidth = True
         sütunicerik = "       Muayene ve Teslim Alma Komisyonumuzca yukarıda yazılı -MAL ALIMI- sayım yaparak ve kontrol ederek eksiksiz olarak teslim almıştır."
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font5))
+        sütün1 = New PdfPCell(New Phrase(sütunicerik, font5))
         sütün1.HorizontalAlignment = Element.ALIGN_LEFT
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.Border = 0
@@ -327,7 +326,7 @@ Partial Public Class Frm30DogrudanTemin
         Tablo3.AddCell(sütün1)
         ' The acceptance date appears under the conformity line.
         sütunicerik = "Niteliklerine Uygundur" & vbNewLine & DTmuayeneKabul.Value.ToShortDateString
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font3))
+        sütün1 = New PdfPCell(New Phrase(sütunicerik, font3))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.Border = 0
@@ -371,14 +370,14 @@ Partial Public Class Frm30DogrudanTemin
                 üyesayısı = üyesayısı + 1
             End If
         Next
-        Dim Tablo4 As New PdfTable.PdfPTable(üyesayısı)
+        Dim Tablo4 As New PdfPTable(üyesayısı)
         Tablo4.HorizontalAlignment = Element.ALIGN_LEFT
         Tablo4.SpacingBefore = 7
         Tablo4.TotalWidth = pdfDoc.PageSize.Width - pdfDoc.LeftMargin - pdfDoc.RightMargin
         Tablo4.LockedWidth = True
         ' The chairman's cell carries the market research date, not the acceptance date.
         sütunicerik = DTpiyasaAraştırma.Value.ToShortDateString & vbNewLine & başkan & vbNewLine & ÇizelgedekiKomisyonAdı & " Başkanı"
-        sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font5))
+        sütün1 = New PdfPCell(New Phrase(sütunicerik, font5))
         sütün1.HorizontalAlignment = Element.ALIGN_CENTER
         sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
         sütün1.Border = 0
@@ -387,7 +386,7 @@ Partial Public Class Frm30DogrudanTemin
         For i = 0 To başkanÜyeler.Count - 1
             If başkanÜyeler(i) <> "" Then
                 sütunicerik = başkanÜyeler(i) & vbNewLine & "Üye"
-                sütün1 = New PdfTable.PdfPCell(New Phrase(sütunicerik, font5))
+                sütün1 = New PdfPCell(New Phrase(sütunicerik, font5))
                 sütün1.HorizontalAlignment = Element.ALIGN_CENTER
                 sütün1.VerticalAlignment = Element.ALIGN_MIDDLE
                 sütün1.Border = 0
