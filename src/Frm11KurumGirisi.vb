@@ -52,10 +52,7 @@ HataVar:
         rs.Fields("kurummail").Value = KurumMail
         rs.Update()
         Finally
-            If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
-                If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
-                rs.Close()
-            End If
+            KayıtKapat(rs)
         End Try
         rs = Nothing
         MsgBox("KAYIT TAMAMLANDI.", MsgBoxStyle.Information, "BİLGİ")

@@ -102,7 +102,7 @@ Partial Public Class Frm30DogrudanTemin
         If Not xAltKayıtHatası Then MsgBox("KAYIT TAMAMLANDI.", MsgBoxStyle.Information, "BİLGİ")
         Exit Sub
 L0:
-        If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+        KayıtKapat(rs)
         rs = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
@@ -132,7 +132,7 @@ L0:
         Exit Sub
 L0:
         xAltKayıtHatası = True
-        If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+        KayıtKapat(rs)
         rs = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
@@ -159,7 +159,7 @@ L0:
         Exit Sub
 L0:
         xAltKayıtHatası = True
-        If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+        KayıtKapat(rs)
         rs = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub
@@ -367,7 +367,7 @@ L0:
         rs2 = Nothing
         Exit Sub
 L0:
-        If rs2 IsNot Nothing AndAlso rs2.State <> ADODB.ObjectStateEnum.adStateClosed Then rs2.Close()
+        KayıtKapat(rs2)
         rs2 = Nothing
         MsgBox(Err.Number & " " & Err.Description, MsgBoxStyle.Critical, "HATA UYARISI ...")
     End Sub

@@ -38,8 +38,7 @@ Public Class Frm30KomisyonEkle
             rs2.Update()
         End If
         Finally
-            If rs2.EditMode <> ADODB.EditModeEnum.adEditNone Then rs2.CancelUpdate()
-            rs2.Close()
+            KayıtKapat(rs2)
             rs2 = Nothing
         End Try
         Me.Close()

@@ -56,7 +56,7 @@ Module ihaleModül
 
         Exit Sub
 Hata:
-11:     If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
+11:     KayıtKapat(rs)
 12:     rs = Nothing
 13:     MsgBox(Err.Description.ToString, MsgBoxStyle.MsgBoxHelp, "Hata Uyarısı")
 
@@ -125,10 +125,7 @@ Hata:
         rs.Fields("islem").Value = xİslem
         rs.Update()
         Finally
-            If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
-                If rs.EditMode <> ADODB.EditModeEnum.adEditNone Then rs.CancelUpdate()
-                rs.Close()
-            End If
+            KayıtKapat(rs)
             rs = Nothing
             BaglantıKapatKul()
         End Try
@@ -627,6 +624,16 @@ Hata:
             rs = Nothing
         End If
 
+    End Sub
+    '======================================================================================================================
+    ''' <summary>
+    ''' Closes a recordset that an error may have left open, dropping a row it was still adding or
+    ''' changing first (ADO refuses to close during an edit); one that never opened is left alone.
+    ''' </summary>
+    Sub KayıtKapat(xKayıt As ADODB.Recordset)
+        If xKayıt Is Nothing OrElse xKayıt.State = ADODB.ObjectStateEnum.adStateClosed Then Exit Sub
+        If xKayıt.EditMode <> ADODB.EditModeEnum.adEditNone Then xKayıt.CancelUpdate()
+        xKayıt.Close()
     End Sub
     '======================================================================================================================
     ''' <summary>A number of a cell or a field in the current culture, an empty or non-numeric one being 0.</summary>
