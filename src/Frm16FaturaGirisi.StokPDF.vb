@@ -46,7 +46,7 @@ Partial Public Class Frm16FaturaGirisi
 
                     ' Sums the bought quantity over every invoice row with this record number and
                     ' item code.
-                    If Not IsDBNull(rs0.Fields("alımmiktarı").Value) Then AlımMiktarı += rs0.Fields("alımmiktarı").Value
+                    AlımMiktarı += Sayı(rs0.Fields("alımmiktarı").Value)
                     rs0.MoveNext()
 
                 End While

@@ -39,7 +39,7 @@ Partial Public Class Frm16FaturaGirisi
                     ' Only invoices numbered strictly below xFaturaNo count, so the current
                     ' invoice is excluded. The string is converted to a number for the comparison,
                     ' so it must be numeric. A DBNull quantity adds nothing.
-                    If SatırNo1 < xFaturaNo AndAlso Not IsDBNull(rs1.Fields("alımmiktarı").Value) Then .Rows(xRowİnd).Cells(5).Value = CDbl(.Rows(xRowİnd).Cells(5).Value) + CDbl(rs1.Fields("alımmiktarı").Value)
+                    If SatırNo1 < xFaturaNo Then .Rows(xRowİnd).Cells(5).Value = CDbl(.Rows(xRowİnd).Cells(5).Value) + Sayı(rs1.Fields("alımmiktarı").Value)
                     rs1.MoveNext()
                 Loop
             End If

@@ -29,7 +29,7 @@ Partial Public Class Frm30DogrudanTemin
         Else
             rs0.MoveFirst()
             Do While rs0.EOF = False
-                If rs0.Fields("miktar").Value & "" <> "" Then xMiktar = xMiktar + CDbl(rs0.Fields("miktar").Value & "")
+                xMiktar = xMiktar + Sayı(rs0.Fields("miktar").Value)
                 rs0.MoveNext()
             Loop
         End If
