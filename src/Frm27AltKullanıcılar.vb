@@ -7,8 +7,8 @@ Public Class Frm27AltKullanıcılar
 
     Private Sub TxtGenelsifre_TextChanged(sender As Object, e As EventArgs) Handles TxtGenelsifre.TextChanged
         ' Runs on every keystroke, so the sub-user fields and save button are enabled only while
-        ' the text exactly matches the fixed code.
-        If TxtGenelsifre.Text = "812338" Then
+        ' the text exactly matches the general password of the program's settings (App.config).
+        If TxtGenelsifre.Text.Equals(Configuration.ConfigurationManager.AppSettings("GenelParola")) Then
             GBoxAltKullanıcı.Enabled = True
             Button2.Enabled = True
         Else

@@ -3,8 +3,9 @@ Public Class FrmGiris
     Private Sub BtnGiris_Click(sender As Object, e As EventArgs) Handles BtnGiris.Click
         Dim uygun As Boolean = False
         If CBoxKulTipi.Text = "Genel" Then
-            ' The general password is the one Frm27AltKullanıcılar asks for.
-            uygun = TxtParola.Text = "812338"
+            ' The general password, set in the program's settings (App.config), is the one
+            ' Frm27AltKullanıcılar asks for.
+            uygun = TxtParola.Text.Equals(Configuration.ConfigurationManager.AppSettings("GenelParola"))
         ElseIf CBoxKulTipi.Text = "AltKullanıcı" Then
             BaglantıAcKul()
             Dim Komut As New ADODB.Command
