@@ -28,18 +28,17 @@ HataVar:
     End Sub
 
     ''' <summary>
-    ''' Replaces the stored institution record instead of editing it; TabloSil and
-    ''' TablolarınKontrolü must run before the recordset opens on kurum.
+    ''' Edits the stored institution record in place, or adds it when there is none, so a failed
+    ''' save leaves the old record; TablolarınKontrolü must run before the recordset opens on kurum.
     ''' </summary>
     Public Sub KurumBilgiKaydet()
         Dim Sorgu As String
-        Call TabloSil("kurum")
         Call TablolarınKontrolü()
         Sorgu = "select * from kurum"
         rs = New ADODB.Recordset
         Try
         rs.Open(Sorgu, conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-        rs.AddNew()
+        If rs.EOF And rs.BOF Then rs.AddNew()
         rs.Fields("kurumkodu").Value = KurumKodu
         rs.Fields("kurumadi").Value = KurumAdı
         rs.Fields("kurumil").Value = Kurumili
