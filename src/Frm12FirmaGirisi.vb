@@ -188,6 +188,7 @@ hata:
     ''' </summary>
     Private Sub GridFirmalar_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridFirmalar.CellClick
         With GridFirmalar
+            If .CurrentCell Is Nothing Then Exit Sub
             Rowindex = .CurrentCell.RowIndex
             FirmaKodu = .Rows(Rowindex).Cells(1).Value.ToString
             FirmaSeç(FirmaKodu)

@@ -342,6 +342,7 @@ Public Class Frm13MalzeemeGirisi
 
     Private Sub GridMalzemeler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridMalzemeler.CellClick
         With GridMalzemeler
+            If .CurrentCell Is Nothing Then Exit Sub
             Rowindex = .CurrentCell.RowIndex
             MalKodu = .Rows(Rowindex).Cells(1).Value.ToString
             MalzemeSeç(Rowindex)

@@ -395,6 +395,7 @@ atla:
     End Sub
 
     Private Sub GridFaturalar_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridFaturalar.CellClick
+        If GridFaturalar.CurrentCell Is Nothing Then Exit Sub
         FaturaSeç()
     End Sub
     Public Sub FaturaSeç()

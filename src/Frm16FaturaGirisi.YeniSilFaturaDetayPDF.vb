@@ -86,6 +86,7 @@ Partial Public Class Frm16FaturaGirisi
 
     Private Sub Gridİhaleler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Gridİhaleler.CellClick
         With Gridİhaleler
+            If .CurrentCell Is Nothing Then Exit Sub
             Me.Cursor = Cursors.WaitCursor
             İhlKayıtNo = .Rows(.CurrentCell.RowIndex).Cells(1).Value
             İhlAdi = .Rows(.CurrentCell.RowIndex).Cells(2).Value

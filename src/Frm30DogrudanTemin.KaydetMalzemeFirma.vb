@@ -186,6 +186,7 @@ L0:
     End Sub
 
     Private Sub Gridihaleler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles Gridihaleler.CellClick
+        If Gridihaleler.CurrentCell Is Nothing Then Exit Sub
         Rowindex = Gridihaleler.CurrentCell.RowIndex
         ' Column 1 of this list holds the serial, and the form-level DTserino is set from it for
         ' later calculations and saves.

@@ -27,7 +27,7 @@ Partial Public Class Frm40Sözlesmeler
 
     Private Sub GridSözlesmeler_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridSözlesmeler.CellClick
         With GridSözlesmeler
-
+            If .CurrentCell Is Nothing Then Exit Sub
             Rowİndex = .CurrentCell.RowIndex
             ' Column 2 of the list grid holds the contract number. SözNo set here is later used
             ' for deleting and for the PDF file name.
