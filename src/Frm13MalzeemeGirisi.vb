@@ -793,6 +793,9 @@ Public Class Frm13MalzeemeGirisi
         Dim font10 As Font = New Font(arial, 6, iTextSharp.text.Font.NORMAL)
 
         If pdfDoc.IsOpen = False Then pdfDoc.Open()             'Doküman dosyasını açtık..
+        ' The first page counts as written even when no category adds a table to it, so that a
+        ' list with no materials still closes as one page.
+        pdfwrite.PageEmpty = False
 
         Dim bg_rengi As BaseColor = New BaseColor(Color.LightGreen)   'Hex kod kullanılsa olur...
         Dim Detay As Integer

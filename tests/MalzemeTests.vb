@@ -106,5 +106,12 @@ Public Class MalzemeTests
         Dim metin = RaporMetni()
         Assert.Contains("Un", metin)
         Assert.DoesNotContain("Kalem", metin)
+
+        ' With no kind ticked the list is printed with no materials.
+        RaporuSil()
+        Cevapla(Sub() frm.BtnYazdir.PerformClick(), Sub(f) CType(f, Frm15PDFmalzeme).BtnOK.PerformClick())
+        Assert.Equal(1, RaporSayfaları())
+        Assert.DoesNotContain("Un", RaporMetni())
+        Assert.Equal(Cursors.Default, frm.Cursor)
     End Sub
 End Class
