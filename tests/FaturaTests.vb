@@ -50,6 +50,14 @@ Public Class FaturaTests
         Cevapla(Sub() frm.BtnSil.PerformClick(), Evet)
         Assert.Equal("FTR1", Satırlar("select * from faturalar").Single()("faturano"))
         Assert.Equal(1, frm.GridFaturalar.Rows.Count)
+
+        ' Opened again, the screen shows the first invoice with its quantities.
+        frm.Close()
+        frm = New Frm16FaturaGirisi
+        frm.Show()
+        Assert.Equal("FTR1", frm.DTFaturaNo.Text)
+        Assert.Equal({50.0, 50.0}, {Sayı(frm.GridMalzemeler.Rows(0).Cells(7).Value), Sayı(frm.GridMalzemeler.Rows(0).Cells(6).Value)})
+        Assert.Equal(Format(750.0, "N"), frm.LBLgenToplam.Text)
     End Sub
 
     <Fact>
