@@ -286,7 +286,8 @@ Partial Public Class Frm30DogrudanTemin
         If Weekday(DTmalzemeTalep.Value, vbMonday) = 6 Then        'Cumartesi
             DTmalzemeTalep.Value = DateAdd("d", -1, DTmalzemeTalep.Value)
         End If
-        ' Set here as well: the chain above stops where a date does not change.
+        ' Set last, so that the inspection date follows the invoice date whether or not the chain
+        ' above, which stops where a date does not change, reached it.
         DTmuayeneKabul.Value = DTFaturaTarihi.Value
     End Sub
 
@@ -343,15 +344,14 @@ Partial Public Class Frm30DogrudanTemin
         ' This date comes from the invoice date, not from the approval date that raised the event.
         DTmuayeneKabul.Value = DateAdd("d", -1, DTFaturaTarihi.Value)
         If Weekday(DTmuayeneKabul.Value, vbMonday) = 7 Then        'Pazar
-            DTmuayeneKabul.Value = DateAdd("d", -1, DTFaturaTarihi.Value)
+            DTmuayeneKabul.Value = DateAdd("d", -1, DTmuayeneKabul.Value)
         End If
         If Weekday(DTmuayeneKabul.Value, vbMonday) = 6 Then        'Cumartesi
-            DTmuayeneKabul.Value = DateAdd("d", -1, DTFaturaTarihi.Value)
+            DTmuayeneKabul.Value = DateAdd("d", -1, DTmuayeneKabul.Value)
         End If
     End Sub
 
     Private Sub DTmuayeneKabul_ValueChanged(sender As Object, e As EventArgs) Handles DTmuayeneKabul.ValueChanged
-        DTmuayeneKabul.Value = DTFaturaTarihi.Value
     End Sub
 
     Private Sub BtnOnayKaydet_Click(sender As Object, e As EventArgs) Handles BtnOnayKaydet.Click

@@ -194,6 +194,13 @@ Public Class DogrudanTeminTests
         ' Wednesday 16 December gives the same request date; the inspection date follows the invoice.
         frm.DTFaturaTarihi.Value = New Date(2026, 12, 16)
         Assert.Equal(New Date(2026, 12, 16), frm.DTmuayeneKabul.Value.Date)
+        ' A later approval date gives the day before the invoice, a Sunday stepped back to Friday; a
+        ' date the user picks then stays.
+        frm.DTFaturaTarihi.Value = New Date(2026, 12, 21)
+        frm.DTpiyasaAraştırma.Value = New Date(2026, 12, 14)
+        Assert.Equal(New Date(2026, 12, 18), frm.DTmuayeneKabul.Value.Date)
+        frm.DTmuayeneKabul.Value = New Date(2026, 12, 17)
+        Assert.Equal(New Date(2026, 12, 17), frm.DTmuayeneKabul.Value.Date)
     End Sub
 
     <Fact>
