@@ -375,7 +375,8 @@ hata:
         rs.Open(KomutHazırla(strQuery, xSözNo), , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         Dim i As Integer
         For i = 0 To GridMalzemeler.Rows.Count - 1
-            ' Only checked rows are saved; the price comes from column 6 as text.
+            ' Only checked rows are saved; the price comes from column 6 as text, empty for a
+            ' material checked without one.
             If GridMalzemeler.Rows(i).Cells(1).Value = True Then
                 rs.AddNew()
                 rs.Fields("sözno").Value = xSözNo
@@ -383,7 +384,7 @@ hata:
                 rs.Fields("malkodu").Value = GridMalzemeler.Rows(i).Cells(3).Value.ToString
                 rs.Fields("maladi").Value = GridMalzemeler.Rows(i).Cells(4).Value.ToString
                 rs.Fields("birim").Value = GridMalzemeler.Rows(i).Cells(5).Value.ToString
-                rs.Fields("fiyat").Value = GridMalzemeler.Rows(i).Cells(6).Value.ToString
+                rs.Fields("fiyat").Value = GridMalzemeler.Rows(i).Cells(6).Value & ""
                 rs.Update()
             End If
         Next

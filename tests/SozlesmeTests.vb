@@ -62,6 +62,10 @@ Public Class SozlesmeTests
         Assert.Equal("ML0001 True;ML0002 False", String.Join(";", frm.GridMalzemeler.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(3).Value & " " & r.Cells(1).Value)))
         frm.TxtMalzemeAdi.Text = "şe"
         Assert.Equal({False, True}, frm.GridMalzemeler.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Visible))
+        ' A material ticked that has no price yet is saved as well.
+        frm.GridMalzemeler.Rows(1).Cells(1).Value = True
+        Assert.Equal({"BİLGİ"}, Cevapla(Sub() Tıkla(frm.BtnKaydet)))
+        Assert.Equal("ML0001;ML0002", String.Join(";", Satırlar("select * from sözmalzemeler").Select(Function(s) s("malkodu"))))
 
         ' A second contract; selecting the first one again from the list.
         İhaledenKaydet()
