@@ -264,7 +264,7 @@ repeat:
                 ' IndexOf = 0 is a prefix match ignoring case, so "vi" shows "Vida". An empty
                 ' filter matches every row; an empty cell becomes "" and is hidden once any text
                 ' is typed.
-                If CStr(InvRow.Cells(4).Value).IndexOf(TxtMalzemeAdi.Text, StringComparison.InvariantCultureIgnoreCase) = 0 Then
+                If (InvRow.Cells(4).Value & "").IndexOf(TxtMalzemeAdi.Text, StringComparison.InvariantCultureIgnoreCase) = 0 Then
                     InvRow.Visible = True
                 Else
                     InvRow.Visible = False

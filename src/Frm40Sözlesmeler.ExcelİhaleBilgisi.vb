@@ -265,7 +265,7 @@ Hata:
         ' visibility they already had.
         Try
             For Each satır As DataGridViewRow In GridMalzemeler.Rows
-                Dim hücreDeğeri As String = satır.Cells(4).Value
+                Dim hücreDeğeri As String = satır.Cells(4).Value & ""
                 ' The filter checks the name in cell 4 and keeps a row only when that text starts
                 ' with the typed text, ignoring case. Empty filter text matches at index 0, so
                 ' every row is shown again.
