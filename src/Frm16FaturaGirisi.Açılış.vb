@@ -22,7 +22,7 @@ Partial Public Class Frm16FaturaGirisi
         İhaleMalzemeleri(İhlKayıtNo)
         ' The materials were loaded again after the first invoice was selected, so it is selected
         ' once more to bring back its quantities and totals.
-        If Gridİhaleler.Rows.Count > 0 Then FaturaSeç()
+        FaturaSeç()
 
         ' Must run after the grid has its columns. A column that is not displayed gives an empty
         ' rectangle, which puts the box at the grid's corner with zero width.

@@ -395,10 +395,11 @@ atla:
     End Sub
 
     Private Sub GridFaturalar_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GridFaturalar.CellClick
-        If GridFaturalar.CurrentCell Is Nothing Then Exit Sub
         FaturaSeç()
     End Sub
     Public Sub FaturaSeç()
+        ' With no tender selected (an empty list) there is nothing to select.
+        If Gridİhaleler.CurrentCell Is Nothing Then Return
         İhlKayıtNo = Gridİhaleler.Rows(Gridİhaleler.CurrentCell.RowIndex).Cells(1).Value
         With GridFaturalar
             ' With no invoices, the fields and pickers keep their previous values.
