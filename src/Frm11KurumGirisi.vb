@@ -29,11 +29,11 @@ HataVar:
 
     ''' <summary>
     ''' Edits the stored institution record in place, or adds it when there is none, so a failed
-    ''' save leaves the old record; TablolarınKontrolü must run before the recordset opens on kurum.
+    ''' save leaves the old record. The kurum table is there: the start, data cleaning and restore
+    ''' all make it.
     ''' </summary>
     Public Sub KurumBilgiKaydet()
         Dim Sorgu As String
-        Call TablolarınKontrolü()
         Sorgu = "select * from kurum"
         rs = New ADODB.Recordset
         Try
